@@ -1,0 +1,4 @@
+Partial Class frmDogs
+    Inherits System.Windows.Forms.Form
+
+End Class
