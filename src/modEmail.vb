@@ -108,11 +108,11 @@ Module modEmail
                             'create containter path
                             fileName = sPathToSave & fileName
 
-                            If (IO.File.Exists(fileName)) Then
+                            If (System.IO.File.Exists(fileName)) Then
                                 My.Computer.FileSystem.DeleteFile(fileName)
                             End If
 
-                            Dim stream = IO.File.Create(fileName)
+                            Dim stream = System.IO.File.Create(fileName)
                             attachment.Content.DecodeTo(stream)
                             stream.Close()
                             stream.Dispose()
@@ -152,7 +152,7 @@ Module modEmail
     Private Function ToSinglePathSegment(ByVal sName As String) As String
         If String.IsNullOrEmpty(sName) Then Return ""
         Dim sResult As String = sName
-        For Each c As Char In IO.Path.GetInvalidFileNameChars()
+        For Each c As Char In System.IO.Path.GetInvalidFileNameChars()
             sResult = sResult.Replace(c, "_"c)
         Next
         sResult = sResult.Trim()

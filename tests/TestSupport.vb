@@ -1,0 +1,56 @@
+Imports System.Data.SqlClient
+
+''' <summary>
+''' Shared by the tests: logs in with the seeded account through the program's own start and login,
+''' runs plain SQL for set-up and checks, and answers the modal message boxes a job shows.
+''' </summary>
+Public Module TestSupport
+
+    Public Const SeedLogin As String = "admin"
+    Public Const SeedPassword As String = "wincm"
+
+    ''' <summary>Logs in as the program does from the welcome page.</summary>
+    Public Sub Login()
+        If strCurrentConn <> "" AndAlso sGlobalCustomerID <> "" Then Exit Sub
+        GetDatabasesConnections()
+        Assert.True(LoginProcess(SeedLogin, SeedPassword, aGlobalServerData(1, 2)))
+    End Sub
+
+    Public Function Scalar(ByVal sSql As String, ParamArray aValues() As Object) As Object
+        Using con As New SqlConnection(strCurrentConn)
+            Dim cmd As New SqlCommand(sSql, con)
+            For i As Integer = 0 To aValues.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, aValues(i))
+            Next
+            con.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Runs action while a timer on the same thread closes every modal window that opens
+    ''' (message boxes and dialogs), and returns the texts of the message boxes it closed.
+    ''' </summary>
+    Public Function AnswerDialogs(ByVal action As Action, Optional ByVal result As DialogResult = DialogResult.OK) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim t As New Timer With {.Interval = 200}
+        Dim before As New List(Of Form)(Application.OpenForms.Cast(Of Form))
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                   If Not before.Contains(f) AndAlso f.Modal Then
+                                       texts.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)) & " " & f.Text)
+                                       f.DialogResult = result
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Return texts
+    End Function
+
+End Module
