@@ -52,6 +52,6 @@ Public Class frmNews
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
-        System.Diagnostics.Process.Start(strNewsLink)
+        OpenURL(strNewsLink)
     End Sub
 End Class

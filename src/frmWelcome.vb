@@ -11,7 +11,7 @@ Public Class frmWelcome
     End Sub
 
     Private Sub NewUserLinkLabel_Click(sender As Object, e As EventArgs) Handles NewUserLinkLabel.Click
-        System.Diagnostics.Process.Start(strNewUserLink)
+        OpenURL(strNewUserLink)
     End Sub
 
     Private Sub frmWelcome_Load(sender As Object, e As EventArgs) Handles MyBase.Load
