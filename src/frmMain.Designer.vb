@@ -33,6 +33,16 @@ Partial Class frmMain
         Me.ExtrasToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AutomationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PrintToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AdminToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.HonorCategoriesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.HonorTypesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DogHonorsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.StudbookIDToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BreedsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TextblocksToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.InboxToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MessagesQueueToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MessagesLogToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
         Me.ClientInfoLabel = New System.Windows.Forms.ToolStripStatusLabel()
         Me.NotifyIcon1 = New System.Windows.Forms.NotifyIcon(Me.components)
@@ -42,7 +52,7 @@ Partial Class frmMain
         '
         'MainMenuStrip1
         '
-        Me.MainMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.ViewToolStripMenuItem, Me.ExtrasToolStripMenuItem})
+        Me.MainMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.ViewToolStripMenuItem, Me.AdminToolStripMenuItem, Me.ExtrasToolStripMenuItem})
         Me.MainMenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MainMenuStrip1.Name = "MainMenuStrip1"
         Me.MainMenuStrip1.Size = New System.Drawing.Size(1264, 24)
@@ -104,6 +114,57 @@ Partial Class frmMain
         '
         Me.NewsToolStripMenuItem.Name = "NewsToolStripMenuItem"
         Me.NewsToolStripMenuItem.Text = "News"
+        '
+        'AdminToolStripMenuItem
+        '
+        Me.AdminToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HonorCategoriesToolStripMenuItem, Me.HonorTypesToolStripMenuItem, Me.DogHonorsToolStripMenuItem, Me.StudbookIDToolStripMenuItem, Me.BreedsToolStripMenuItem, Me.TextblocksToolStripMenuItem, Me.InboxToolStripMenuItem, Me.MessagesQueueToolStripMenuItem, Me.MessagesLogToolStripMenuItem})
+        Me.AdminToolStripMenuItem.Name = "AdminToolStripMenuItem"
+        Me.AdminToolStripMenuItem.Text = "&Verwaltung"
+        '
+        'HonorCategoriesToolStripMenuItem
+        '
+        Me.HonorCategoriesToolStripMenuItem.Name = "HonorCategoriesToolStripMenuItem"
+        Me.HonorCategoriesToolStripMenuItem.Text = "Auszeichnungs-Kategorien..."
+        '
+        'HonorTypesToolStripMenuItem
+        '
+        Me.HonorTypesToolStripMenuItem.Name = "HonorTypesToolStripMenuItem"
+        Me.HonorTypesToolStripMenuItem.Text = "Auszeichnungs-Typen..."
+        '
+        'DogHonorsToolStripMenuItem
+        '
+        Me.DogHonorsToolStripMenuItem.Name = "DogHonorsToolStripMenuItem"
+        Me.DogHonorsToolStripMenuItem.Text = "Auszeichnungen eines Hundes..."
+        '
+        'StudbookIDToolStripMenuItem
+        '
+        Me.StudbookIDToolStripMenuItem.Name = "StudbookIDToolStripMenuItem"
+        Me.StudbookIDToolStripMenuItem.Text = "Zuchtbuch-Kennung eines Hundes..."
+        '
+        'BreedsToolStripMenuItem
+        '
+        Me.BreedsToolStripMenuItem.Name = "BreedsToolStripMenuItem"
+        Me.BreedsToolStripMenuItem.Text = "Rassen..."
+        '
+        'TextblocksToolStripMenuItem
+        '
+        Me.TextblocksToolStripMenuItem.Name = "TextblocksToolStripMenuItem"
+        Me.TextblocksToolStripMenuItem.Text = "Textblöcke..."
+        '
+        'InboxToolStripMenuItem
+        '
+        Me.InboxToolStripMenuItem.Name = "InboxToolStripMenuItem"
+        Me.InboxToolStripMenuItem.Text = "Inbox..."
+        '
+        'MessagesQueueToolStripMenuItem
+        '
+        Me.MessagesQueueToolStripMenuItem.Name = "MessagesQueueToolStripMenuItem"
+        Me.MessagesQueueToolStripMenuItem.Text = "Mitteilungen (Warteschlange)..."
+        '
+        'MessagesLogToolStripMenuItem
+        '
+        Me.MessagesLogToolStripMenuItem.Name = "MessagesLogToolStripMenuItem"
+        Me.MessagesLogToolStripMenuItem.Text = "Mitteilungen (Protokoll)..."
         '
         'ExtrasToolStripMenuItem
         '
@@ -171,6 +232,16 @@ Partial Class frmMain
     Friend WithEvents BreedControlsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UpdatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NewsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AdminToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HonorCategoriesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HonorTypesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DogHonorsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StudbookIDToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BreedsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextblocksToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InboxToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MessagesQueueToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MessagesLogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExtrasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AutomationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PrintToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

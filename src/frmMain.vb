@@ -66,4 +66,77 @@ Public Class frmMain
         frmPrintSelection.ShowDialog()
     End Sub
 
+    ' Verwaltung: each entry picks one record from a plain list (frmRecordSelect) and opens its dialog.
+
+    Private Function PickDog() As String
+        Return frmRecordSelect.Pick("Hund wählen", "SELECT dog_id, dog_name FROM dogs WHERE client_id = @client_id ORDER BY dog_name", {"dog_id", "dog_name"}, Nothing)
+    End Function
+
+    Private Function PickHonorCategory(ByVal oAddNew As Func(Of String)) As String
+        Return frmRecordSelect.Pick("Kategorie wählen", "SELECT honorcategory_id, name1 FROM system_honorcategories WHERE client_id = @client_id ORDER BY sortorder", {"honorcategory_id", "name1"}, oAddNew)
+    End Function
+
+    ''' <summary>Sets the dialog's hidden id label and shows it, unless nothing was chosen.</summary>
+    Private Sub ShowRecordDialog(ByVal f As Form, ByVal lblID As Label, ByVal sID As String)
+        If sID <> "" Then
+            lblID.Text = sID
+            f.ShowDialog()
+        End If
+        f.Dispose()
+    End Sub
+
+    Private Sub HonorCategoriesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HonorCategoriesToolStripMenuItem.Click
+        Dim f As New frmHonorCategoryEdit
+        ShowRecordDialog(f, f.IDLabel, PickHonorCategory(Function() AddHonorCategory(sGlobalCustomerID)))
+    End Sub
+
+    Private Sub HonorTypesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HonorTypesToolStripMenuItem.Click
+        Dim sCategoryID As String = PickHonorCategory(Nothing)
+        If sCategoryID = "" Then Exit Sub
+        Dim f As New frmHonorTypeEdit
+        ShowRecordDialog(f, f.IDLabel, frmRecordSelect.Pick("Auszeichnungs-Typ wählen", "SELECT honortype_id, name1, shortname1 FROM system_honortypes WHERE client_id = @client_id AND honorcategory_id = @p0 ORDER BY sortorder", {"honortype_id", "name1", "shortname1"}, Function() AddHonorType(sGlobalCustomerID, sCategoryID), sCategoryID))
+    End Sub
+
+    Private Sub DogHonorsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DogHonorsToolStripMenuItem.Click
+        Dim sDogID As String = PickDog()
+        If sDogID = "" Then Exit Sub
+        Dim f As New frmHonorEdit
+        ShowRecordDialog(f, f.IDLabel, frmRecordSelect.Pick("Auszeichnung wählen", "SELECT honor_id, honor_date, honorname1, event FROM dogs_honors WHERE client_id = @client_id AND dog_id = @p0 ORDER BY honor_date DESC", {"honor_id", "honor_date", "honorname1", "event"}, Function() AddHonor(sGlobalCustomerID, sDogID), sDogID))
+    End Sub
+
+    Private Sub StudbookIDToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StudbookIDToolStripMenuItem.Click
+        Dim sDogID As String = PickDog()
+        If sDogID = "" Then Exit Sub
+        Using f As New frmStudbookIDEdit
+            f.AddToDog(sDogID)
+        End Using
+    End Sub
+
+    Private Sub BreedsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BreedsToolStripMenuItem.Click
+        Dim f As New frmAdminBreedsEdit
+        ShowRecordDialog(f, f.lblID, frmRecordSelect.Pick("Rasse wählen", "SELECT breed_id, name1 FROM system_breeds WHERE breed_id IN (SELECT breed_id FROM client_breeds WHERE client_id = @client_id) ORDER BY name1", {"breed_id", "name1"}, Nothing))
+    End Sub
+
+    Private Sub TextblocksToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TextblocksToolStripMenuItem.Click
+        Dim f As New frmAdminTextblocksEdit
+        ShowRecordDialog(f, f.ItemIDLabel, frmRecordSelect.Pick("Textblock wählen", "SELECT textblock_id, textblock_name FROM settings_textblocks WHERE client_id = @client_id ORDER BY textblock_name", {"textblock_id", "textblock_name"}, Nothing))
+    End Sub
+
+    Private Sub InboxToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InboxToolStripMenuItem.Click
+        Dim f As New frmInboxItem
+        ShowRecordDialog(f, f.lblID, frmRecordSelect.Pick("Inbox-Eintrag wählen", "SELECT inbox_id, created, type_code, message_show FROM system_inbox WHERE client_id = @client_id ORDER BY created DESC", {"inbox_id", "created", "type_code", "message_show"}, Nothing))
+    End Sub
+
+    Private Sub MessagesQueueToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MessagesQueueToolStripMenuItem.Click
+        Dim f As New frmMessageShow
+        f.TypeLabel.Text = "1"
+        ShowRecordDialog(f, f.IDLabel, frmRecordSelect.Pick("Mitteilung wählen", "SELECT message_id, created, receiver_adress, header FROM system_messages_queue WHERE client_id = @client_id ORDER BY created DESC", {"message_id", "created", "receiver_adress", "header"}, Nothing))
+    End Sub
+
+    Private Sub MessagesLogToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MessagesLogToolStripMenuItem.Click
+        Dim f As New frmMessageShow
+        f.TypeLabel.Text = "2"
+        ShowRecordDialog(f, f.IDLabel, frmRecordSelect.Pick("Mitteilung wählen", "SELECT message_id, send, receiver_adress, header FROM system_messages_log WHERE client_id = @client_id ORDER BY send DESC", {"message_id", "send", "receiver_adress", "header"}, Nothing))
+    End Sub
+
 End Class
