@@ -39,7 +39,7 @@ Partial Public Class frmDogs
 
             If oData2.ToString <> "" Then
 
-                oMs2 = New System.IO.MemoryStream(GetDogPicture(sDogID))
+                oMs2 = New System.IO.MemoryStream(CType(GetDogPicture(sDogID), Byte()))
 
                 oPictureObject.Tag = sDogID
                 oPictureObject.Image = Image.FromStream(oMs2)
@@ -99,8 +99,8 @@ Partial Public Class frmDogs
     End Sub
 
 
-    Private Sub DataGridViewLitters_CellDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) _
-        Handles DataGridViewLitters.CellDoubleClick
+    Private Sub DataGridViewLitters_CellDoubleClick(sender As System.Object, e As System.EventArgs) _
+        Handles DataGridViewLitters.DoubleClick
 
         LitterAnsichtToolStripMenuItem.PerformClick()
 

@@ -3,13 +3,13 @@ Partial Public Class frmDogs
 
 #Region "PictureBoxes and other Controls"
 
-    Private Sub PictureBoxMain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxMain.Click
+    Private Sub PictureBoxMain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxMain.Click, PictureBox1.Click, PictureBox2.Click, PictureBox3.Click, PictureBox4.Click, PictureBox5.Click, PictureBox6.Click
         ShowPicturePopUp(CStr(sender.Tag))
     End Sub
 #End Region
 
 #Region "Verfügbare Eigenschaften verwalten"
-    Private Sub MehrfachErfassungToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MehrfachErfassungToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MehrfachErfassungToolStripMenuItem.Click
         Dim MassErfassung As New frmPropertyAddMulti
         Dim RasseSex As String = "doghealth"
         ' The shared dialog reads this label to add health entries; the traits menu passes
@@ -26,7 +26,7 @@ Partial Public Class frmDogs
 
 #Region "Tierinformationen"
 
-    Private Sub PropertiesMultiAddToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PropertiesMultiAddToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PropertiesMultiAddToolStripMenuItem1.Click
         Dim MassErfassung As New frmPropertyAddMulti
         Dim RasseSex As String = "dogproperty"
         MassErfassung.PropertyTypeLabel.Text = RasseSex
