@@ -38,6 +38,7 @@ Partial Class frmDogEdit
         Me.lblID = New System.Windows.Forms.Label()
         Me.OK_Button = New System.Windows.Forms.Button()
         Me.Cancel_Button = New System.Windows.Forms.Button()
+        Me.StudbookIDButton = New System.Windows.Forms.Button()
         Me.FieldsTable.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -201,6 +202,14 @@ Partial Class frmDogEdit
         Me.Cancel_Button.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Cancel_Button.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right
         '
+        'StudbookIDButton
+        '
+        Me.StudbookIDButton.Name = "StudbookIDButton"
+        Me.StudbookIDButton.Text = "Zuchtbuch-Kennung..."
+        Me.StudbookIDButton.Size = New System.Drawing.Size(140, 23)
+        Me.StudbookIDButton.Location = New System.Drawing.Point(8, 497)
+        Me.StudbookIDButton.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
+        '
         'frmDogEdit
         '
         Me.CancelButton = Me.Cancel_Button
@@ -213,6 +222,7 @@ Partial Class frmDogEdit
         Me.Controls.Add(Me.lblID)
         Me.Controls.Add(Me.OK_Button)
         Me.Controls.Add(Me.Cancel_Button)
+        Me.Controls.Add(Me.StudbookIDButton)
         Me.MinimizeBox = False
         Me.Name = "frmDogEdit"
         Me.ShowInTaskbar = False
@@ -243,4 +253,5 @@ Partial Class frmDogEdit
     Friend WithEvents lblID As System.Windows.Forms.Label
     Friend WithEvents OK_Button As System.Windows.Forms.Button
     Friend WithEvents Cancel_Button As System.Windows.Forms.Button
+    Friend WithEvents StudbookIDButton As System.Windows.Forms.Button
 End Class

@@ -73,4 +73,11 @@ Public Class frmDogEdit
         End Try
     End Sub
 
+    ''' <summary>Adds a stud-book id to this dog; the newest one becomes its main id.</summary>
+    Private Sub StudbookIDButton_Click(sender As Object, e As EventArgs) Handles StudbookIDButton.Click
+        Using f As New frmStudbookIDEdit
+            f.AddToDog(lblID.Text)
+        End Using
+    End Sub
+
 End Class
