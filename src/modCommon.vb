@@ -23,7 +23,7 @@ Module modCommon
 
     ''' <summary>Makes a text safe to store: the apostrophe becomes ´, and outer blanks go.</summary>
     Public Function CleanTextstring(ByVal sText As String) As String
-        Return Replace(If(sText, ""), "'", "´").Trim
+        Return If(sText, "").Replace("'", "´").Trim
     End Function
 
     Public Sub SelectListItem(ByVal oGrid As DataGridView, ByVal sID As String)
