@@ -114,7 +114,7 @@ Public Class DialogsTests
         Dim f As New frmMessageShow
         f.IDLabel.Text = sID
         f.TypeLabel.Text = "1"
-        AnswerDialogs(Sub() f.Show())
+        Assert.Empty(AnswerDialogs(Sub() f.Show()))
         Assert.Equal("Wurfmeldung", f.SubjectTextBox.Text)
         Assert.Equal("zuchtwart@localhost", f.ReceiverTextBox.Text)
         Assert.Equal("<p>Neuer Wurf</p>", f.ContentTextBox.Text)
