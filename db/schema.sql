@@ -255,7 +255,7 @@ CREATE TABLE settings (
 
 CREATE TABLE settings_clients (
   setting_id INT NOT NULL AUTO_INCREMENT PRIMARY KEY, `key` VARCHAR(100), `value` TEXT, `type` VARCHAR(50),
-  client_id VARCHAR(64), INDEX (client_id, `key`)
+  client_id VARCHAR(64), customer_id VARCHAR(64), user_id VARCHAR(64), INDEX (client_id, `key`)
 );
 
 CREATE TABLE settings_users (

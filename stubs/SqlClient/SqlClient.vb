@@ -18,7 +18,7 @@ Namespace Global.System.Data.SqlClient
 
         Private Shared Function Setting(sName As String, sDefault As String) As String
             Dim s As String = Environment.GetEnvironmentVariable(sName)
-            Return If(String.IsNullOrEmpty(s), sDefault, s)
+            Return If(s Is Nothing, sDefault, s)
         End Function
 
         Public Sub Open()
