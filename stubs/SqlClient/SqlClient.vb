@@ -16,6 +16,13 @@ Namespace Global.System.Data.SqlClient
         Public Property ConnectionString As String
         Friend Db As MySqlConnection
 
+        Public Sub New()
+        End Sub
+
+        Public Sub New(connectionString As String)
+            Me.ConnectionString = connectionString
+        End Sub
+
         Private Shared Function Setting(sName As String, sDefault As String) As String
             Dim s As String = Environment.GetEnvironmentVariable(sName)
             Return If(s Is Nothing, sDefault, s)
@@ -50,8 +57,20 @@ Namespace Global.System.Data.SqlClient
         Public Property CommandTimeout As Integer = 30
         Public ReadOnly Property Parameters As New SqlParameterCollection
 
+        Public Sub New()
+        End Sub
+
+        Public Sub New(commandText As String, connection As SqlConnection)
+            Me.CommandText = commandText
+            Me.Connection = connection
+        End Sub
+
         Public Function ExecuteNonQuery() As Integer
             Return Prepared().ExecuteNonQuery()
+        End Function
+
+        Public Function ExecuteScalar() As Object
+            Return Prepared().ExecuteScalar()
         End Function
 
         Public Function ExecuteReader(Optional behavior As CommandBehavior = CommandBehavior.Default) As SqlDataReader
@@ -124,6 +143,7 @@ Namespace Global.System.Data.SqlClient
     End Class
 
     Public Class SqlDataReader
+        Implements IDisposable
         Private ReadOnly R As MySqlDataReader
         Private ReadOnly CloseWith As SqlConnection
 
@@ -144,6 +164,15 @@ Namespace Global.System.Data.SqlClient
             If CloseWith IsNot Nothing Then CloseWith.Close()
             Return False
         End Function
+
+        Public Sub Close()
+            R.Close()
+            If CloseWith IsNot Nothing Then CloseWith.Close()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Close()
+        End Sub
 
         ' The first column of that name (exact case first), as SqlClient does with duplicate names.
         Default Public ReadOnly Property Item(name As String) As Object
