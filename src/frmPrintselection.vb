@@ -81,6 +81,7 @@ Public Class frmPrintSelection
 
     Private Sub DocumentList_SelectedIndexChanged(sender As Object, e As EventArgs) Handles DocumentList.SelectedIndexChanged
 
+        SelectTab(CType(DocumentList.SelectedItem, MyListItemStringData).ItemData)
 
     End Sub
 

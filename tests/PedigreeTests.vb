@@ -1,0 +1,65 @@
+''' <summary>
+''' The pedigree window, the printed pedigree and the printed property definitions, on a made-up
+''' family: the parents F and M of dog D are half-siblings (both by G), and G's father GG comes
+''' twice through G.
+''' </summary>
+Public Class PedigreeTests
+
+    Private Function AddFamily(ByVal s As String) As Dictionary(Of String, String)
+        Login()
+        Dim d As New Dictionary(Of String, String)
+        For Each sName In {"GG", "G", "F", "FD", "M", "MD", "D"}
+            d(sName) = DogAddnew(sGlobalCustomerID, sGlobalAccountName, sName & s, If(sName.EndsWith("D") Or sName = "M", "1", "2"))
+        Next
+        SetDogParent(d("G"), "f", d("GG"))
+        SetDogParent(d("F"), "f", d("G")) : SetDogParent(d("F"), "m", d("FD"))
+        SetDogParent(d("M"), "f", d("G")) : SetDogParent(d("M"), "m", d("MD"))
+        SetDogParent(d("D"), "f", d("F")) : SetDogParent(d("D"), "m", d("M"))
+        Return d
+    End Function
+
+    <Fact>
+    Public Sub PedigreeWindowShowsAncestorsAndFigures()
+        Dim s = " " & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim d = AddFamily(s)
+
+        Dim aPedi = GetDogPedigreeAsList(d("D"), 62)
+        Dim aIDs() As String = aPedi(1)
+        Assert.Equal({d("F"), d("M"), d("G"), d("FD"), d("G"), d("MD"), d("GG"), "", "", "", d("GG")}, aIDs.Skip(1).Take(11))
+        Assert.DoesNotContain(Nothing, aIDs)
+
+        Dim f As New frmPedigree
+        f.lblID.Text = d("D")
+        f.Show()
+        Assert.Equal("D" & s, f.DognameLabel.Text)
+        Assert.Equal("F" & s, f.ParentNameLabel1.Text)
+        Assert.Equal("M" & s, f.ParentNameLabel2.Text)
+        Assert.Equal("G" & s, f.ParentNameLabel5.Text)
+        Assert.Equal("GG" & s, f.ParentNameLabel11.Text)
+        Assert.Equal(d("GG"), f.ParentNameLabel7.Tag)
+        ' 8 known ancestors, 6 different ones; half-siblings give 12.5 %, and GG, reached on both
+        ' sides only through G, adds nothing.
+        Assert.Equal("Ahnenverlust: " & Format(25.0, "0.0") & " %", f.AVKLabel.Text)
+        Assert.Equal("Inzucht: " & Format(12.5, "0.00") & " %", f.Inzuchtlabel.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PrintedPedigreeHoldsTheNames()
+        Dim s = " " & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim d = AddFamily(s)
+
+        frmPrintSelection.IDLabel.Text = "DOG_PEDIGREE"
+        frmPrintSelection.Show()
+        frmPrintSelection.DogDataGridView.Rows.Add(d("D"), "D" & s)
+        frmPrintSelection.DogDataGridView.Rows(0).Selected = True
+        AnswerDialogs(Sub() frmPrintSelection.OK_Button.PerformClick())
+        frmPrintSelection.Close()
+
+        Dim texts = frmPrintSelection.C1PrintDocument1.GetPageTexts(0)
+        For Each sName In {"F", "M", "G", "FD", "MD", "GG"}
+            Assert.Contains(texts, Function(t) t.StartsWith(sName & s & ","))
+        Next
+    End Sub
+
+End Class
