@@ -54,11 +54,41 @@ Public Class PedigreeTests
         frmPrintSelection.DogDataGridView.Rows.Add(d("D"), "D" & s)
         frmPrintSelection.DogDataGridView.Rows(0).Selected = True
         AnswerDialogs(Sub() frmPrintSelection.OK_Button.PerformClick())
+        Dim texts = frmPrintSelection.C1PrintDocument1.GetPageTexts(0)
         frmPrintSelection.Close()
 
-        Dim texts = frmPrintSelection.C1PrintDocument1.GetPageTexts(0)
         For Each sName In {"F", "M", "G", "FD", "MD", "GG"}
             Assert.Contains(texts, Function(t) t.StartsWith(sName & s & ","))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub PrintedDefinitionsListEveryPropertyWithItsValuesOverPages()
+        Login()
+        Dim sKind = "t" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Scalar("INSERT INTO properties_objects (object_type, object_name1) VALUES (@p0, @p1)", sKind, "Art " & sKind)
+        For i = 1 To 25
+            Dim sID = Guid.NewGuid.ToString
+            Scalar("INSERT INTO properties (property_id, client_id, object_type, property_name, itemorder, value_show2, value_name2) VALUES (@p0, @p1, @p2, @p3, @p4, 1, 'Farbe')", sID, sGlobalCustomerID, sKind, "Eigenschaft " & i, i)
+            For j = 1 To 3
+                Scalar("INSERT INTO properties_valuelist (properties_valuelist_Id, client_id, property_id, itemvalue, itemorder) VALUES (@p0, @p1, @p2, @p3, @p4)", Guid.NewGuid.ToString, sGlobalCustomerID, sID, "Wert " & i & "." & j, j)
+            Next
+        Next
+
+        frmPrintSelection.IDLabel.Text = "DEF_DEFSETTINGS"
+        frmPrintSelection.ID2Label.Text = sKind
+        frmPrintSelection.Show()
+        AnswerDialogs(Sub() frmPrintSelection.OK_Button.PerformClick())
+        Dim doc = frmPrintSelection.C1PrintDocument1
+        Dim texts = Enumerable.Range(0, doc.PageCount).SelectMany(Function(i) doc.GetPageTexts(i)).ToList
+        frmPrintSelection.Close()
+
+        Assert.True(doc.PageCount > 1)
+        For i = 1 To 25
+            Assert.Contains(i & ". Eigenschaft " & i, texts)
+            For j = 1 To 3
+                Assert.Contains("Wert " & i & "." & j, texts)
+            Next
         Next
     End Sub
 
