@@ -20,7 +20,7 @@ Public Class frmKennelsEdit
 
     Private Sub frmKennelsEdit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' reset memory buffer
-        ImagePuffer = Nothing
+        Puffer = Nothing
 
         LoadAdressesToList(sGlobalCustomerID)
         LoadAccountsToList(sGlobalCustomerID)
