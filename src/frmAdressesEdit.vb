@@ -8,8 +8,8 @@ Public Class frmAdressesEdit
 
     Private Sub frmAdressesEdit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        Using oCon As New SqlConnection(strCurrentConn)
-            Dim cmd As New SqlCommand("SELECT * FROM persons WHERE person_id = @id", oCon)
+        Using oCon As New SqlConnection With {.ConnectionString = strCurrentConn}
+            Dim cmd As New SqlCommand With {.Connection = oCon, .CommandText = "SELECT * FROM persons WHERE person_id = @id"}
             cmd.Parameters.Add("@id", SqlDbType.NVarChar).Value = lblID.Text
             oCon.Open()
             Dim oReader As SqlDataReader = cmd.ExecuteReader()
@@ -38,9 +38,9 @@ Public Class frmAdressesEdit
     Public Sub FillGroups(ByVal sID As String)
 
         GroupsListBox.Items.Clear()
-        Using oCon As New SqlConnection(strCurrentConn)
-            Dim cmd As New SqlCommand("SELECT kennels.kennel_name FROM kennel_persons INNER JOIN kennels ON kennels.kennel_id = kennel_persons.kennel_id " &
-                                      "WHERE kennel_persons.adress_id = @id ORDER BY kennels.kennel_name", oCon)
+        Using oCon As New SqlConnection With {.ConnectionString = strCurrentConn}
+            Dim cmd As New SqlCommand With {.Connection = oCon, .CommandText = "SELECT kennels.kennel_name FROM kennel_persons INNER JOIN kennels ON kennels.kennel_id = kennel_persons.kennel_id " &
+                                      "WHERE kennel_persons.adress_id = @id ORDER BY kennels.kennel_name"}
             cmd.Parameters.Add("@id", SqlDbType.NVarChar).Value = sID
             oCon.Open()
             Dim oReader As SqlDataReader = cmd.ExecuteReader()
@@ -58,10 +58,10 @@ Public Class frmAdressesEdit
 
         Cursor = Cursors.WaitCursor
         Try
-            Using oCon As New SqlConnection(strCurrentConn)
-                Dim cmd As New SqlCommand("UPDATE persons SET company = @company, lname = @lname, fname = @fname, street = @street, zip = @zip, " &
+            Using oCon As New SqlConnection With {.ConnectionString = strCurrentConn}
+                Dim cmd As New SqlCommand With {.Connection = oCon, .CommandText = "UPDATE persons SET company = @company, lname = @lname, fname = @fname, street = @street, zip = @zip, " &
                                           "town = @town, country = @country, phone1 = @phone1, mobile = @mobile, email = @email, homepage = @homepage, " &
-                                          "visible = @visible, changed = GETDATE(), changed_user = @accountname WHERE person_id = @id", oCon)
+                                          "visible = @visible, changed = GETDATE(), changed_user = @accountname WHERE person_id = @id"}
                 cmd.Parameters.Add("@id", SqlDbType.NVarChar).Value = lblID.Text
                 For Each oBox As TextBox In {CompanyTextBox, LNameTextBox, FNameTextBox, StreetTextBox, ZIPTextBox, TownTextBox, CountryTextBox,
                                             Phone1TextBox, MobileTextBox, EmailTextBox, HomepageTextBox}

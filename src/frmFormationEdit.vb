@@ -10,8 +10,8 @@ Public Class frmFormationEdit
 
         frmKennelPersonEdit.LoadAdressesToList(PersonComboBox)
 
-        Using oCon As New SqlConnection(strCurrentConn)
-            Dim cmd As New SqlCommand("SELECT * FROM persons_formations WHERE formation_id = @id", oCon)
+        Using oCon As New SqlConnection With {.ConnectionString = strCurrentConn}
+            Dim cmd As New SqlCommand With {.Connection = oCon, .CommandText = "SELECT * FROM persons_formations WHERE formation_id = @id"}
             cmd.Parameters.Add("@id", SqlDbType.NVarChar).Value = lblID.Text
             oCon.Open()
             Dim oReader As SqlDataReader = cmd.ExecuteReader()
@@ -36,11 +36,11 @@ Public Class frmFormationEdit
 
         Cursor = Cursors.WaitCursor
         Try
-            Using oCon As New SqlConnection(strCurrentConn)
-                Dim cmd As New SqlCommand("UPDATE persons_formations SET person_id = @person_id, person_name = @person_name, event_name = @event_name, " &
+            Using oCon As New SqlConnection With {.ConnectionString = strCurrentConn}
+                Dim cmd As New SqlCommand With {.Connection = oCon, .CommandText = "UPDATE persons_formations SET person_id = @person_id, person_name = @person_name, event_name = @event_name, " &
                                           "event_startdate = @event_startdate, event_enddate = @event_enddate, instructor_name = @instructor_name, " &
                                           "event_location = @event_location, notes = @notes, visible = @visible, changed = GETDATE(), " &
-                                          "changed_user = @account WHERE formation_id = @id AND client_id = @client_id", oCon)
+                                          "changed_user = @account WHERE formation_id = @id AND client_id = @client_id"}
                 cmd.Parameters.Add("@id", SqlDbType.NVarChar).Value = lblID.Text
                 cmd.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = sGlobalCustomerID
                 cmd.Parameters.Add("@person_id", SqlDbType.NVarChar).Value = If(sPersonID = "0", "", sPersonID)

@@ -19,8 +19,8 @@ Public Class frmKennelPersonEdit
 
         oCombo.Items.Clear()
         oCombo.Items.Add(New MyListItemStringData("<keine Adresse>", "0"))
-        Using oCon As New SqlConnection(strCurrentConn)
-            Dim cmd As New SqlCommand("SELECT * FROM persons WHERE client_id = @client_id ORDER BY lname, fname", oCon)
+        Using oCon As New SqlConnection With {.ConnectionString = strCurrentConn}
+            Dim cmd As New SqlCommand With {.Connection = oCon, .CommandText = "SELECT * FROM persons WHERE client_id = @client_id ORDER BY lname, fname"}
             cmd.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = sGlobalCustomerID
             oCon.Open()
             Dim oReader As SqlDataReader = cmd.ExecuteReader()
@@ -42,8 +42,8 @@ Public Class frmKennelPersonEdit
 
     Private Sub GetData(ByVal sID As String)
 
-        Using oCon As New SqlConnection(strCurrentConn)
-            Dim cmd As New SqlCommand("SELECT * FROM kennel_persons WHERE kennelperson_id = @id", oCon)
+        Using oCon As New SqlConnection With {.ConnectionString = strCurrentConn}
+            Dim cmd As New SqlCommand With {.Connection = oCon, .CommandText = "SELECT * FROM kennel_persons WHERE kennelperson_id = @id"}
             cmd.Parameters.Add("@id", SqlDbType.NVarChar).Value = sID
             oCon.Open()
             Dim oReader As SqlDataReader = cmd.ExecuteReader()
@@ -78,10 +78,10 @@ Public Class frmKennelPersonEdit
 
         Cursor = Cursors.WaitCursor
         Try
-            Using oCon As New SqlConnection(strCurrentConn)
-                Dim cmd As New SqlCommand("UPDATE kennel_persons SET adress_id = @adress_id, person_text = @person_text, date_from = @date_from, " &
+            Using oCon As New SqlConnection With {.ConnectionString = strCurrentConn}
+                Dim cmd As New SqlCommand With {.Connection = oCon, .CommandText = "UPDATE kennel_persons SET adress_id = @adress_id, person_text = @person_text, date_from = @date_from, " &
                                           "date_until = @date_until, notes = @notes, changed = GETDATE(), changed_user = @accountname " &
-                                          "WHERE kennelperson_id = @id", oCon)
+                                          "WHERE kennelperson_id = @id"}
                 cmd.Parameters.Add("@id", SqlDbType.NVarChar).Value = IDLabel.Text
                 cmd.Parameters.Add("@adress_id", SqlDbType.NVarChar).Value = sAdressID
                 cmd.Parameters.Add("@person_text", SqlDbType.NVarChar).Value = CleanTextstring(PersonTextBox.Text)

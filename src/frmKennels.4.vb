@@ -27,8 +27,8 @@ Partial Public Class frmKennels
         DataGridView1.Rows.Clear()
 
         Try
-            Using oSQLCon As New SqlClient.SqlConnection(strCurrentConn)
-                Dim oSQLCom As New SqlClient.SqlCommand("SELECT " & sTopRows & "* FROM kennels WHERE client_id = @client_id" & sWhere & sOrder, oSQLCon)
+            Using oSQLCon As New SqlClient.SqlConnection With {.ConnectionString = strCurrentConn}
+                Dim oSQLCom As New SqlClient.SqlCommand With {.Connection = oSQLCon, .CommandText = "SELECT " & sTopRows & "* FROM kennels WHERE client_id = @client_id" & sWhere & sOrder}
                 oSQLCom.Parameters.AddWithValue("@client_id", If(sGlobalCustomerID, ""))
                 oSQLCom.Parameters.AddWithValue("@filter", If(Len(sFilter) = 1, sFilter & "%", "%" & sFilter & "%"))
                 oSQLCon.Open()
@@ -100,8 +100,8 @@ Partial Public Class frmKennels
         KennelID.Text = sID
 
         Try
-            Using oSQLCon As New SqlClient.SqlConnection(strCurrentConn)
-                Dim oSQLCom As New SqlClient.SqlCommand("SELECT * FROM kennels WHERE kennel_id = @id", oSQLCon)
+            Using oSQLCon As New SqlClient.SqlConnection With {.ConnectionString = strCurrentConn}
+                Dim oSQLCom As New SqlClient.SqlCommand With {.Connection = oSQLCon, .CommandText = "SELECT * FROM kennels WHERE kennel_id = @id"}
                 oSQLCom.Parameters.AddWithValue("@id", sID)
                 oSQLCon.Open()
                 Dim oSQLRD As SqlClient.SqlDataReader = oSQLCom.ExecuteReader()
@@ -150,8 +150,8 @@ Partial Public Class frmKennels
     ''' </summary>
     Private Sub ReadRows(ByVal sSQL As String, ByVal sID As String, ByVal oAddRow As Action(Of SqlClient.SqlDataReader), Optional ByVal sType As String = "")
 
-        Using oSQLCon As New SqlClient.SqlConnection(strCurrentConn)
-            Dim oSQLCom As New SqlClient.SqlCommand(sSQL, oSQLCon)
+        Using oSQLCon As New SqlClient.SqlConnection With {.ConnectionString = strCurrentConn}
+            Dim oSQLCom As New SqlClient.SqlCommand With {.Connection = oSQLCon, .CommandText = sSQL}
             oSQLCom.Parameters.AddWithValue("@id", If(sID, ""))
             oSQLCom.Parameters.AddWithValue("@client_id", If(sGlobalCustomerID, ""))
             oSQLCom.Parameters.AddWithValue("@type", If(sType, ""))
@@ -378,8 +378,8 @@ Partial Public Class frmKennels
 
         If MessageBox.Show(sResourceTextDeleteEntry & ": " & oRow.Cells(2).Value & "?", AppName, MessageBoxButtons.YesNo) = DialogResult.Yes Then
             Try
-                Using oSQLCon As New SqlClient.SqlConnection(strCurrentConn)
-                    Dim oSQLCom As New SqlClient.SqlCommand("DELETE FROM propertiesvalues WHERE propertyvalues_id = @id AND client_id = @client_id", oSQLCon)
+                Using oSQLCon As New SqlClient.SqlConnection With {.ConnectionString = strCurrentConn}
+                    Dim oSQLCom As New SqlClient.SqlCommand With {.Connection = oSQLCon, .CommandText = "DELETE FROM propertiesvalues WHERE propertyvalues_id = @id AND client_id = @client_id"}
                     oSQLCom.Parameters.AddWithValue("@id", oRow.Cells(0).Value.ToString)
                     oSQLCom.Parameters.AddWithValue("@client_id", sGlobalCustomerID)
                     oSQLCon.Open()
