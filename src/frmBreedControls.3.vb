@@ -13,17 +13,12 @@ Partial Public Class frmBreedControls
         Me.Cursor = Cursors.WaitCursor
         DataGridView1.Rows.Clear()
         Try
-            Using con As New SqlClient.SqlConnection(strCurrentConn)
-                Dim cmd As New SqlClient.SqlCommand("SELECT * FROM breedcontrols WHERE client_id = @client_id ORDER BY changed DESC", con)
-                cmd.Parameters.AddWithValue("@client_id", sGlobalCustomerID)
-                con.Open()
-                Dim rd As SqlClient.SqlDataReader = cmd.ExecuteReader()
-                Do While rd.Read()
-                    DataGridView1.Rows.Add(rd("control_id").ToString, My.Resources.Police_Badge_16, rd("control_name").ToString,
-                                           If(IsDBNull(rd("control_date")), "", Format(rd("control_date"), "d")),
-                                           rd("kennel_name").ToString, rd("throw_name").ToString)
-                Loop
-            End Using
+            Dim rd As SqlClient.SqlDataReader = OpenReader("SELECT * FROM breedcontrols WHERE client_id = @p0 ORDER BY changed DESC", sGlobalCustomerID)
+            Do While rd.Read()
+                DataGridView1.Rows.Add(rd("control_id").ToString, My.Resources.Police_Badge_16, rd("control_name").ToString,
+                                       If(IsDBNull(rd("control_date")), "", Format(rd("control_date"), "d")),
+                                       rd("kennel_name").ToString, rd("throw_name").ToString)
+            Loop
         Catch ex As Exception
             GeneralErrorHandling(ex, "breedcontrol")
         End Try
@@ -40,50 +35,39 @@ Partial Public Class frmBreedControls
     Public Sub ShowBreedControlDetails(ByVal sID As String)
         Dim sThrowID As String = ""
         Try
-            Using con As New SqlClient.SqlConnection(strCurrentConn)
-                Dim cmd As New SqlClient.SqlCommand("SELECT * FROM breedcontrols WHERE control_id = @control_id", con)
-                cmd.Parameters.AddWithValue("@control_id", sID)
-                con.Open()
-                Dim rd As SqlClient.SqlDataReader = cmd.ExecuteReader()
-                Do While rd.Read()
-                    ItemIDLabel.Text = sID
-                    BreedControlTypeLabel.Text = rd("control_name").ToString & " (" & GetDBSettingbyClient(rd("controltype_id").ToString, sGlobalCustomerID, rd("controltype_id").ToString) & ")"
-                    ControlDateLabel.Text = GetBreedControlDatebyID(sID)
-                    ControlStatusLabel.Text = GetBreedControlStatusbyID(rd("status_id").ToString)
-                    KennelLabel.Text = rd("kennel_name").ToString
-                    KennelAdressLabel.Text = GetKennelAdressbyKennelID(rd("kennel_id").ToString)
-                    sThrowID = rd("throw_id").ToString
-                    ThrowLabel.Text = rd("throw_name").ToString
-                    MaledogLabel.Text = sResourceTextDogMale & ": " & rd("maledog_name").ToString
-                    FemaledogLabel.Text = sResourceTextDogFemale & ": " & rd("femaledog_name").ToString
-                    DescriptionTextBox.Text = rd("description").ToString
-                    NotesTextbox.Text = rd("notes").ToString
-                    StatusInfoLabel.Text = ShowDataRecordStatusInfo(rd("created"), rd("changed"), rd("created_user").ToString, rd("changed_user").ToString)
-                Loop
-                rd.Close()
+            Dim rd As SqlClient.SqlDataReader = OpenReader("SELECT * FROM breedcontrols WHERE control_id = @p0", sID)
+            Do While rd.Read()
+                ItemIDLabel.Text = sID
+                BreedControlTypeLabel.Text = rd("control_name").ToString & " (" & GetDBSettingbyClient(rd("controltype_id").ToString, sGlobalCustomerID, rd("controltype_id").ToString) & ")"
+                ControlDateLabel.Text = GetBreedControlDatebyID(sID)
+                ControlStatusLabel.Text = GetBreedControlStatusbyID(rd("status_id").ToString)
+                KennelLabel.Text = rd("kennel_name").ToString
+                KennelAdressLabel.Text = GetKennelAdressbyKennelID(rd("kennel_id").ToString)
+                sThrowID = rd("throw_id").ToString
+                ThrowLabel.Text = rd("throw_name").ToString
+                MaledogLabel.Text = sResourceTextDogMale & ": " & rd("maledog_name").ToString
+                FemaledogLabel.Text = sResourceTextDogFemale & ": " & rd("femaledog_name").ToString
+                DescriptionTextBox.Text = rd("description").ToString
+                NotesTextbox.Text = rd("notes").ToString
+                StatusInfoLabel.Text = ShowDataRecordStatusInfo(rd("created"), rd("changed"), rd("created_user").ToString, rd("changed_user").ToString)
+            Loop
 
-                ' Puppy counts of the controlled litter.
-                cmd = New SqlClient.SqlCommand("SELECT * FROM throws WHERE throw_id = @throw_id", con)
-                cmd.Parameters.AddWithValue("@throw_id", sThrowID)
-                rd = cmd.ExecuteReader()
-                ThrowCoveredLabel.Text = "" : ThrowThrownLabel.Text = "" : ThrowGiveLabel.Text = ""
-                Do While rd.Read()
-                    ThrowCoveredLabel.Text = PuppiesText("Geworfen", rd("thrown_male"), rd("thrown_female"))
-                    ThrowThrownLabel.Text = PuppiesText("Aufgezogen", rd("thrown_male_alive"), rd("thrown_female_alive"))
-                    ThrowGiveLabel.Text = PuppiesText("Frei zur Abgabe", rd("thrown_male_free"), rd("thrown_female_free"))
-                Loop
-                rd.Close()
+            ' Puppy counts of the controlled litter.
+            ThrowCoveredLabel.Text = "" : ThrowThrownLabel.Text = "" : ThrowGiveLabel.Text = ""
+            rd = OpenReader("SELECT * FROM throws WHERE throw_id = @p0", sThrowID)
+            Do While rd.Read()
+                ThrowCoveredLabel.Text = PuppiesText("Geworfen", rd("thrown_male"), rd("thrown_female"))
+                ThrowThrownLabel.Text = PuppiesText("Aufgezogen", rd("thrown_male_alive"), rd("thrown_female_alive"))
+                ThrowGiveLabel.Text = PuppiesText("Frei zur Abgabe", rd("thrown_male_free"), rd("thrown_female_free"))
+            Loop
 
-                InspectorsDataGridView.Rows.Clear()
-                cmd = New SqlClient.SqlCommand("SELECT system_objectsreferences.objectreference_id AS ref_id, persons.* FROM persons " &
-                                               "INNER JOIN system_objectsreferences ON system_objectsreferences.reference_id = persons.person_id " &
-                                               "WHERE object_id = @object_id AND object_type = 'breedcontrol' ORDER BY lname, fname", con)
-                cmd.Parameters.AddWithValue("@object_id", sID)
-                rd = cmd.ExecuteReader()
-                Do While rd.Read()
-                    InspectorsDataGridView.Rows.Add(rd("ref_id").ToString, rd("lname").ToString & " " & rd("fname").ToString)
-                Loop
-            End Using
+            InspectorsDataGridView.Rows.Clear()
+            rd = OpenReader("SELECT system_objectsreferences.objectreference_id AS ref_id, persons.* FROM persons " &
+                            "INNER JOIN system_objectsreferences ON system_objectsreferences.reference_id = persons.person_id " &
+                            "WHERE object_id = @p0 AND object_type = 'breedcontrol' ORDER BY lname, fname", sID)
+            Do While rd.Read()
+                InspectorsDataGridView.Rows.Add(rd("ref_id").ToString, rd("lname").ToString & " " & rd("fname").ToString)
+            Loop
         Catch ex As Exception
             GeneralErrorHandling(ex, "breedcontrol", sID)
         End Try
@@ -91,6 +75,20 @@ Partial Public Class frmBreedControls
 
     Private Function PuppiesText(ByVal sTitle As String, ByVal oMale As Object, ByVal oFemale As Object) As String
         Return sTitle & ": " & sResourceTextDogMale & " " & Val(oMale.ToString) & ", " & sResourceTextDogFemale & " " & Val(oFemale.ToString)
+    End Function
+
+    ''' <summary>Runs sSQL with the values as @p0, @p1, ...; the connection closes when the rows are read.</summary>
+    Private Function OpenReader(ByVal sSQL As String, ParamArray aValues() As Object) As SqlClient.SqlDataReader
+        Dim con As New SqlClient.SqlConnection
+        Dim cmd As New SqlClient.SqlCommand
+        con.ConnectionString = strCurrentConn
+        cmd.Connection = con
+        cmd.CommandText = sSQL
+        For i As Integer = 0 To aValues.Length - 1
+            cmd.Parameters.AddWithValue("@p" & i, aValues(i))
+        Next
+        con.Open()
+        Return cmd.ExecuteReader(CommandBehavior.CloseConnection)
     End Function
 
 End Class

@@ -17,22 +17,15 @@ Partial Public Class frmThrowPuppiesAdd
     End Sub
 
     ''' <summary>Fills oCombo with the no-entry item plus one item per row of sSQL (text from oText, id column), then selects sSelectID.</summary>
-    Private Sub LoadComboFromSQL(ByVal oCombo As ComboBox, ByVal sSQL As String, ByVal oText As Func(Of IDataRecord, String), ByVal sIDColumn As String,
-                                 ByVal sSelectID As String, ParamArray aValues() As String)
+    Private Sub LoadComboFromSQL(ByVal oCombo As ComboBox, ByVal sSQL As String, ByVal oText As Func(Of SqlClient.SqlDataReader, String), ByVal sIDColumn As String,
+                                 ByVal sSelectID As String, ParamArray aValues() As Object)
         oCombo.Items.Clear()
         oCombo.Items.Add(New MyListItemStringData(sResourceTextNoEntry, "0"))
         Try
-            Using con As New SqlClient.SqlConnection(strCurrentConn)
-                Dim cmd As New SqlClient.SqlCommand(sSQL, con)
-                For i As Integer = 0 To aValues.Length - 1
-                    cmd.Parameters.AddWithValue("@p" & i, aValues(i))
-                Next
-                con.Open()
-                Dim rd As SqlClient.SqlDataReader = cmd.ExecuteReader()
-                Do While rd.Read()
-                    oCombo.Items.Add(New MyListItemStringData(oText(rd), rd(sIDColumn).ToString))
-                Loop
-            End Using
+            Dim rd As SqlClient.SqlDataReader = OpenReader(sSQL, aValues)
+            Do While rd.Read()
+                oCombo.Items.Add(New MyListItemStringData(oText(rd), rd(sIDColumn).ToString))
+            Loop
         Catch ex As Exception
             GeneralErrorHandling(ex)
         End Try
@@ -60,15 +53,10 @@ Partial Public Class frmThrowPuppiesAdd
 
     ''' <summary>The sources already used for the client's dogs, to pick from or to type a new one.</summary>
     Private Sub LoadSourceTextsToList()
-        Using con As New SqlClient.SqlConnection(strCurrentConn)
-            Dim cmd As New SqlClient.SqlCommand("SELECT DISTINCT source FROM dogs WHERE client_id = @client_id AND source <> '' ORDER BY source", con)
-            cmd.Parameters.AddWithValue("@client_id", sGlobalCustomerID)
-            con.Open()
-            Dim rd As SqlClient.SqlDataReader = cmd.ExecuteReader()
-            Do While rd.Read()
-                SourceTextBox.Items.Add(rd("source").ToString)
-            Loop
-        End Using
+        Dim rd As SqlClient.SqlDataReader = OpenReader("SELECT DISTINCT source FROM dogs WHERE client_id = @p0 AND source <> '' ORDER BY source", sGlobalCustomerID)
+        Do While rd.Read()
+            SourceTextBox.Items.Add(rd("source").ToString)
+        Loop
     End Sub
 
     Private Sub LoadBreedTextsToList()
@@ -126,5 +114,19 @@ Partial Public Class frmThrowPuppiesAdd
     Private Sub HideMoreButton_Click(sender As Object, e As EventArgs) Handles HideMoreButton.Click
         Me.Width = iFormSizeSmall
     End Sub
+
+    ''' <summary>Runs sSQL with the values as @p0, @p1, ...; the connection closes when the rows are read.</summary>
+    Private Function OpenReader(ByVal sSQL As String, ParamArray aValues() As Object) As SqlClient.SqlDataReader
+        Dim con As New SqlClient.SqlConnection
+        Dim cmd As New SqlClient.SqlCommand
+        con.ConnectionString = strCurrentConn
+        cmd.Connection = con
+        cmd.CommandText = sSQL
+        For i As Integer = 0 To aValues.Length - 1
+            cmd.Parameters.AddWithValue("@p" & i, aValues(i))
+        Next
+        con.Open()
+        Return cmd.ExecuteReader(CommandBehavior.CloseConnection)
+    End Function
 
 End Class

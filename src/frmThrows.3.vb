@@ -12,27 +12,23 @@ Partial Public Class frmThrows
     Public Sub FillThrows(ByVal sSelectID As String)
         Me.Cursor = Cursors.WaitCursor
         DataGridView1.Rows.Clear()
+        ' Status icons for the status values 1 (planned) to 4 (completed).
+        Dim aStatus() As Image = {My.Resources.blank_16, My.Resources.Calendar_16, My.Resources.Dog_Covered_16, My.Resources.Stork_With_Bundle_16, My.Resources.Ok_16}
         Try
-            Using con As New SqlClient.SqlConnection(strCurrentConn)
-                Dim cmd As New SqlClient.SqlCommand("SELECT * FROM throws WHERE client_id = @client_id ORDER BY changed DESC", con)
-                cmd.Parameters.AddWithValue("@client_id", sGlobalCustomerID)
-                con.Open()
-                Dim rd As SqlClient.SqlDataReader = cmd.ExecuteReader()
-                Do While rd.Read()
-                    Dim sID As String = rd("throw_id").ToString
-                    Dim aStatus() As Image = {My.Resources.blank_16, My.Resources.Calendar_16, My.Resources.Dog_Covered_16, My.Resources.Stork_With_Bundle_16, My.Resources.Ok_16}
-                    Dim iStatus As Integer = Val(rd("status").ToString)
-                    DataGridView1.Rows.Add(sID,
-                                           If(rd("external").ToString = "1", My.Resources.Worldwide_Location_16, My.Resources.blank_16),
-                                           If(rd("visible").ToString = "1", My.Resources.Domain_16, My.Resources.DomainNo_16),
-                                           rd("kennel_name").ToString, rd("throw_name").ToString,
-                                           aStatus(If(iStatus >= 1 And iStatus <= 4, iStatus, 0)),
-                                           (rd("planed_year").ToString & " " & GetDBSettingbyClient(rd("planed_quarter_id").ToString, sGlobalCustomerID, "")).Trim,
-                                           FormatDate(rd("covered_date1")), FormatDate(rd("thrown_date")), FormatDate(rd("completion_date")),
-                                           If(HasThrowControls(sID), My.Resources.Police_Badge_16, My.Resources.blank_16),
-                                           rd("maledog_name").ToString, rd("femaledog_name").ToString)
-                Loop
-            End Using
+            Dim rd As SqlClient.SqlDataReader = OpenReader("SELECT * FROM throws WHERE client_id = @p0 ORDER BY changed DESC", sGlobalCustomerID)
+            Do While rd.Read()
+                Dim sID As String = rd("throw_id").ToString
+                Dim iStatus As Integer = Val(rd("status").ToString)
+                DataGridView1.Rows.Add(sID,
+                                       If(rd("external").ToString = "1", My.Resources.Worldwide_Location_16, My.Resources.blank_16),
+                                       If(rd("visible").ToString = "1", My.Resources.Domain_16, My.Resources.DomainNo_16),
+                                       rd("kennel_name").ToString, rd("throw_name").ToString,
+                                       aStatus(If(iStatus >= 1 And iStatus <= 4, iStatus, 0)),
+                                       (rd("planed_year").ToString & " " & GetDBSettingbyClient(rd("planed_quarter_id").ToString, sGlobalCustomerID, "")).Trim,
+                                       FormatDate(rd("covered_date1")), FormatDate(rd("thrown_date")), FormatDate(rd("completion_date")),
+                                       If(HasThrowControls(sID), My.Resources.Police_Badge_16, My.Resources.blank_16),
+                                       rd("maledog_name").ToString, rd("femaledog_name").ToString)
+            Loop
         Catch ex As Exception
             GeneralErrorHandling(ex, "throws")
         End Try
@@ -53,30 +49,25 @@ Partial Public Class frmThrows
     ''' <summary>Fills the details tab and the offspring list from the litter sID.</summary>
     Public Sub ShowThrowDetails(ByVal sID As String)
         Try
-            Using con As New SqlClient.SqlConnection(strCurrentConn)
-                Dim cmd As New SqlClient.SqlCommand("SELECT * FROM throws WHERE throw_id = @throw_id", con)
-                cmd.Parameters.AddWithValue("@throw_id", sID)
-                con.Open()
-                Dim rd As SqlClient.SqlDataReader = cmd.ExecuteReader()
-                Do While rd.Read()
-                    ItemIDLabel.Text = sID
-                    ID2Label.Text = rd("id2").ToString
-                    ThrowLabel.Text = rd("throw_name").ToString
-                    KennelIDLabel.Text = rd("kennel_id").ToString
-                    KennelLabel.Text = rd("kennel_name").ToString
-                    KennelAdressLabel.Text = GetKennelAdressbyKennelID(KennelIDLabel.Text)
-                    MaleIDLabel.Text = rd("maledog_id").ToString
-                    MaledogLabel.Text = sResourceTextDogMale & ": " & rd("maledog_name").ToString
-                    FemaleIDLabel.Text = rd("femaledog_id").ToString
-                    FemaledogLabel.Text = sResourceTextDogFemale & ": " & rd("femaledog_name").ToString
-                    PuppiesCountThrowsLabel.Text = PuppiesText("Geworfen", rd("thrown_male"), rd("thrown_female"))
-                    PuppiesCountAliveLabel.Text = PuppiesText("Aufgezogen", rd("thrown_male_alive"), rd("thrown_female_alive"))
-                    PuppiesCountFreeLabel.Text = PuppiesText("Frei zur Abgabe", rd("thrown_male_free"), rd("thrown_female_free"))
-                    ThrowInfoLabel.Text = "Decken: " & FormatDate(rd("covered_date1")) & "   Werfen: " & FormatDate(rd("thrown_date")) & "   Abschluss: " & FormatDate(rd("completion_date"))
-                    NotesTextbox.Text = rd("notes").ToString
-                    StatusInfoLabel.Text = ShowDataRecordStatusInfo(rd("created"), rd("changed"), rd("created_user").ToString, rd("changed_user").ToString)
-                Loop
-            End Using
+            Dim rd As SqlClient.SqlDataReader = OpenReader("SELECT * FROM throws WHERE throw_id = @p0", sID)
+            Do While rd.Read()
+                ItemIDLabel.Text = sID
+                ID2Label.Text = rd("id2").ToString
+                ThrowLabel.Text = rd("throw_name").ToString
+                KennelIDLabel.Text = rd("kennel_id").ToString
+                KennelLabel.Text = rd("kennel_name").ToString
+                KennelAdressLabel.Text = GetKennelAdressbyKennelID(KennelIDLabel.Text)
+                MaleIDLabel.Text = rd("maledog_id").ToString
+                MaledogLabel.Text = sResourceTextDogMale & ": " & rd("maledog_name").ToString
+                FemaleIDLabel.Text = rd("femaledog_id").ToString
+                FemaledogLabel.Text = sResourceTextDogFemale & ": " & rd("femaledog_name").ToString
+                PuppiesCountThrowsLabel.Text = PuppiesText("Geworfen", rd("thrown_male"), rd("thrown_female"))
+                PuppiesCountAliveLabel.Text = PuppiesText("Aufgezogen", rd("thrown_male_alive"), rd("thrown_female_alive"))
+                PuppiesCountFreeLabel.Text = PuppiesText("Frei zur Abgabe", rd("thrown_male_free"), rd("thrown_female_free"))
+                ThrowInfoLabel.Text = "Decken: " & FormatDate(rd("covered_date1")) & "   Werfen: " & FormatDate(rd("thrown_date")) & "   Abschluss: " & FormatDate(rd("completion_date"))
+                NotesTextbox.Text = rd("notes").ToString
+                StatusInfoLabel.Text = ShowDataRecordStatusInfo(rd("created"), rd("changed"), rd("created_user").ToString, rd("changed_user").ToString)
+            Loop
             FillThrowLitters(sID)
         Catch ex As Exception
             GeneralErrorHandling(ex, "throws", sID)
@@ -90,18 +81,12 @@ Partial Public Class frmThrows
     ''' <summary>Lists the dogs of the litter sID in the offspring tab.</summary>
     Private Sub FillThrowLitters(ByVal sID As String)
         DataGridViewLitters.Rows.Clear()
-        Using con As New SqlClient.SqlConnection(strCurrentConn)
-            Dim cmd As New SqlClient.SqlCommand("SELECT * FROM dogs WHERE throw_id = @throw_id AND client_id = @client_id AND deleted = 0 ORDER BY dog_name", con)
-            cmd.Parameters.AddWithValue("@throw_id", sID)
-            cmd.Parameters.AddWithValue("@client_id", sGlobalCustomerID)
-            con.Open()
-            Dim rd As SqlClient.SqlDataReader = cmd.ExecuteReader()
-            Do While rd.Read()
-                DataGridViewLitters.Rows.Add(rd("dog_id").ToString, My.Resources.blank_16, rd("dog_name").ToString, rd("nickname").ToString,
-                                             If(rd("gender").ToString = "2", sResourceTextDogMale, sResourceTextDogFemale),
-                                             FormatDate(rd("dob")), GetDogAllStudid(rd("dog_id").ToString), ThrowLabel.Text)
-            Loop
-        End Using
+        Dim rd As SqlClient.SqlDataReader = OpenReader("SELECT * FROM dogs WHERE throw_id = @p0 AND client_id = @p1 AND deleted = 0 ORDER BY dog_name", sID, sGlobalCustomerID)
+        Do While rd.Read()
+            DataGridViewLitters.Rows.Add(rd("dog_id").ToString, My.Resources.blank_16, rd("dog_name").ToString, rd("nickname").ToString,
+                                         If(rd("gender").ToString = "2", sResourceTextDogMale, sResourceTextDogFemale),
+                                         FormatDate(rd("dob")), GetDogAllStudid(rd("dog_id").ToString), ThrowLabel.Text)
+        Loop
     End Sub
 
     Private Sub EditSelectedToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditSelectedToolStripMenuItem.Click
@@ -120,5 +105,19 @@ Partial Public Class frmThrows
         oForm.ShowDialog()
         ShowThrowDetails(sID)
     End Sub
+
+    ''' <summary>Runs sSQL with the values as @p0, @p1, ...; the connection closes when the rows are read.</summary>
+    Private Function OpenReader(ByVal sSQL As String, ParamArray aValues() As Object) As SqlClient.SqlDataReader
+        Dim con As New SqlClient.SqlConnection
+        Dim cmd As New SqlClient.SqlCommand
+        con.ConnectionString = strCurrentConn
+        cmd.Connection = con
+        cmd.CommandText = sSQL
+        For i As Integer = 0 To aValues.Length - 1
+            cmd.Parameters.AddWithValue("@p" & i, aValues(i))
+        Next
+        con.Open()
+        Return cmd.ExecuteReader(CommandBehavior.CloseConnection)
+    End Function
 
 End Class
