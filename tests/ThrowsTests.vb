@@ -1,0 +1,76 @@
+''' <summary>Litters window, adding a litter's puppies, breed controls window.</summary>
+Public Class ThrowsTests
+
+    Public Sub New()
+        Login()
+    End Sub
+
+    <Fact>
+    Public Sub LittersWindowListsLittersAndShowsTheChosenOne()
+        Dim sID As String = ThrowsAddnewWithDetails(sGlobalCustomerID, sGlobalAccountName, "Wurf T1", "", 1, "", "Zwinger T1", 3, "", "Vater T1", "", "Mutter T1", 2, 1)
+        Dim f As New frmThrows
+        f.Show()
+        Assert.Equal(f.DataGridView1.RowCount & "/" & Scalar("SELECT COUNT(*) FROM throws WHERE client_id = @p0", sGlobalCustomerID).ToString & " " & GlobalTextCommonEntries,
+                     f.CountToolStripLabel.Text)
+        f.FillThrows(sID)
+        Assert.Equal(sID, f.DataGridView1.SelectedRows(0).Cells(0).Value)
+        Assert.Equal("Wurf T1", f.ThrowLabel.Text)
+        Assert.Equal("Zwinger T1", f.KennelLabel.Text)
+        Assert.Equal("Geworfen: Rüde 2, Hündin 1", f.PuppiesCountThrowsLabel.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PuppiesOfALitterAreAddedInOneGo()
+        Dim sFather As String = DogAddnewWithDetails(sGlobalCustomerID, sGlobalAccountName, "Vater T2", "", "", 1, 2)
+        Dim sMother As String = DogAddnewWithDetails(sGlobalCustomerID, sGlobalAccountName, "Mutter T2", "", "", 1, 1)
+        Dim sThrow As String = ThrowsAddnewWithDetails(sGlobalCustomerID, sGlobalAccountName, "Wurf T2", "", 1, "", "", 3, sFather, "Vater T2", sMother, "Mutter T2",
+                                                       sThrowDate:="2024-03-01")
+        Dim sProperty As String = Guid.NewGuid.ToString
+        Scalar("INSERT INTO properties (property_id, client_id, object_type, property_name, itemorder, visible) VALUES (@p0, @p1, 'dogproperty', 'Farbe T2', 0, 1)",
+               sProperty, sGlobalCustomerID)
+        Dim sValue As String = Guid.NewGuid.ToString
+        Scalar("INSERT INTO properties_valuelist (properties_valuelist_id, client_id, property_id, itemvalue, itemorder, itempreset) VALUES (@p0, @p1, @p2, 'schwarz', 0, 0)",
+               sValue, sGlobalCustomerID, sProperty)
+
+        ' What the litters window's menu item "Alle Nachkommen eines Wurfes erfassen" opens, shown modeless here.
+        Dim p As New frmThrowPuppiesAdd
+        p.ThrowIDLabel.Text = sThrow
+        p.Show()
+        p.DogPropAComboBox.SelectedIndex = p.DogPropAComboBox.Items.Cast(Of MyListItemStringData).ToList.FindIndex(Function(i) i.ItemData = sProperty)
+        Dim aNames() As String = {"Anna T2", "Bruno T2", "Cora T2"}
+        For i As Integer = 1 To 3
+            p.Controls.Find("DogName" & i & "TextBox", True)(0).Text = aNames(i - 1)
+            CType(p.Controls.Find("DogPropA" & i & "ComboBox", True)(0), ComboBox).SelectedIndex = 1
+            p.Controls.Find("PersonLast" & i & "TextBox", True)(0).Text = "Halter T2"
+        Next
+        p.DogGender2ComboBox.SelectedIndex = 1
+        p.DogChip4.Text = "ohne Namen"
+        Dim texts As List(Of String) = AnswerDialogs(Sub() p.SaveButton.PerformClick())
+        p.CloseButton.PerformClick()
+
+        Assert.Single(texts)
+        Assert.Contains(sGlobalResourceTextPuppiesAddDone, texts(0))
+        Assert.Equal(3, CInt(Scalar("SELECT COUNT(*) FROM dogs WHERE throw_id = @p0 AND dogfather_id = @p1 AND dogmother_id = @p2", sThrow, sFather, sMother)))
+        Assert.Equal("2", Scalar("SELECT gender FROM dogs WHERE throw_id = @p0 AND dog_name = 'Bruno T2'", sThrow).ToString)
+        Assert.Equal(3, CInt(Scalar("SELECT COUNT(*) FROM dogs d JOIN dogs_owners o ON o.dog_id = d.dog_id JOIN persons p ON p.person_id = o.adress_id " &
+                                    "WHERE d.throw_id = @p0 AND o.type = 1 AND p.lname = 'Halter T2'", sThrow)))
+        Assert.Equal(3, CInt(Scalar("SELECT COUNT(*) FROM dogs d JOIN propertiesvalues v ON v.object_id = d.dog_id " &
+                                    "WHERE d.throw_id = @p0 AND v.property_id = @p1 AND v.value_listtext = @p2", sThrow, sProperty, sValue)))
+    End Sub
+
+    <Fact>
+    Public Sub ControlsWindowListsControlsAndShowsTheChosenOne()
+        Dim sID As String = AddBreedcontrol(sGlobalCustomerID, sGlobalAccountName, "Kontrolle T3", "", "2024-04-05", "", "", "", "", "", "Bericht T3")
+        Dim f As New frmBreedControls
+        f.Show()
+        Assert.Equal(f.DataGridView1.RowCount & "/" & GetBreedcontrolsCountbyClientID(sGlobalCustomerID) & " " & GlobalTextCommonEntries, f.CountToolStripLabel.Text)
+        f.FillBreedControls(sID)
+        Assert.Equal(sID, f.DataGridView1.SelectedRows(0).Cells(0).Value)
+        Assert.StartsWith("Kontrolle T3", f.BreedControlTypeLabel.Text)
+        Assert.Equal(New Date(2024, 4, 5).ToString("d"), f.ControlDateLabel.Text)
+        Assert.Equal("Bericht T3", f.DescriptionTextBox.Text)
+        f.Close()
+    End Sub
+
+End Class
