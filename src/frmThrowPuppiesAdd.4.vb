@@ -38,8 +38,8 @@ Partial Public Class frmThrowPuppiesAdd
         ' between; it is used as the source of every trait entry.
         sMyThrowSource = SourceTextBox.Text
         'haben wir mindestens einen Hund?
-        If BreedText.SelectedText = "" Then
-            ' Whenever SelectedText is empty, the first breed entry is selected, so the breed list
+        If BreedText.SelectedItem Is Nothing Then
+            ' Whenever no breed is selected, the first breed entry is selected, so the breed list
             ' needs at least one entry or this assignment throws.
             BreedText.SelectedIndex = 0
         End If
