@@ -164,31 +164,18 @@ Partial Public Class frmKennels
 
     End Sub
 
-    Private Shared Function DateText(ByVal oValue As Object) As String
-        Return If(IsDate(oValue), Format(oValue, "dd.MM.yyyy"), "")
-    End Function
-
     ''' <summary>
-    ''' Properties of object type "kennelproperty"; the value text follows GetDogPropertyTexts.
+    ''' Properties of object type "kennelproperty", with the value text of the dogs' lists.
     ''' </summary>
     Private Sub FillKennelProperties(ByVal sID As String)
 
         DataGridViewProperties.Rows.Clear()
-        ReadRows("SELECT propertiesvalues.*, properties.value_show1, properties.value_show2, properties.value_show3, properties.value_show4, " &
-                 "properties.value_show5, properties.value_show6, properties.property_name FROM propertiesvalues INNER JOIN properties ON " &
-                 "properties.property_id = propertiesvalues.property_id WHERE propertiesvalues.object_id = @id AND " &
-                 "propertiesvalues.object_type = 'kennelproperty' AND propertiesvalues.client_id = @client_id ORDER BY properties.itemorder, measure_date DESC", sID,
-                 Sub(r)
-                     Dim sValue As String = ""
-                     If r("value_show1") = 1 Then sValue = r("value_freetext").ToString
-                     If r("value_show2") = 1 Then sValue = GetPropertyListEntrybyID(r("value_listtext").ToString)
-                     If r("value_show3") = 1 Then sValue = r("value_number1").ToString
-                     If r("value_show4") = 1 Then sValue = r("value_number2").ToString
-                     If r("value_show5") = 1 Then sValue = r("value_number3").ToString
-                     If r("value_show6") = 1 And IsDate(r("value_date")) Then sValue = DateText(r("value_date"))
-                     DataGridViewProperties.Rows.Add(r("propertyvalues_id").ToString, My.Resources.blank_16, r("property_name").ToString, sValue,
-                                                     DateText(r("measure_date")), r("measure_name").ToString, "", r("measure_notes").ToString)
-                 End Sub)
+        ReadRows("SELECT propertiesvalues.*, properties.* FROM propertiesvalues INNER JOIN properties ON properties.property_id = propertiesvalues.property_id " &
+                 "WHERE propertiesvalues.object_id = @id AND propertiesvalues.object_type = 'kennelproperty' AND propertiesvalues.client_id = @client_id " &
+                 "ORDER BY properties.itemorder, measure_date DESC", sID,
+                 Sub(r) DataGridViewProperties.Rows.Add(r("propertyvalues_id").ToString, My.Resources.blank_16, r("property_name").ToString,
+                                                        GetPropertyValueText(r), DateText(r("measure_date")), r("measure_name").ToString, "",
+                                                        r("measure_notes").ToString))
 
     End Sub
 
@@ -371,24 +358,24 @@ Partial Public Class frmKennels
         PropertyEditToolStripMenuItem.PerformClick()
     End Sub
 
+    Private Sub PropertyEditToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PropertyEditToolStripMenuItem.Click
+
+        If DataGridViewProperties.SelectedRows.Count = 0 Then Exit Sub
+        Dim oForm As New frmPropertyValueEdit
+        oForm.lblID.Text = DataGridViewProperties.SelectedRows(0).Cells(0).Value.ToString
+        oForm.ShowDialog()
+        FillKennelProperties(KennelID.Text)
+        SelectListItem(DataGridViewProperties, oForm.lblID.Text)
+
+    End Sub
+
     Private Sub PropertyDeleteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PropertyDeleteToolStripMenuItem.Click
 
         If DataGridViewProperties.SelectedRows.Count = 0 Then Exit Sub
         Dim oRow As DataGridViewRow = DataGridViewProperties.SelectedRows(0)
 
         If MessageBox.Show(sResourceTextDeleteEntry & ": " & oRow.Cells(2).Value & "?", AppName, MessageBoxButtons.YesNo) = DialogResult.Yes Then
-            Try
-                Using oSQLCon As New SqlClient.SqlConnection With {.ConnectionString = strCurrentConn}
-                    Dim oSQLCom As New SqlClient.SqlCommand With {.Connection = oSQLCon, .CommandText = "DELETE FROM propertiesvalues WHERE propertyvalues_id = @id AND client_id = @client_id"}
-                    oSQLCom.Parameters.AddWithValue("@id", oRow.Cells(0).Value.ToString)
-                    oSQLCom.Parameters.AddWithValue("@client_id", sGlobalCustomerID)
-                    oSQLCon.Open()
-                    oSQLCom.ExecuteNonQuery()
-                End Using
-                CreateNewLogEntry(sDocumentObjectType1, KennelID.Text, "edit", sGlobalAccountID, sGlobalCustomerID, "", "", False)
-            Catch ex As Exception
-                GeneralErrorHandling(ex, "kennelproperty", oRow.Cells(0).Value.ToString)
-            End Try
+            DeletePropertyValue(oRow.Cells(0).Value.ToString)
             FillKennelProperties(KennelID.Text)
         End If
 
