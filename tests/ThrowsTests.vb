@@ -21,6 +21,28 @@ Public Class ThrowsTests
     End Sub
 
     <Fact>
+    Public Sub LitterIsEditedFromTheLittersWindow()
+        Dim sID As String = ThrowsAddnewWithDetails(sGlobalCustomerID, sGlobalAccountName, "Wurf T4")
+        Dim f As New frmThrows
+        f.Show()
+        f.FillThrows(sID)
+        Dim tm As New Timer With {.Interval = 200}
+        AddHandler tm.Tick, Sub()
+                                Dim d As frmThrowsEdit = Application.OpenForms.OfType(Of frmThrowsEdit).FirstOrDefault(Function(x) x.Modal)
+                                If d Is Nothing Then Exit Sub
+                                tm.Stop()
+                                d.ThrowNameTextBox.Text = "Wurf T4 neu"
+                                d.OK_Button.PerformClick()
+                            End Sub
+        tm.Start()
+        f.EditSelectedToolStripMenuItem.PerformClick()
+        tm.Dispose()
+        Assert.Equal("Wurf T4 neu", Scalar("SELECT throw_name FROM throws WHERE throw_id = @p0", sID))
+        Assert.Equal("Wurf T4 neu", f.ThrowLabel.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub PuppiesOfALitterAreAddedInOneGo()
         Dim sFather As String = DogAddnewWithDetails(sGlobalCustomerID, sGlobalAccountName, "Vater T2", "", "", 1, 2)
         Dim sMother As String = DogAddnewWithDetails(sGlobalCustomerID, sGlobalAccountName, "Mutter T2", "", "", 1, 1)
