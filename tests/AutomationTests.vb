@@ -1,0 +1,114 @@
+Imports System.ComponentModel
+Imports System.IO
+Imports System.Net.Mail
+
+''' <summary>
+''' The jobs of the automation console (frmAdminAutomation), each started with its own button as in
+''' the running program; the message boxes the jobs show are answered, then the database, the mailbox
+''' or the folder is checked.
+''' </summary>
+Public Class AutomationTests
+
+    Private Const Client As String = "00000000-0000-0000-0000-00000000c001"
+    Private Const Maildir As String = "/var/lib/wincm-mail/home/wincm/Maildir"
+
+    ''' <summary>Opens the console, clicks the button (answering Yes/OK) and waits for its worker.</summary>
+    Private Sub RunJob(ByVal button As Func(Of frmAdminAutomation, Button), ByVal worker As Func(Of frmAdminAutomation, BackgroundWorker))
+        Login()
+        Dim f As New frmAdminAutomation
+        f.Show()
+        AnswerDialogs(Sub()
+                          button(f).PerformClick()
+                          While worker(f).IsBusy
+                              Application.DoEvents()
+                          End While
+                      End Sub, DialogResult.Yes)
+        f.Close()
+    End Sub
+
+    Private Sub AddDog(ByVal sID As String, ByVal sName As String, Optional ByVal sFather As String = "", Optional ByVal sMother As String = "")
+        Scalar("DELETE FROM dogs WHERE dog_id = @p0", sID)
+        Scalar("INSERT INTO dogs (dog_id, client_id, dog_name, gender, dob, dogfather_id, dogmother_id) VALUES (@p0, @p1, @p2, @p3, '2020-04-01', @p4, @p5)", sID, Client, sName, If(sID.EndsWith("m"), 2, 1), sFather, sMother)
+    End Sub
+
+    <Fact>
+    Public Sub FullDogsIndexFillsListAndStoresPedigreePDF()
+        Login()
+        AddDog("auto-gf", "Aramis vom Test")
+        AddDog("auto-gm", "Bella vom Test")
+        AddDog("auto-f", "Caspar vom Test", "auto-gf", "auto-gm")
+        AddDog("auto-m", "Dora vom Test")
+        AddDog("auto-d", "Emil vom Test", "auto-f", "auto-m")
+        RunJob(Function(f) f.DogIndexFullButton, Function(f) f.DogsFullIndexBackgroundWorker)
+
+        Assert.Equal("Emil vom Test", Scalar("SELECT dog_name FROM www_dogs_list WHERE dog_id = 'auto-d'"))
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM dogs WHERE visible = 1 AND [external] = 0 AND PedigreePDF IS NULL"))
+        Dim sPdf As String = Path.Combine(Path.GetTempPath(), "auto-pedigree.pdf")
+        File.WriteAllBytes(sPdf, CType(Scalar("SELECT PedigreePDF FROM dogs WHERE dog_id = 'auto-d'"), Byte()))
+        Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", sPdf & " -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim sText As String = p.StandardOutput.ReadToEnd()
+        For Each sName As String In {"Emil vom Test", "Caspar vom Test", "Dora vom Test", "Aramis vom Test", "Bella vom Test"}
+            Assert.Contains(sName, sText)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub StatisticsFillYearAndTotalRows()
+        Login()
+        Scalar("DELETE FROM throws WHERE throw_id = 'auto-throw'")
+        Scalar("INSERT INTO throws (throw_id, client_id, kennel_id, status, thrown_date, thrown_male_alive, thrown_female_alive) VALUES ('auto-throw', @p0, 'auto-kennel', 3, '1990-06-01', 3, 2)", Client)
+        RunJob(Function(f) f.IndexerStatsButton, Function(f) f.StatsBackgroundWorker)
+        Assert.Equal("5 3 2 1 1", Scalar("SELECT CONCAT_WS(' ', puppies, males, females, throws, kennels) FROM www_stats_list WHERE client_id = @p0 AND [year] = 1990", Client))
+        Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM www_stats_list WHERE client_id = @p0 AND [year] = 0", Client))
+    End Sub
+
+    <Fact>
+    Public Sub QueuedMailIsSentToMailboxAndLogged()
+        Login()
+        Dim sSubject As String = "Wurfliste " & Guid.NewGuid.ToString
+        Dim sID As String = SendMessage2Queue(Client, "test", "html", "mail", "daily", "zuechter@localhost", sSubject, "<p>Neue Würfe</p>")
+        RunJob(Function(f) f.MSGGoNowButton, Function(f) f.MsgBackgroundWorker)
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM system_messages_queue WHERE message_id = @p0", sID))
+        Assert.Equal("ok", Scalar("SELECT report FROM system_messages_log WHERE header = @p0", sSubject))
+        Assert.Contains(Directory.GetFiles(Maildir, "*", SearchOption.AllDirectories), Function(s) File.ReadAllText(s).Contains(sSubject))
+    End Sub
+
+    Private Sub RunTask(ByVal iFunction As Integer, ParamArray aPara() As String)
+        Scalar("DELETE FROM system_tasks WHERE task_id = 'auto-task'")
+        Scalar("INSERT INTO system_tasks (task_id, client_id, task_name, plan_type, task_active, function_id, para1, para2, para3, para4, para5, para6, para7, para8, para9, para10) VALUES ('auto-task', @p0, 'Test', 'daily', 1, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11)",
+               {Client, iFunction}.Concat(aPara.Concat(Enumerable.Repeat("", 10 - aPara.Length))).ToArray)
+        Try
+            RunJob(Function(f) f.TasksGoNowButton, Function(f) f.TaskBackgroundWorker)
+        Finally
+            Scalar("DELETE FROM system_tasks WHERE task_id = 'auto-task'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CsvExportTaskWritesKennelList()
+        Login()
+        Scalar("DELETE FROM kennels WHERE kennel_id = 'auto-kennel'")
+        Scalar("INSERT INTO kennels (kennel_id, client_id, kennel_name, breeder_name) VALUES ('auto-kennel', @p0, 'vom Testhof', 'Muster, Hans')", Client)
+        Dim sDir As String = Path.Combine(Path.GetTempPath(), "auto-csv-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(sDir)
+        RunTask(6, "zuechter.csv", sDir)
+        Dim sCsv As String = File.ReadAllText(Path.Combine(sDir, "zuechter.csv"))
+        Assert.StartsWith("""id"",""Zuchtstätte"",""Züchter""", sCsv)
+        Assert.Contains("""auto-kennel"",""vom Testhof"",""Muster- Hans""", sCsv)
+    End Sub
+
+    <Fact>
+    Public Sub ImapTaskSavesAttachmentOfMatchingMail()
+        Login()
+        Dim sToken As String = Guid.NewGuid.ToString("N")
+        Using msg As New MailMessage("formulare@localhost", "wincm@localhost", "Kontrolle {Wurf=W42} " & sToken, "Anhang")
+            msg.Attachments.Add(New Attachment(New MemoryStream(Text.Encoding.UTF8.GetBytes("Kontrollbericht")), "bericht.txt"))
+            Dim smtp As New SmtpClient("127.0.0.1", 2525)
+            smtp.Send(msg)
+        End Using
+        Dim sDir As String = Path.Combine(Path.GetTempPath(), "auto-imap-" & sToken) & "/"
+        RunTask(10, "127.0.0.1", "wincm", "wincm", sDir, sToken, "Wurf", "1")
+        Assert.Equal("Kontrollbericht", File.ReadAllText(sDir & "W42/bericht.txt"))
+    End Sub
+
+End Class
