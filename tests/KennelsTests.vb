@@ -141,9 +141,9 @@ Public Class KennelsTests
         Dim sControl As String = AddBreedcontrol(sGlobalCustomerID, sGlobalAccountName, "Kontrolle K6", "", "2024-05-06", "", sID)
         Dim f As frmKennels = OpenKennel(sID)
         f.WechselnZuWürfeToolStripMenuItem.PerformClick()
-        Assert.Equal(sThrow, My.Forms.frmThrows.DataGridView1.SelectedRows(0).Cells(0).Value)
+        Assert.Equal(sThrow, ProgramForms.frmThrows.DataGridView1.SelectedRows(0).Cells(0).Value)
         f.WechselnZuKontrollenToolStripMenuItem.PerformClick()
-        Assert.Equal(sControl, My.Forms.frmBreedControls.DataGridView1.SelectedRows(0).Cells(0).Value)
+        Assert.Equal(sControl, ProgramForms.frmBreedControls.DataGridView1.SelectedRows(0).Cells(0).Value)
         f.Close()
     End Sub
 

@@ -49,13 +49,13 @@ Public Class PedigreeTests
         Dim s = " " & Guid.NewGuid.ToString("N").Substring(0, 6)
         Dim d = AddFamily(s)
 
-        frmPrintSelection.IDLabel.Text = "DOG_PEDIGREE"
-        frmPrintSelection.Show()
-        frmPrintSelection.DogDataGridView.Rows.Add(d("D"), "D" & s)
-        frmPrintSelection.DogDataGridView.Rows(0).Selected = True
-        AnswerDialogs(Sub() frmPrintSelection.OK_Button.PerformClick())
-        Dim texts = frmPrintSelection.C1PrintDocument1.GetPageTexts(0)
-        frmPrintSelection.Close()
+        ProgramForms.frmPrintSelection.IDLabel.Text = "DOG_PEDIGREE"
+        ProgramForms.frmPrintSelection.Show()
+        ProgramForms.frmPrintSelection.DogDataGridView.Rows.Add(d("D"), "D" & s)
+        ProgramForms.frmPrintSelection.DogDataGridView.Rows(0).Selected = True
+        AnswerDialogs(Sub() ProgramForms.frmPrintSelection.OK_Button.PerformClick())
+        Dim texts = ProgramForms.frmPrintSelection.C1PrintDocument1.GetPageTexts(0)
+        ProgramForms.frmPrintSelection.Close()
 
         For Each sName In {"F", "M", "G", "FD", "MD", "GG"}
             Assert.Contains(texts, Function(t) t.StartsWith(sName & s & ","))
@@ -75,13 +75,13 @@ Public Class PedigreeTests
             Next
         Next
 
-        frmPrintSelection.IDLabel.Text = "DEF_DEFSETTINGS"
-        frmPrintSelection.ID2Label.Text = sKind
-        frmPrintSelection.Show()
-        AnswerDialogs(Sub() frmPrintSelection.OK_Button.PerformClick())
-        Dim doc = frmPrintSelection.C1PrintDocument1
+        ProgramForms.frmPrintSelection.IDLabel.Text = "DEF_DEFSETTINGS"
+        ProgramForms.frmPrintSelection.ID2Label.Text = sKind
+        ProgramForms.frmPrintSelection.Show()
+        AnswerDialogs(Sub() ProgramForms.frmPrintSelection.OK_Button.PerformClick())
+        Dim doc = ProgramForms.frmPrintSelection.C1PrintDocument1
         Dim texts = Enumerable.Range(0, doc.PageCount).SelectMany(Function(i) doc.GetPageTexts(i)).ToList
-        frmPrintSelection.Close()
+        ProgramForms.frmPrintSelection.Close()
 
         Assert.True(doc.PageCount > 1)
         For i = 1 To 25

@@ -9,6 +9,13 @@ Public Module TestSupport
     Public Const SeedLogin As String = "admin"
     Public Const SeedPassword As String = "wincm"
 
+    ''' <summary>The program's default form instances (its My.Forms), as the program's own code reaches them.</summary>
+    Friend ReadOnly Property ProgramForms As Global.WinCM.My.MyProject.MyForms
+        Get
+            Return Global.WinCM.My.MyProject.Forms
+        End Get
+    End Property
+
     ''' <summary>Logs in as the program does from the welcome page.</summary>
     Public Sub Login()
         If strCurrentConn <> "" AndAlso sGlobalCustomerID <> "" Then Exit Sub
