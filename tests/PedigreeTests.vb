@@ -25,7 +25,7 @@ Public Class PedigreeTests
 
         Dim aPedi = GetDogPedigreeAsList(d("D"), 62)
         Dim aIDs() As String = aPedi(1)
-        Assert.Equal({d("F"), d("M"), d("G"), d("FD"), d("G"), d("MD"), d("GG"), "", "", "", d("GG")}, aIDs.Skip(1).Take(11))
+        Assert.Equal({d("F"), d("M"), d("G"), d("FD"), d("G"), d("MD"), d("GG"), "0", "0", "0", d("GG")}, aIDs.Skip(1).Take(11))
         Assert.DoesNotContain(Nothing, aIDs)
 
         Dim f As New frmPedigree
