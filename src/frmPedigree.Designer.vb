@@ -207,6 +207,11 @@ Partial Class frmPedigree
                 Me.TableLayoutPanel27, Me.TableLayoutPanel28, Me.TableLayoutPanel29, Me.TableLayoutPanel30, Me.TableLayoutPanel31, Me.TableLayoutPanel32,
                 Me.TableLayoutPanel33}
         Dim aHeaders() As System.Windows.Forms.Label = {Me.Label1, Me.Label2, Me.Label3, Me.Label4, Me.Label5}
+        Me.TableLayoutPanel1.SuspendLayout()
+        Me.MainPanel.SuspendLayout()
+        For Each oPair In aPairs
+            oPair.SuspendLayout()
+        Next
         Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
         Me.TableLayoutPanel1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TableLayoutPanel1.CellBorderStyle = System.Windows.Forms.TableLayoutPanelCellBorderStyle.Single
@@ -247,21 +252,20 @@ Partial Class frmPedigree
                 For r As Integer = 0 To 1
                     Dim k As Integer = 2 * p + 1 + r
                     aNames(k).Name = "ParentNameLabel" & k
-                    aNames(k).Dock = System.Windows.Forms.DockStyle.Fill
-                    aNames(k).TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+                    aNames(k).Anchor = System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right
                     aNames(k).AutoEllipsis = True
                     aNames(k).ContextMenuStrip = Me.AncestorsContextMenuStrip
                     AddHandler aNames(k).LinkClicked, AddressOf Me.ParentNameLabel_LinkClicked
                     If k <= 6 Then
                         aPhotos(k).Name = "ParentPicturebox" & k
-                        aPhotos(k).Dock = System.Windows.Forms.DockStyle.Right
-                        aPhotos(k).Width = 90
+                        aPhotos(k).Dock = System.Windows.Forms.DockStyle.Fill
                         aPhotos(k).SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+                        aNames(k).Dock = System.Windows.Forms.DockStyle.Top
                         aPanels(k).Name = "Panel" & (k + 1)
-                        aPanels(k).Dock = System.Windows.Forms.DockStyle.Fill
-                        aPanels(k).Margin = New System.Windows.Forms.Padding(0)
-                        aPanels(k).Controls.Add(aNames(k))
+                        aPanels(k).Anchor = System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right
+                        aPanels(k).Height = 100
                         aPanels(k).Controls.Add(aPhotos(k))
+                        aPanels(k).Controls.Add(aNames(k))
                         aPairs(p).Controls.Add(aPanels(k), 1, r)
                     Else
                         aPairs(p).Controls.Add(aNames(k), 1, r)
@@ -385,7 +389,7 @@ Partial Class frmPedigree
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1200, 860)
+        Me.ClientSize = New System.Drawing.Size(1000, 720)
         Me.Controls.Add(Me.MainPanel)
         Me.Controls.Add(Me.Panel9)
         Me.Controls.Add(Me.Panel10)
@@ -394,6 +398,11 @@ Partial Class frmPedigree
         Me.Name = "frmPedigree"
         Me.ShowInTaskbar = False
         Me.Text = "Ahnentafel"
+        For Each oPair In aPairs
+            oPair.ResumeLayout(False)
+        Next
+        Me.TableLayoutPanel1.ResumeLayout(False)
+        Me.MainPanel.ResumeLayout(False)
         Me.AncestorsContextMenuStrip.ResumeLayout(False)
         Me.ResumeLayout(False)
 
