@@ -24,11 +24,13 @@ Partial Public Class frmBreedControls
         End Try
         CountToolStripLabel.Text = DataGridView1.RowCount & "/" & GetBreedcontrolsCountbyClientID(sGlobalCustomerID) & " " & GlobalTextCommonEntries
         If sSelectID <> "0" Then SelectListItem(DataGridView1, sSelectID)
+        DataGridView1_SelectionChanged(DataGridView1, EventArgs.Empty)
         Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub DataGridView1_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView1.SelectionChanged
-        If DataGridView1.SelectedRows.Count > 0 Then ShowBreedControlDetails(DataGridView1.SelectedRows(0).Cells(0).Value.ToString)
+        ' While a row is being added, it can be selected before its cells hold values.
+        If DataGridView1.SelectedRows.Count > 0 AndAlso DataGridView1.SelectedRows(0).Cells(0).Value IsNot Nothing Then ShowBreedControlDetails(DataGridView1.SelectedRows(0).Cells(0).Value.ToString)
     End Sub
 
     ''' <summary>Fills the details tab, report, notes and inspectors from the control sID.</summary>

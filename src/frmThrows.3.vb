@@ -34,6 +34,7 @@ Partial Public Class frmThrows
         End Try
         CountToolStripLabel.Text = DataGridView1.RowCount & "/" & GetThrowCountbyClientID(sGlobalCustomerID) & " " & GlobalTextCommonEntries
         If sSelectID <> "0" Then SelectListItem(DataGridView1, sSelectID)
+        DataGridView1_SelectionChanged(DataGridView1, EventArgs.Empty)
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -43,7 +44,8 @@ Partial Public Class frmThrows
     End Function
 
     Private Sub DataGridView1_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView1.SelectionChanged
-        If DataGridView1.SelectedRows.Count > 0 Then ShowThrowDetails(DataGridView1.SelectedRows(0).Cells(0).Value.ToString)
+        ' While a row is being added, it can be selected before its cells hold values.
+        If DataGridView1.SelectedRows.Count > 0 AndAlso DataGridView1.SelectedRows(0).Cells(0).Value IsNot Nothing Then ShowThrowDetails(DataGridView1.SelectedRows(0).Cells(0).Value.ToString)
     End Sub
 
     ''' <summary>Fills the details tab and the offspring list from the litter sID.</summary>
