@@ -45,7 +45,9 @@ Public Module TestSupport
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
                                    If Not before.Contains(f) AndAlso f.Modal Then
-                                       texts.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)) & " " & f.Text)
+                                       ' Mono's message box draws its text itself and keeps it in a private field.
+                                       Dim sText = f.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) CStr(fi.GetValue(f)))
+                                       texts.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text).Concat(sText)) & " " & f.Text)
                                        f.DialogResult = result
                                    End If
                                Next

@@ -1,0 +1,25 @@
+''' <summary>The start: the login of the welcome page through the server table.</summary>
+Public Class StartTests
+
+    <Fact>
+    Public Sub LoginWithSeededAccountOpensTheClient()
+        strCurrentConn = ""
+        Login()
+        Assert.Equal("00000000-0000-0000-0000-00000000c001", sGlobalCustomerID)
+        Assert.Equal("Zuchtverein Muster", sGlobalCustomerName)
+        Assert.Equal(SeedLogin, Global.WinCM.My.MySettingsProperty.Settings.LastLoginName)
+    End Sub
+
+    <Fact>
+    Public Sub WrongPasswordOrEmptyLoginIsRefusedWithAMessage()
+        GetDatabasesConnections()
+        For Each aTry As String() In {New String() {SeedLogin, "falsch"}, New String() {"", SeedPassword}}
+            Dim bResult As Boolean = True
+            Dim texts = AnswerDialogs(Sub() bResult = LoginProcess(aTry(0), aTry(1), aGlobalServerData(1, 2)))
+            Assert.False(bResult)
+            Assert.Equal("", strCurrentConn)
+            Assert.Contains(texts, Function(t) t.Contains("fehlgeschlagen"))
+        Next
+    End Sub
+
+End Class
