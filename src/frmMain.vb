@@ -51,6 +51,8 @@ Public Class frmMain
 
     Private Sub UpdatesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UpdatesToolStripMenuItem.Click
         If frmUpdatesGlobal.IsDisposed Then frmUpdatesGlobal = New frmUpdates
+        ' The designer leaves the lists disabled; they open once a database is open.
+        frmUpdatesGlobal.MessagesTabControl.Enabled = strCurrentConn <> ""
         ShowWorkspace(frmUpdatesGlobal)
     End Sub
 
