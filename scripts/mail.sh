@@ -25,7 +25,7 @@ mail_location = maildir:~/Maildir
 first_valid_uid = 1
 CONF
 echo "wincm:{PLAIN}wincm" > $M/users
-chown -R mail:mail $M
+chown -R mail:mail $M/home
 chmod 755 $M
 if ! (exec 3<>/dev/tcp/127.0.0.1/143) 2>/dev/null; then
   dovecot -c $M/dovecot.conf

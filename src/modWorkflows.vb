@@ -389,7 +389,7 @@ Module modWorkflows
 
                             Dim iPictureCounter As Integer = 0
                             For Each strElementEntry In My.Computer.FileSystem.GetFiles(sInboxFolder & SubmissionId)
-                                If strElementEntry.StartsWith(sInboxFolder & SubmissionId & "\" & SignaturePicture) Then
+                                If Path.GetFileName(strElementEntry).StartsWith(SignaturePicture) Then
                                     My.Computer.FileSystem.MoveFile(strElementEntry, strNewPath & "\signature_" & FormCode & ".jpg", True)
                                 Else
                                     iPictureCounter = iPictureCounter + 1
@@ -401,7 +401,7 @@ Module modWorkflows
 
                             Dim iPictureCounter As Integer = 0
                             For Each strElementEntry In My.Computer.FileSystem.GetFiles(sInboxFolder & SubmissionId)
-                                If strElementEntry.StartsWith(sInboxFolder & SubmissionId & "\" & SignaturePicture) Then
+                                If Path.GetFileName(strElementEntry).StartsWith(SignaturePicture) Then
                                     My.Computer.FileSystem.MoveFile(strElementEntry, strNewPath & "\signature_" & FormCode & ".jpg", True)
                                 Else
                                     iPictureCounter = iPictureCounter + 1
@@ -440,7 +440,7 @@ Module modWorkflows
 
                         Dim iPictureCounter As Integer = 0
                         For Each strElementEntry In My.Computer.FileSystem.GetFiles(sInboxFolder & SubmissionId)
-                            If strElementEntry.StartsWith(sInboxFolder & SubmissionId & "\" & SignaturePicture) Then
+                            If Path.GetFileName(strElementEntry).StartsWith(SignaturePicture) Then
                                 My.Computer.FileSystem.MoveFile(strElementEntry, strNewPath & "\signature_" & FormCode & ".jpg", True)
                             Else
                                 iPictureCounter = iPictureCounter + 1

@@ -12,11 +12,13 @@ Public Class AutomationTests
     Private Const Client As String = "00000000-0000-0000-0000-00000000c001"
     Private Const Maildir As String = "/var/lib/wincm-mail/home/wincm/Maildir"
 
-    ''' <summary>Opens the console, clicks the button (answering Yes/OK) and waits for its worker.</summary>
+    ''' <summary>Opens the console from the main window's menu, clicks the button (answering Yes/OK) and waits for its worker.</summary>
     Private Sub RunJob(ByVal button As Func(Of frmAdminAutomation, Button), ByVal worker As Func(Of frmAdminAutomation, BackgroundWorker))
         Login()
-        Dim f As New frmAdminAutomation
-        f.Show()
+        Dim m As New frmMain
+        m.AutomationToolStripMenuItem.PerformClick()
+        Dim f As frmAdminAutomation = Application.OpenForms.OfType(Of frmAdminAutomation).First
+        f.TabControl1.SelectedTab = f.TabPage4
         AnswerDialogs(Sub()
                           button(f).PerformClick()
                           While worker(f).IsBusy
