@@ -65,7 +65,7 @@ Public Class frmAdressesEdit
                 cmd.Parameters.Add("@id", SqlDbType.NVarChar).Value = lblID.Text
                 For Each oBox As TextBox In {CompanyTextBox, LNameTextBox, FNameTextBox, StreetTextBox, ZIPTextBox, TownTextBox, CountryTextBox,
                                             Phone1TextBox, MobileTextBox, EmailTextBox, HomepageTextBox}
-                    cmd.Parameters.Add("@" & Replace(oBox.Name, "TextBox", "").ToLower, SqlDbType.NVarChar).Value = CleanTextstring(oBox.Text)
+                    cmd.Parameters.Add("@" & Replace(oBox.Name, "TextBox", "").ToLower, SqlDbType.NVarChar).Value = oBox.Text
                 Next
                 cmd.Parameters.Add("@visible", SqlDbType.Int).Value = If(VisibleCheckBox.Checked, 1, 0)
                 cmd.Parameters.Add("@accountname", SqlDbType.NVarChar).Value = sGlobalAccountName

@@ -45,11 +45,11 @@ Public Class frmFormationEdit
                 cmd.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = sGlobalCustomerID
                 cmd.Parameters.Add("@person_id", SqlDbType.NVarChar).Value = If(sPersonID = "0", "", sPersonID)
                 cmd.Parameters.Add("@person_name", SqlDbType.NVarChar).Value = If(sPersonID = "0", "", GetAdressNamePrenameCity(sPersonID))
-                cmd.Parameters.Add("@event_name", SqlDbType.NVarChar).Value = CleanTextstring(EventNameTextBox.Text)
+                cmd.Parameters.Add("@event_name", SqlDbType.NVarChar).Value = EventNameTextBox.Text
                 cmd.Parameters.Add("@event_startdate", SqlDbType.Date).Value = StartDatePicker.Value.Date
                 cmd.Parameters.Add("@event_enddate", SqlDbType.Date).Value = If(EndDatePicker.Checked, CObj(EndDatePicker.Value.Date), DBNull.Value)
-                cmd.Parameters.Add("@instructor_name", SqlDbType.NVarChar).Value = CleanTextstring(InstructorTextBox.Text)
-                cmd.Parameters.Add("@event_location", SqlDbType.NVarChar).Value = CleanTextstring(LocationTextBox.Text)
+                cmd.Parameters.Add("@instructor_name", SqlDbType.NVarChar).Value = InstructorTextBox.Text
+                cmd.Parameters.Add("@event_location", SqlDbType.NVarChar).Value = LocationTextBox.Text
                 cmd.Parameters.Add("@notes", SqlDbType.NVarChar).Value = NotesTextBox.Text
                 cmd.Parameters.Add("@visible", SqlDbType.Int).Value = If(VisibleCheckBox.Checked, 1, 0)
                 cmd.Parameters.Add("@account", SqlDbType.NVarChar).Value = sGlobalAccountName

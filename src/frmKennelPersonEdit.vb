@@ -84,7 +84,7 @@ Public Class frmKennelPersonEdit
                                           "WHERE kennelperson_id = @id"}
                 cmd.Parameters.Add("@id", SqlDbType.NVarChar).Value = IDLabel.Text
                 cmd.Parameters.Add("@adress_id", SqlDbType.NVarChar).Value = sAdressID
-                cmd.Parameters.Add("@person_text", SqlDbType.NVarChar).Value = CleanTextstring(PersonTextBox.Text)
+                cmd.Parameters.Add("@person_text", SqlDbType.NVarChar).Value = PersonTextBox.Text
                 cmd.Parameters.Add("@date_from", SqlDbType.DateTime).Value = FromPicker.Value.Date
                 cmd.Parameters.Add("@date_until", SqlDbType.DateTime).Value = If(UntilPicker.Checked, CObj(UntilPicker.Value.Date), DBNull.Value)
                 cmd.Parameters.Add("@notes", SqlDbType.NVarChar).Value = NotesTextBox.Text

@@ -52,7 +52,7 @@ Partial Public Class frmKennels
                                    If(DataGridView1.RowCount = 1, sResourceTextCount1, sResourceTextCountMore)
 
         If sSelectID <> "0" Then SelectListItem(DataGridView1, sSelectID)
-        If DataGridView1.RowCount = 0 Then ClearDetails()
+        DataGridView1_SelectionChanged(DataGridView1, EventArgs.Empty)
 
     End Sub
 
@@ -81,9 +81,12 @@ Partial Public Class frmKennels
 
     End Sub
 
+    ''' <summary>
+    ''' Also runs while a row is being added and has no values yet (Mono); FillBreeders calls it once more.
+    ''' </summary>
     Private Sub DataGridView1_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView1.SelectionChanged
 
-        If DataGridView1.SelectedRows.Count > 0 Then
+        If DataGridView1.SelectedRows.Count > 0 AndAlso DataGridView1.SelectedRows(0).Cells(0).Value IsNot Nothing Then
             ShowKennelDetails(DataGridView1.SelectedRows(0).Cells(0).Value.ToString)
         Else
             ClearDetails()
@@ -431,26 +434,21 @@ Partial Public Class frmKennels
     End Sub
 
     ''' <summary>
-    ''' Shows the window in the main window and selects the row with sID in its list.
+    ''' Shows the litters window and refills it with the chosen litter selected.
     ''' </summary>
-    Private Sub SwitchToWorkspace(ByVal oForm As Form, ByVal oList As DataGridView, ByVal sID As String)
-
-        My.Forms.frmMain.ShowWorkspace(oForm)
-        SelectListItem(oList, sID)
-
-    End Sub
-
     Private Sub WechselnZuWürfeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WechselnZuWürfeToolStripMenuItem.Click
 
         If ThrowsDataGridView.SelectedRows.Count = 0 Then Exit Sub
-        SwitchToWorkspace(My.Forms.frmThrows, My.Forms.frmThrows.DataGridView1, ThrowsDataGridView.SelectedRows(0).Cells(0).Value.ToString)
+        My.Forms.frmMain.ShowWorkspace(My.Forms.frmThrows)
+        My.Forms.frmThrows.FillThrows(ThrowsDataGridView.SelectedRows(0).Cells(0).Value.ToString)
 
     End Sub
 
     Private Sub WechselnZuKontrollenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WechselnZuKontrollenToolStripMenuItem.Click
 
         If ControlsDataGridView.SelectedRows.Count = 0 Then Exit Sub
-        SwitchToWorkspace(My.Forms.frmBreedControls, My.Forms.frmBreedControls.DataGridView1, ControlsDataGridView.SelectedRows(0).Cells(0).Value.ToString)
+        My.Forms.frmMain.ShowWorkspace(My.Forms.frmBreedControls)
+        My.Forms.frmBreedControls.FillBreedControls(ControlsDataGridView.SelectedRows(0).Cells(0).Value.ToString)
 
     End Sub
 

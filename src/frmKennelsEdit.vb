@@ -460,7 +460,7 @@ Public Class frmKennelsEdit
                 ' The first value is kennelperson_id, which lands in the hidden first column; edit
                 ' and delete read it back through Cells(0). Column reordering by the user does not
                 ' change that index.
-                row = New Object() {oReader.Item("kennelperson_id").ToString, sPersonText, sDateFrom, sDateUntil, oReader.Item("notes").ToString}
+                row = New Object() {oReader.Item("kennelperson_id").ToString, sPersonText, sDateFrom, sDateUntil}
                 PersonsDataGridView.Rows.Add(row)
                 iCount += 1
             End While

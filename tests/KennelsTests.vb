@@ -2,6 +2,8 @@
 Public Class KennelsTests
 
     Public Sub New()
+        ' The program's dates are written and read in the users' culture (e.g. AddFormation's "dd.MM.yyyy").
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-CH")
         Login()
         If frmUpdatesGlobal Is Nothing Then frmUpdatesGlobal = New frmUpdates
     End Sub
@@ -139,11 +141,14 @@ Public Class KennelsTests
         Dim sID As String = NewKennel("Vom Test K6")
         Dim sThrow As String = ThrowsAddnewWithDetails(sGlobalCustomerID, sGlobalAccountName, "Wurf K6", "", 1, sID, "Vom Test K6")
         Dim sControl As String = AddBreedcontrol(sGlobalCustomerID, sGlobalAccountName, "Kontrolle K6", "", "2024-05-06", "", sID)
+        WinCM.My.MyProject.Forms.frmMain.Show()
         Dim f As frmKennels = OpenKennel(sID)
+        SelectListItem(f.ThrowsDataGridView, sThrow)
         f.WechselnZuWürfeToolStripMenuItem.PerformClick()
-        Assert.Equal(sThrow, My.Forms.frmThrows.DataGridView1.SelectedRows(0).Cells(0).Value)
+        Assert.Equal(sThrow, WinCM.My.MyProject.Forms.frmThrows.DataGridView1.SelectedRows(0).Cells(0).Value)
+        SelectListItem(f.ControlsDataGridView, sControl)
         f.WechselnZuKontrollenToolStripMenuItem.PerformClick()
-        Assert.Equal(sControl, My.Forms.frmBreedControls.DataGridView1.SelectedRows(0).Cells(0).Value)
+        Assert.Equal(sControl, WinCM.My.MyProject.Forms.frmBreedControls.DataGridView1.SelectedRows(0).Cells(0).Value)
         f.Close()
     End Sub
 
