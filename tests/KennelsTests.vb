@@ -64,6 +64,7 @@ Public Class KennelsTests
                                            a.OK_Button.PerformClick()
                                        End Sub)
         Dim sAdress As String = CType(e.AdressComboBox.SelectedItem, MyListItemStringData).ItemData
+        e.TabControl1.SelectedTab = e.TabPagePersons
         WithDialog(Of frmKennelPersonEdit)(Sub() e.HinzufügenToolStripMenuItem.PerformClick(),
                                            Sub(p)
                                                frmKennelPersonEdit.SelectInList(p.AdressComboBox, sAdress)
