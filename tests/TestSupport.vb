@@ -16,8 +16,31 @@ Public Module TestSupport
         End Get
     End Property
 
+    Private oWatchdog As Threading.Thread
+
+    ''' <summary>
+    ''' A modal window that no test answers would stop the whole run: after ten seconds it is
+    ''' closed, so that test fails on its checks instead of hanging.
+    ''' </summary>
+    Private Sub StartWatchdog()
+        If oWatchdog IsNot Nothing Then Exit Sub
+        oWatchdog = New Threading.Thread(Sub()
+                                             Dim seen As New Dictionary(Of Form, Date)
+                                             Do
+                                                 Threading.Thread.Sleep(1000)
+                                                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                                     If Not f.Modal Then Continue For
+                                                     If Not seen.ContainsKey(f) Then seen(f) = Now
+                                                     If Now - seen(f) > TimeSpan.FromSeconds(10) Then f.BeginInvoke(Sub() f.DialogResult = DialogResult.Cancel)
+                                                 Next
+                                             Loop
+                                         End Sub) With {.IsBackground = True}
+        oWatchdog.Start()
+    End Sub
+
     ''' <summary>Logs in as the program does from the welcome page.</summary>
     Public Sub Login()
+        StartWatchdog()
         If strCurrentConn <> "" AndAlso sGlobalCustomerID <> "" Then Exit Sub
         GetDatabasesConnections()
         Assert.True(LoginProcess(SeedLogin, SeedPassword, aGlobalServerData(1, 2)))
