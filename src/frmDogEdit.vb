@@ -22,7 +22,7 @@ Public Class frmDogEdit
             SetPickerDate(DODPicker, rdr("dod"))
             LoadDogsToCombo(FatherComboBox, "2", rdr("dogfather_id").ToString)
             LoadDogsToCombo(MotherComboBox, "1", rdr("dogmother_id").ToString)
-            LoadListToCombo(KennelComboBox, "SELECT kennel_name, kennel_id FROM kennels WHERE client_id = @client_id ORDER BY kennel_name", rdr("kennel_id").ToString)
+            LoadListToCombo(KennelComboBox, "SELECT kennel_name AS itemtext, kennel_id AS itemid FROM kennels WHERE client_id = @client_id ORDER BY kennel_name", rdr("kennel_id").ToString)
             TattooTextBox.Text = rdr("identification1").ToString
             ChipTextBox.Text = rdr("identification2").ToString
             ID2TextBox.Text = rdr("id2").ToString

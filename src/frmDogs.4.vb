@@ -250,6 +250,7 @@ Partial Public Class frmDogs
             oForm.TYPELabel.Text = sType
             oForm.ShowDialog()
             FillOwnerHolderList(sType, DogID.Text)
+            SelectListItem(oGrid, oForm.IDLabel.Text)
         End If
     End Sub
 

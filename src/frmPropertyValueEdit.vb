@@ -13,7 +13,7 @@ Public Class frmPropertyValueEdit
             con.Open()
             Dim rdr As SqlDataReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
             If Not rdr.Read() Then Exit Sub
-            LoadListToCombo(PropertyComboBox, "SELECT property_name, property_id FROM properties WHERE client_id = @client_id AND object_type = @p0 ORDER BY itemorder", rdr("property_id").ToString, rdr("object_type").ToString)
+            LoadListToCombo(PropertyComboBox, "SELECT property_name AS itemtext, property_id AS itemid FROM properties WHERE client_id = @client_id AND object_type = @p0 ORDER BY itemorder", rdr("property_id").ToString, rdr("object_type").ToString)
             FreetextTextBox.Text = rdr("value_freetext").ToString
             ListComboBox.Tag = rdr("value_listtext").ToString
             Number1TextBox.Text = rdr("value_number1").ToString
@@ -30,7 +30,7 @@ Public Class frmPropertyValueEdit
 
     Private Sub ShowPropertyInputs() Handles PropertyComboBox.SelectionChangeCommitted
         Dim sPropertyID As String = ComboID(PropertyComboBox)
-        LoadListToCombo(ListComboBox, "SELECT itemvalue, properties_valuelist_Id FROM properties_valuelist WHERE property_Id = @p0 ORDER BY itemorder", CStr(ListComboBox.Tag), sPropertyID)
+        LoadListToCombo(ListComboBox, "SELECT itemvalue AS itemtext, properties_valuelist_Id AS itemid FROM properties_valuelist WHERE property_Id = @p0 ORDER BY itemorder", CStr(ListComboBox.Tag), sPropertyID)
         Dim aInputs() As Control = {FreetextTextBox, ListComboBox, Number1TextBox, Number2TextBox, Number3TextBox, ValueDatePicker}
         Using con As New SqlConnection(strCurrentConn)
             Dim cmd As New SqlCommand("SELECT * FROM properties WHERE property_id = @id", con)

@@ -19,7 +19,7 @@ Public Class frmThrowsEdit
             ThrowNameTextBox.Text = rdr("throw_name").ToString
             ID2TextBox.Text = rdr("id2").ToString
             StatusComboBox.SelectedIndex = Math.Max(0, Val(rdr("status").ToString) - 1)
-            LoadListToCombo(KennelComboBox, "SELECT kennel_name, kennel_id FROM kennels WHERE client_id = @client_id ORDER BY kennel_name", rdr("kennel_id").ToString)
+            LoadListToCombo(KennelComboBox, "SELECT kennel_name AS itemtext, kennel_id AS itemid FROM kennels WHERE client_id = @client_id ORDER BY kennel_name", rdr("kennel_id").ToString)
             LoadDogsToCombo(MaleComboBox, "2", rdr("maledog_id").ToString)
             LoadDogsToCombo(FemaleComboBox, "1", rdr("femaledog_id").ToString)
             PlanYearNumeric.Value = Val(rdr("planed_year").ToString)

@@ -186,7 +186,7 @@ Partial Module modDBEvents
 
 #Region "Lists"
 
-    ''' <summary>Fills a combo with "&lt;kein Eintrag&gt;" and the rows of a query (text, id), and selects sSelectID.</summary>
+    ''' <summary>Fills a combo with "&lt;kein Eintrag&gt;" and the rows of a query (itemtext, itemid), and selects sSelectID.</summary>
     Public Sub LoadListToCombo(ByVal oCombo As ComboBox, ByVal sSQL As String, ByVal sSelectID As String, ParamArray aValues() As String)
         oCombo.Items.Clear()
         oCombo.Items.Add(New MyListItemStringData(sResourceTextNoEntry, "0"))
@@ -200,7 +200,7 @@ Partial Module modDBEvents
             con.Open()
             Dim rdr As SqlDataReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
             Do While rdr.Read()
-                Dim oItem As New MyListItemStringData(rdr(0).ToString, rdr(1).ToString)
+                Dim oItem As New MyListItemStringData(rdr("itemtext").ToString, rdr("itemid").ToString)
                 oCombo.Items.Add(oItem)
                 If oItem.ItemData = sSelectID Then oCombo.SelectedItem = oItem
             Loop
@@ -209,7 +209,7 @@ Partial Module modDBEvents
 
     ''' <summary>The client's dogs of one gender ("1" Hündin, "2" Rüde) in a combo.</summary>
     Public Sub LoadDogsToCombo(ByVal oCombo As ComboBox, ByVal sGender As String, ByVal sSelectID As String)
-        LoadListToCombo(oCombo, "SELECT dog_name, dog_id FROM dogs WHERE client_id = @client_id AND gender = @p0 AND deleted = 0 ORDER BY dog_name", sSelectID, sGender)
+        LoadListToCombo(oCombo, "SELECT dog_name AS itemtext, dog_id AS itemid FROM dogs WHERE client_id = @client_id AND gender = @p0 AND deleted = 0 ORDER BY dog_name", sSelectID, sGender)
     End Sub
 
     Public Function ComboID(ByVal oCombo As ComboBox) As String
@@ -284,7 +284,7 @@ Partial Module modDBEvents
     ''' <summary>dogs_owners rows of one type ("1" owner, "2" holder): ID, name, from, until, notes, adress_id.</summary>
     Public Sub FillDogOwnerGrid(ByVal oGrid As DataGridView, ByVal sType As String, ByVal sDogID As String)
         FillGrid(oGrid, "SELECT dogowner_id, adress_text, date_from, date_until, notes, adress_id FROM dogs_owners WHERE dog_id = @p0 AND type = @p1 ORDER BY date_from DESC",
-                 Function(r) New Object() {r(0).ToString, r(1).ToString, DateText(r(2)), DateText(r(3)), r(4).ToString, r(5).ToString}, sDogID, sType)
+                 Function(r) New Object() {r("dogowner_id").ToString, r("adress_text").ToString, DateText(r("date_from")), DateText(r("date_until")), r("notes").ToString, r("adress_id").ToString}, sDogID, sType)
     End Sub
 
     ''' <summary>Property or health values of a dog: ID, icon, Name, Wert, Datum, Erfasst von, Dokumente, Bemerkungen.</summary>
