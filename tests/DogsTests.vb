@@ -34,7 +34,8 @@ Public Class DogsTests
 
     <Fact> Public Sub ListShowsTheClientsDogs()
         Dim f = OpenDogs()
-        Assert.Equal(CInt(Scalar("SELECT COUNT(*) FROM dogs WHERE client_id = @p0 AND deleted = 0 AND [external] = 0", sGlobalCustomerID)), f.DataGridView1.Rows.Count)
+        ' The window opens on the last changes: at most 100 dogs.
+        Assert.Equal(Math.Min(100, CInt(Scalar("SELECT COUNT(*) FROM dogs WHERE client_id = @p0 AND deleted = 0 AND [external] = 0", sGlobalCustomerID))), f.DataGridView1.Rows.Count)
     End Sub
 
     <Fact> Public Sub LettersAllSearchAndClearFilterTheList()
