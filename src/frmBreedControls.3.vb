@@ -79,18 +79,5 @@ Partial Public Class frmBreedControls
         Return sTitle & ": " & sResourceTextDogMale & " " & Val(oMale.ToString) & ", " & sResourceTextDogFemale & " " & Val(oFemale.ToString)
     End Function
 
-    ''' <summary>Runs sSQL with the values as @p0, @p1, ...; the connection closes when the rows are read.</summary>
-    Private Function OpenReader(ByVal sSQL As String, ParamArray aValues() As Object) As SqlClient.SqlDataReader
-        Dim con As New SqlClient.SqlConnection
-        Dim cmd As New SqlClient.SqlCommand
-        con.ConnectionString = strCurrentConn
-        cmd.Connection = con
-        cmd.CommandText = sSQL
-        For i As Integer = 0 To aValues.Length - 1
-            cmd.Parameters.AddWithValue("@p" & i, aValues(i))
-        Next
-        con.Open()
-        Return cmd.ExecuteReader(CommandBehavior.CloseConnection)
-    End Function
 
 End Class
