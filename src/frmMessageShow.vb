@@ -61,7 +61,7 @@ Public Class frmMessageShow
                 WebBrowser.Navigate("about:blank")
                 System.Windows.Forms.Application.DoEvents()
                 ' Überträgt den Inhalt in den Browser.
-                If WebBrowser.Document IsNot Nothing Then WebBrowser.Document.Body.InnerHtml = RS("content").ToString
+                WebBrowser.Document.Body.InnerHtml = RS("content").ToString
 
             End While
 
