@@ -58,9 +58,9 @@ Partial Public Class frmBreedControls
             ThrowCoveredLabel.Text = "" : ThrowThrownLabel.Text = "" : ThrowGiveLabel.Text = ""
             rd = OpenReader("SELECT * FROM throws WHERE throw_id = @p0", sThrowID)
             Do While rd.Read()
-                ThrowCoveredLabel.Text = PuppiesText("Geworfen", rd("thrown_male"), rd("thrown_female"))
-                ThrowThrownLabel.Text = PuppiesText("Aufgezogen", rd("thrown_male_alive"), rd("thrown_female_alive"))
-                ThrowGiveLabel.Text = PuppiesText("Frei zur Abgabe", rd("thrown_male_free"), rd("thrown_female_free"))
+                ThrowCoveredLabel.Text = PuppiesCountText("Geworfen", rd("thrown_male"), rd("thrown_female"))
+                ThrowThrownLabel.Text = PuppiesCountText("Aufgezogen", rd("thrown_male_alive"), rd("thrown_female_alive"))
+                ThrowGiveLabel.Text = PuppiesCountText("Frei zur Abgabe", rd("thrown_male_free"), rd("thrown_female_free"))
             Loop
 
             InspectorsDataGridView.Rows.Clear()
@@ -75,9 +75,6 @@ Partial Public Class frmBreedControls
         End Try
     End Sub
 
-    Private Function PuppiesText(ByVal sTitle As String, ByVal oMale As Object, ByVal oFemale As Object) As String
-        Return sTitle & ": " & sResourceTextDogMale & " " & Val(oMale.ToString) & ", " & sResourceTextDogFemale & " " & Val(oFemale.ToString)
-    End Function
 
 
 End Class

@@ -63,9 +63,9 @@ Partial Public Class frmThrows
                 MaledogLabel.Text = sResourceTextDogMale & ": " & rd("maledog_name").ToString
                 FemaleIDLabel.Text = rd("femaledog_id").ToString
                 FemaledogLabel.Text = sResourceTextDogFemale & ": " & rd("femaledog_name").ToString
-                PuppiesCountThrowsLabel.Text = PuppiesText("Geworfen", rd("thrown_male"), rd("thrown_female"))
-                PuppiesCountAliveLabel.Text = PuppiesText("Aufgezogen", rd("thrown_male_alive"), rd("thrown_female_alive"))
-                PuppiesCountFreeLabel.Text = PuppiesText("Frei zur Abgabe", rd("thrown_male_free"), rd("thrown_female_free"))
+                PuppiesCountThrowsLabel.Text = PuppiesCountText("Geworfen", rd("thrown_male"), rd("thrown_female"))
+                PuppiesCountAliveLabel.Text = PuppiesCountText("Aufgezogen", rd("thrown_male_alive"), rd("thrown_female_alive"))
+                PuppiesCountFreeLabel.Text = PuppiesCountText("Frei zur Abgabe", rd("thrown_male_free"), rd("thrown_female_free"))
                 ThrowInfoLabel.Text = "Decken: " & FormatDate(rd("covered_date1")) & "   Werfen: " & FormatDate(rd("thrown_date")) & "   Abschluss: " & FormatDate(rd("completion_date"))
                 NotesTextbox.Text = rd("notes").ToString
                 StatusInfoLabel.Text = ShowDataRecordStatusInfo(rd("created"), rd("changed"), rd("created_user").ToString, rd("changed_user").ToString)
@@ -76,9 +76,6 @@ Partial Public Class frmThrows
         End Try
     End Sub
 
-    Private Function PuppiesText(ByVal sTitle As String, ByVal oMale As Object, ByVal oFemale As Object) As String
-        Return sTitle & ": " & sResourceTextDogMale & " " & Val(oMale.ToString) & ", " & sResourceTextDogFemale & " " & Val(oFemale.ToString)
-    End Function
 
     ''' <summary>Lists the dogs of the litter sID in the offspring tab.</summary>
     Private Sub FillThrowLitters(ByVal sID As String)

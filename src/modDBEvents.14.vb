@@ -350,4 +350,9 @@ Partial Module modDBEvents
         Return cmd.ExecuteReader(CommandBehavior.CloseConnection)
     End Function
 
+    ''' <summary>"Geworfen: 2/1": males/females of a litter; the windows leave room for a short text only.</summary>
+    Public Function PuppiesCountText(ByVal sTitle As String, ByVal oMale As Object, ByVal oFemale As Object) As String
+        Return sTitle & ": " & Val(oMale.ToString) & "/" & Val(oFemale.ToString)
+    End Function
+
 End Module

@@ -16,7 +16,7 @@ Public Class ThrowsTests
         Assert.Equal(sID, f.DataGridView1.SelectedRows(0).Cells(0).Value)
         Assert.Equal("Wurf T1", f.ThrowLabel.Text)
         Assert.Equal("Zwinger T1", f.KennelLabel.Text)
-        Assert.Equal("Geworfen: Rüde 2, Hündin 1", f.PuppiesCountThrowsLabel.Text)
+        Assert.Equal("Geworfen: 2/1", f.PuppiesCountThrowsLabel.Text)
         f.Close()
     End Sub
 
