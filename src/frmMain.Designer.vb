@@ -55,7 +55,7 @@ Partial Class frmMain
         Me.MainMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.ViewToolStripMenuItem, Me.AdminToolStripMenuItem, Me.ExtrasToolStripMenuItem})
         Me.MainMenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MainMenuStrip1.Name = "MainMenuStrip1"
-        Me.MainMenuStrip1.Size = New System.Drawing.Size(1264, 24)
+        Me.MainMenuStrip1.Size = New System.Drawing.Size(1080, 24)
         Me.MainMenuStrip1.TabIndex = 0
         '
         'FileToolStripMenuItem
@@ -185,9 +185,9 @@ Partial Class frmMain
         'StatusStrip1
         '
         Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ClientInfoLabel})
-        Me.StatusStrip1.Location = New System.Drawing.Point(0, 739)
+        Me.StatusStrip1.Location = New System.Drawing.Point(0, 638)
         Me.StatusStrip1.Name = "StatusStrip1"
-        Me.StatusStrip1.Size = New System.Drawing.Size(1264, 22)
+        Me.StatusStrip1.Size = New System.Drawing.Size(1080, 22)
         Me.StatusStrip1.TabIndex = 1
         '
         'ClientInfoLabel
@@ -203,7 +203,7 @@ Partial Class frmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1264, 761)
+        Me.ClientSize = New System.Drawing.Size(1080, 660)
         Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.MainMenuStrip1)
         Me.IsMdiContainer = True
