@@ -22,4 +22,15 @@ Public Class StartTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub NewDogFromTheWelcomePageIsCreatedAndCounted()
+        Login()
+        ProgramForms.frmMain.Show()
+        Dim iDogs As Integer = CInt(Scalar("SELECT COUNT(*) FROM dogs WHERE client_id = @p0", sGlobalCustomerID))
+        ' The name dialog and then the dog editor are answered with OK.
+        AnswerDialogs(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ProgramForms.frmWelcome.CreateNewDogLabel, {EventArgs.Empty}))
+        Assert.Equal(iDogs + 1, CInt(Scalar("SELECT COUNT(*) FROM dogs WHERE client_id = @p0", sGlobalCustomerID)))
+        Assert.Equal("Anzahl Hunde: " & (iDogs + 1), ProgramForms.frmWelcome.DogsCountLabel.Text)
+    End Sub
+
 End Class
