@@ -222,7 +222,7 @@ CREATE TABLE system_indexer_queue (
 
 CREATE TABLE system_log (
   log_id VARCHAR(64) NOT NULL PRIMARY KEY, account_id VARCHAR(64), client_id VARCHAR(64), object_type VARCHAR(50),
-  object_id VARCHAR(64), update_stamp DATETIME NOT NULL DEFAULT CURRENT_TIMESTAMP, update_type VARCHAR(50),
+  object_id VARCHAR(64), update_stamp DATETIME(3) NOT NULL DEFAULT CURRENT_TIMESTAMP(3), update_type VARCHAR(50),
   log_text TEXT, log_content LONGTEXT,
   INDEX (client_id, update_stamp)
 );
