@@ -52,10 +52,10 @@ Public Class frmDogOwnerEdit
                 PersonTextBox.Text = GetAdressNamePrenameCity(reader.Item("adress_id").ToString)
                 PersonTextBox.Tag = reader.Item("adress_id").ToString
             End If
-            ValidPicker.Text = reader.Item("date_from").ToString
+            SetPickerDate(ValidPicker, reader.Item("date_from"))
             ' A NULL date_until hides the picker, and saving then writes NULL back.
             If reader.Item("date_until").ToString <> "" Then
-                UntilPicker.Text = reader.Item("date_until").ToString
+                SetPickerDate(UntilPicker, reader.Item("date_until"))
                 UntilPicker.Visible = True
                 CopyDateButton.Visible = False
                 UntilDateDeleteButton.Visible = True

@@ -513,9 +513,10 @@ Partial Public Class frmDogs
 
     ''' <summary>
     ''' Fills the litter grid with the throws where this dog is the male or the female parent, for
-    ''' the current client, newest thrown date first.
+    ''' the current client, newest thrown date first. oGrid: a grid with the same columns (the
+    ''' details popup's) instead of this window's.
     ''' </summary>
-    Public Sub ShowKennelThrows(ByVal sDogID As String, Optional ByVal sSQLWhere As String = "")
+    Public Sub ShowKennelThrows(ByVal sDogID As String, Optional ByVal sSQLWhere As String = "", Optional ByVal oGrid As DataGridView = Nothing)
 
         Dim oSQLCon As SqlClient.SqlConnection
         Dim sSQL As String = ""
@@ -527,6 +528,7 @@ Partial Public Class frmDogs
         ' The caller's sSQLWhere is used only as the throw id value. Its text is swapped below for
         ' a fixed parameterised clause, so it never reaches the SQL.
         Dim sThrowIDFilter As String = sSQLWhere
+        If oGrid Is Nothing Then oGrid = ThrowsDataGridView
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -551,7 +553,7 @@ Partial Public Class frmDogs
 
         ' Rows are cleared before the query, so a failed read leaves the grid empty or holding
         ' only the rows read so far.
-        ThrowsDataGridView.Rows.Clear()
+        oGrid.Rows.Clear()
 
         Try
 
@@ -639,7 +641,7 @@ Partial Public Class frmDogs
                                             sStatus, throwDateExpectedWish, sPuppies,
                                             oSQLRD.Item("maledog_name").ToString, oSQLRD.Item("femaledog_name").ToString _
                                            }
-                ThrowsDataGridView.Rows.Add(rowArray)
+                oGrid.Rows.Add(rowArray)
 
                 iCount = iCount + 1
 
@@ -657,11 +659,11 @@ Partial Public Class frmDogs
 
         Me.Cursor = Cursors.Default
 
-        ThrowsDataGridView.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.DisplayedCells
+        oGrid.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.DisplayedCells
 
-        ThrowsDataGridView.AutoResizeColumnHeadersHeight()
-        ThrowsDataGridView.AutoResizeRows()
-        ThrowsDataGridView.Update()
+        oGrid.AutoResizeColumnHeadersHeight()
+        oGrid.AutoResizeRows()
+        oGrid.Update()
 
     End Sub
 

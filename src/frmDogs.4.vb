@@ -13,6 +13,8 @@ Partial Public Class frmDogs
 #Region "Form"
 
     Private Sub frmDogs_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ' Mono lays a ToolStripTextBox out with width 0 whatever its designer size (200 here).
+        SearchTextToolStripTextBox.TextBox.MinimumSize = New Size(200, 0)
         FillDogs("L-A-S-T", "2", 0, "0", False)
     End Sub
 

@@ -2,6 +2,8 @@ Partial Public Class frmKennels
     Inherits System.Windows.Forms.Form
 
     Private Sub frmBreeders_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono lays a ToolStripTextBox out with width 0 whatever its designer size (150 here).
+        SearchTextToolStripTextBox.TextBox.MinimumSize = New Size(150, 0)
         ' The label is set before FillBreeders runs, so the first number is the grid's row count
         ' at that moment, not after the fill. For example, with an empty grid and 12 kennels for
         ' the client, it reads "0/12 " followed by GlobalTextCommonEntries.

@@ -144,7 +144,7 @@ Partial Public Class frmKennels
 
         Dim oData As Object = GetKennelPicture(sID)
         PictureBoxMain.Visible = (oData.ToString <> "")
-        If PictureBoxMain.Visible Then PictureBoxMain.Image = Image.FromStream(New System.IO.MemoryStream(CType(oData, Byte())))
+        PictureBoxMain.Image = If(oData.ToString <> "", Image.FromStream(New System.IO.MemoryStream(CType(oData, Byte()))), Nothing)
 
     End Sub
 

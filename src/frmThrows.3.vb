@@ -48,7 +48,7 @@ Partial Public Class frmThrows
         If DataGridView1.SelectedRows.Count > 0 AndAlso DataGridView1.SelectedRows(0).Cells(0).Value IsNot Nothing Then ShowThrowDetails(DataGridView1.SelectedRows(0).Cells(0).Value.ToString)
     End Sub
 
-    ''' <summary>Fills the details tab and the offspring list from the litter sID.</summary>
+    ''' <summary>Fills the details tab, the offspring and the controls lists from the litter sID.</summary>
     Public Sub ShowThrowDetails(ByVal sID As String)
         Try
             Dim rd As SqlClient.SqlDataReader = OpenReader("SELECT * FROM throws WHERE throw_id = @p0", sID)
@@ -71,6 +71,7 @@ Partial Public Class frmThrows
                 StatusInfoLabel.Text = ShowDataRecordStatusInfo(rd("created"), rd("changed"), rd("created_user").ToString, rd("changed_user").ToString)
             Loop
             FillThrowLitters(sID)
+            FillThrowControls(sID)
         Catch ex As Exception
             GeneralErrorHandling(ex, "throws", sID)
         End Try
@@ -85,6 +86,16 @@ Partial Public Class frmThrows
             DataGridViewLitters.Rows.Add(rd("dog_id").ToString, My.Resources.blank_16, rd("dog_name").ToString, rd("nickname").ToString,
                                          If(rd("gender").ToString = "2", sResourceTextDogMale, sResourceTextDogFemale),
                                          FormatDate(rd("dob")), GetDogAllStudid(rd("dog_id").ToString), ThrowLabel.Text)
+        Loop
+    End Sub
+
+    ''' <summary>Lists the breed controls of the litter sID in the controls tab, as the kennels window does.</summary>
+    Private Sub FillThrowControls(ByVal sID As String)
+        ControlsDataGridView.Rows.Clear()
+        Dim rd As SqlClient.SqlDataReader = OpenReader("SELECT * FROM breedcontrols WHERE throw_id = @p0 AND client_id = @p1 ORDER BY control_date DESC", sID, sGlobalCustomerID)
+        Do While rd.Read()
+            ControlsDataGridView.Rows.Add(rd("control_id").ToString, rd("control_name").ToString, FormatDate(rd("control_date")),
+                                          GetBreedControlStatusbyID(rd("status_id").ToString), rd("description").ToString)
         Loop
     End Sub
 

@@ -38,6 +38,10 @@ Public Class frmThrowsEdit
 
     Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
         Try
+            ' Under Mono a number typed over a box's text stays out of its Value: take the text in.
+            For Each oBox As NumericUpDown In {PlanYearNumeric, MaleNumeric, FemaleNumeric, MaleAliveNumeric, FemaleAliveNumeric}
+                oBox.Value = Val(oBox.Text)
+            Next
             Using con As New SqlConnection(strCurrentConn)
                 Dim cmd As New SqlCommand("UPDATE throws SET throw_name = @throw_name, id2 = @id2, status = @status, kennel_id = @kennel_id, kennel_name = @kennel_name," &
                                           " maledog_id = @maledog_id, maledog_name = @maledog_name, femaledog_id = @femaledog_id, femaledog_name = @femaledog_name," &

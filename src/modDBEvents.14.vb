@@ -287,6 +287,12 @@ Partial Module modDBEvents
                  Function(r) New Object() {r("dogowner_id").ToString, r("adress_text").ToString, DateText(r("date_from")), DateText(r("date_until")), r("notes").ToString, r("adress_id").ToString}, sDogID, sType)
     End Sub
 
+    ''' <summary>Stud-book ids of a dog: ID, Land, Kennung, gültig ab.</summary>
+    Public Sub FillDogStudbooksGrid(ByVal oGrid As DataGridView, ByVal sDogID As String)
+        FillGrid(oGrid, "SELECT * FROM StudbookIdentifiers WHERE dog_id = @p0 ORDER BY valid_date DESC",
+                 Function(r) New Object() {r("StudbookIdentifier_Id").ToString, r("country_code").ToString, r("studbook_code").ToString, DateText(r("valid_date"))}, sDogID)
+    End Sub
+
     ''' <summary>Property or health values of a dog: ID, icon, Name, Wert, Datum, Erfasst von, Dokumente, Bemerkungen.</summary>
     Public Sub FillDogPropertyGrid(ByVal oGrid As DataGridView, ByVal sDogID As String, ByVal sType As String, ByVal sSelectID As String)
         FillGrid(oGrid, "SELECT propertiesvalues.*, properties.* FROM propertiesvalues INNER JOIN properties ON properties.property_id = propertiesvalues.property_id WHERE propertiesvalues.object_id = @p0 AND propertiesvalues.object_type = @p1 ORDER BY properties.itemorder, measure_date DESC",

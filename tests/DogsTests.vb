@@ -8,9 +8,9 @@ Public Class DogsTests
         Return f
     End Function
 
-    Private Function NewDog(sName As String, Optional sGender As String = "1") As String
+    Private Function NewDog(sName As String, Optional sGender As String = "1", Optional sDOB As String = "") As String
         Login()
-        Return DogAddnew(sGlobalCustomerID, sGlobalAccountName, sName, sGender, "0", "0", "", "", "", "", "", "")
+        Return DogAddnew(sGlobalCustomerID, sGlobalAccountName, sName, sGender, "0", "0", "", "", "", "", sDOB, "")
     End Function
 
     ''' <summary>Runs action; each modal window it opens goes to answer (message boxes are answered Yes).</summary>
@@ -44,6 +44,7 @@ Public Class DogsTests
         Dim sID = NewDog("Zottel " & sKey)
         f.LetterZToolStripButton.PerformClick()
         Assert.All(f.DataGridView1.Rows.Cast(Of DataGridViewRow), Sub(r) Assert.StartsWith("Z", CStr(r.Cells(3).Value), StringComparison.OrdinalIgnoreCase))
+        Assert.True(f.SearchTextToolStripTextBox.Width > 0)
         f.SearchTextToolStripTextBox.Text = "ttel " & sKey
         f.ToolStripButton7.PerformClick()
         Assert.Equal(sID, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Single.Cells(0).Value)
@@ -82,7 +83,8 @@ Public Class DogsTests
     End Sub
 
     <Fact> Public Sub OwnerAndHolderAreAddedEditedAndRemoved()
-        Dim sID = NewDog("Besitzhund")
+        ' Owners and holders start at the birth date: the dialog opens on it.
+        Dim sID = NewDog("Besitzhund", "1", "2024-03-05")
         Dim sPerson = AdressAddnew(sGlobalCustomerID, sGlobalAccountName, "Besitzertest", "Anna")
         Dim f = OpenDogs()
         SelectListItem(f.DataGridView1, sID)
@@ -98,6 +100,7 @@ Public Class DogsTests
                             If TypeOf d Is frmAdressesSelect Then SelectListItemByData(CType(d, frmAdressesSelect).AdressesListBox, sPerson) : CType(d, frmAdressesSelect).OK_Button.PerformClick()
                         End Sub)
             Assert.Equal(sPerson, Scalar("SELECT adress_id FROM dogs_owners WHERE dogowner_id = @p0", m.Grid.Rows(0).Cells(0).Value))
+            Assert.Equal(#3/5/2024#, CDate(Scalar("SELECT date_from FROM dogs_owners WHERE dogowner_id = @p0", m.Grid.Rows(0).Cells(0).Value)))
             WithDialogs(Sub() m.Del.PerformClick(), Nothing)
             Assert.Equal(0, m.Grid.Rows.Count)
         Next
@@ -122,6 +125,25 @@ Public Class DogsTests
             WithDialogs(Sub() m.Del.PerformClick(), Nothing)
             Assert.Equal(0, m.Grid.Rows.Count)
         Next
+    End Sub
+
+    <Fact> Public Sub MultiAddValuesShowInTheDogsLists()
+        Dim sID = NewDog("Mehrfachhund")
+        Dim f = OpenDogs()
+        SelectListItem(f.DataGridView1, sID)
+        ' Seeded properties: Fellfarbe (list), Widerristhöhe (number), Augenuntersuchung (text and date).
+        Dim aValues As New Dictionary(Of String, String) From {{"Fellfarbe", "zweifarbig"}, {"Widerristhöhe", "54"}, {"Augenuntersuchung", "ohne Befund"}}
+        For Each m In {f.PropertiesMultiAddToolStripMenuItem1, f.MehrfachErfassungToolStripMenuItem}
+            WithDialogs(Sub() m.PerformClick(),
+                        Sub(d)
+                            For Each r As DataGridViewRow In CType(d, frmPropertyAddMulti).PropertiesDataGridView.Rows
+                                If aValues.ContainsKey(CStr(r.Cells(1).Value)) Then r.Cells(2).Value = aValues(CStr(r.Cells(1).Value))
+                            Next
+                            CType(d, frmPropertyAddMulti).OK_Button.PerformClick()
+                        End Sub)
+        Next
+        Dim aShown = f.DataGridViewDogProperties.Rows.Cast(Of DataGridViewRow).Concat(f.DataGridViewDogHealth.Rows.Cast(Of DataGridViewRow)).Select(Function(r) CStr(r.Cells(3).Value))
+        Assert.Equal({"Befund: ohne Befund", "Farbe: zweifarbig", "cm: 54"}, aShown.OrderBy(Function(t) t, StringComparer.Ordinal))
     End Sub
 
     <Fact> Public Sub PictureAndDocumentAreAddedAndRemoved()
@@ -159,13 +181,20 @@ Public Class DogsTests
     End Sub
 
     <Fact> Public Sub DetailsPopupShowsTheDog()
-        Dim f = OpenDogs()
         Dim sID = NewDog("Popuphund")
+        StudBookIdentifierAddnew(sID, sGlobalCustomerID, sGlobalAccountName, "CH", "SHSB 4712")
+        Dim sThrow = ThrowsAddnewWithDetails(sGlobalCustomerID, sGlobalAccountName, "Popupwurf", sFemaleDogID:=sID)
+        ' The dogs window as the main menu opens it: the popup lists the litters through it.
+        ProgramForms.frmMain.Show()
+        ProgramForms.frmMain.DogsToolStripMenuItem.PerformClick()
+        Dim f = frmDogsGlobal
         f.AllToolStripButton.PerformClick()
         SelectListItem(f.DataGridView1, sID)
         f.DetailsToolStripMenuItem.PerformClick()
         Dim oInfo = Application.OpenForms.OfType(Of frmDogInfo).Last
         Assert.Equal("Popuphund", oInfo.DognameLabel.Text)
+        Assert.Equal("SHSB 4712", oInfo.StudbooksIDGridView.Rows(0).Cells(2).Value)
+        Assert.Equal(sThrow, oInfo.ThrowsDataGridView.Rows(0).Cells(0).Value)
     End Sub
 
 End Class

@@ -47,6 +47,8 @@ Public Class KennelsTests
         Assert.Equal(sID, f.DataGridView1.SelectedRows(0).Cells(0).Value)
         Assert.Equal(sID, f.KennelID.Text)
         Assert.Equal("Vom Test K1", f.KennelLabel.Text)
+        ' The search box can take text only with a width (Mono lays it out with none).
+        Assert.True(f.SearchTextToolStripTextBox.Width > 0)
         f.Close()
     End Sub
 
@@ -120,8 +122,10 @@ Public Class KennelsTests
         End Using
         Assert.True(PublicAddPictureToDatabase(sID, "kennel", sGlobalCustomerID, sFile))
         f.ShowKennelDetails(sID)
+        ' Set as main picture from the Bilder tab: the Details tab's box is hidden then.
+        f.TabControl1.SelectedTab = f.TabPageImages
         f.DogPictureSetMainBenutzenToolStripMenuItem1.PerformClick()
-        Assert.True(f.PictureBoxMain.Visible)
+        Assert.NotNull(f.PictureBoxMain.Image)
         Assert.False(IsDBNull(Scalar("SELECT picture1 FROM kennels WHERE kennel_id = @p0", sID)))
         f.DogPictureDeleteToolStripMenuItem1.PerformClick()
         Assert.Equal(0, PublicCountPictureFromObject(sID, sGlobalCustomerID))

@@ -8,6 +8,7 @@ Public Class ThrowsTests
     <Fact>
     Public Sub LittersWindowListsLittersAndShowsTheChosenOne()
         Dim sID As String = ThrowsAddnewWithDetails(sGlobalCustomerID, sGlobalAccountName, "Wurf T1", "", 1, "", "Zwinger T1", 3, "", "Vater T1", "", "Mutter T1", 2, 1)
+        Dim sControl As String = AddBreedcontrol(sGlobalCustomerID, sGlobalAccountName, "Kontrolle T1", "", "2024-04-05", "", "", sID)
         Dim f As New frmThrows
         f.Show()
         Assert.Equal(f.DataGridView1.RowCount & "/" & Scalar("SELECT COUNT(*) FROM throws WHERE client_id = @p0", sGlobalCustomerID).ToString & " " & GlobalTextCommonEntries,
@@ -17,6 +18,7 @@ Public Class ThrowsTests
         Assert.Equal("Wurf T1", f.ThrowLabel.Text)
         Assert.Equal("Zwinger T1", f.KennelLabel.Text)
         Assert.Equal("Geworfen: 2/1", f.PuppiesCountThrowsLabel.Text)
+        Assert.Equal(sControl, f.ControlsDataGridView.Rows.Cast(Of DataGridViewRow).Single.Cells(0).Value)
         f.Close()
     End Sub
 
@@ -36,6 +38,8 @@ Public Class ThrowsTests
                                 If iSeen < 2 Then Exit Sub
                                 tm.Stop()
                                 d.ThrowNameTextBox.Text = "Wurf T4 neu"
+                                ' As typed over the box's text: Mono leaves its Value as it was.
+                                d.MaleNumeric.Text = "3"
                                 d.OK_Button.PerformClick()
                             End Sub
         tm.Start()
@@ -43,6 +47,7 @@ Public Class ThrowsTests
         tm.Dispose()
         Assert.Equal("Wurf T4 neu", Scalar("SELECT throw_name FROM throws WHERE throw_id = @p0", sID))
         Assert.Equal("Wurf T4 neu", f.ThrowLabel.Text)
+        Assert.Equal("Geworfen: 3/0", f.PuppiesCountThrowsLabel.Text)
         f.Close()
     End Sub
 
