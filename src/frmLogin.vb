@@ -22,6 +22,8 @@ Public Class frmLogin
             frmWelcome.FileIsOpen()
             frmWelcome.LoadStats(sGlobalCustomerID)
             Me.DialogResult = DialogResult.OK
+        Else
+            frmWelcome.FileIsNotOpen()
         End If
     End Sub
 

@@ -65,7 +65,8 @@ Public Class frmMain
     End Sub
 
     Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintToolStripMenuItem.Click
-        frmPrintSelection.ShowDialog()
+        Dim oForm As New frmPrintSelection
+        oForm.ShowDialog()
     End Sub
 
     ' Verwaltung: each entry picks one record from a plain list (frmRecordSelect) and opens its dialog.

@@ -113,4 +113,12 @@ Partial Public Class frmPedigree
         ShowDogInfo(lblID.Text)
     End Sub
 
+    Private Sub PrintButton_Click(sender As Object, e As EventArgs) Handles PrintButton.Click
+        PrintDogPedigree(lblID.Text)
+    End Sub
+
+    Private Sub PrintSetupButton_Click(sender As Object, e As EventArgs) Handles PrintSetupButton.Click
+        PageSetupDialog1.ShowDialog()
+    End Sub
+
 End Class

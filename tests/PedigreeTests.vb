@@ -63,6 +63,36 @@ Public Class PedigreeTests
     End Sub
 
     <Fact>
+    Public Sub PedigreeWindowPrintsItsDog()
+        Dim s = " " & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim d = AddFamily(s)
+        Dim f As New frmPedigree
+        f.lblID.Text = d("D")
+        f.Show()
+        AnswerDialogs(Sub() f.PrintButton.PerformClick())
+        f.Close()
+        Assert.Contains(ProgramForms.frmPrintSelection.C1PrintDocument1.GetPageTexts(0), Function(t) t.StartsWith("GG" & s & ","))
+    End Sub
+
+    <Fact>
+    Public Sub PrintWindowFromTheMainMenuListsEachDocumentOnce()
+        Login()
+        Dim counts As New List(Of Integer)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.OfType(Of frmPrintSelection).Where(Function(x) x.Modal AndAlso x.DialogResult = DialogResult.None).ToList
+                                   counts.Add(f.DocumentList.Items.Count)
+                                   f.DialogResult = DialogResult.Cancel
+                               Next
+                           End Sub
+        t.Start()
+        ProgramForms.frmMain.PrintToolStripMenuItem.PerformClick()
+        ProgramForms.frmMain.PrintToolStripMenuItem.PerformClick()
+        t.Stop()
+        Assert.Equal({3, 3}, counts)
+    End Sub
+
+    <Fact>
     Public Sub PrintedDefinitionsListEveryPropertyWithItsValuesOverPages()
         Login()
         Dim sKind = "t" & Guid.NewGuid.ToString("N").Substring(0, 8)
