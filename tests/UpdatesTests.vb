@@ -3,6 +3,10 @@ Public Class UpdatesTests
 
     Private Shared Function OpenUpdates() As frmUpdates
         Login()
+        ' Windows that other tests left open would take the activation that reloads the lists.
+        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot ProgramForms.frmMain AndAlso Not x.IsMdiChild).ToList
+            f.Close()
+        Next
         ProgramForms.frmMain.Show()
         ProgramForms.frmMain.UpdatesToolStripMenuItem.PerformClick()
         Application.DoEvents()
