@@ -28,11 +28,15 @@ Public Module TestSupport
                                              Dim seen As New Dictionary(Of Form, Date)
                                              Do
                                                  Threading.Thread.Sleep(1000)
-                                                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                                     If Not f.Modal Then Continue For
-                                                     If Not seen.ContainsKey(f) Then seen(f) = Now
-                                                     If Now - seen(f) > TimeSpan.FromSeconds(10) Then f.BeginInvoke(Sub() f.DialogResult = DialogResult.Cancel)
-                                                 Next
+                                                 ' The list is read off the forms' thread: when it changes meanwhile, the next round reads it again.
+                                                 Try
+                                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                                         If Not f.Modal Then Continue For
+                                                         If Not seen.ContainsKey(f) Then seen(f) = Now
+                                                         If Now - seen(f) > TimeSpan.FromSeconds(10) Then f.BeginInvoke(Sub() f.DialogResult = DialogResult.Cancel)
+                                                     Next
+                                                 Catch ex As InvalidOperationException
+                                                 End Try
                                              Loop
                                          End Sub) With {.IsBackground = True}
         oWatchdog.Start()

@@ -3,10 +3,6 @@ Public Class UpdatesTests
 
     Private Shared Function OpenUpdates() As frmUpdates
         Login()
-        ' Windows that other tests left open would take the activation that reloads the lists.
-        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot ProgramForms.frmMain AndAlso Not x.IsMdiChild).ToList
-            f.Close()
-        Next
         ProgramForms.frmMain.Show()
         ProgramForms.frmMain.UpdatesToolStripMenuItem.PerformClick()
         Application.DoEvents()
@@ -35,9 +31,9 @@ Public Class UpdatesTests
                           oEdit.MessageTextBox.Text = sText
                           oEdit.OK_Button.PerformClick()
                       End Sub)
-        ' Coming back to the workspace from another one reloads its lists.
-        ProgramForms.frmMain.WelcomeToolStripMenuItem.PerformClick()
-        f = OpenUpdates()
+        ' The workspace's timer reloads its lists (coming back to it does too, but Mono raises that
+        ' activation only with the window focus, which Xvfb without a window manager hands on unevenly).
+        GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.MessageUpdateTimer, {EventArgs.Empty})
         Assert.Contains(sText, GridTexts(f.CommentsDataGridView))
     End Sub
 
