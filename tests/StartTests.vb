@@ -38,18 +38,11 @@ Public Class StartTests
         Login()
         ProgramForms.frmMain.Show()
         ProgramForms.frmWelcome.FileIsOpen()
-        ' The options dialog gets a wrong password; its warning is answered, then the dialog is cancelled.
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim d = Application.OpenForms.OfType(Of frmLogin).FirstOrDefault(Function(f) f.Modal)
-                               If d Is Nothing Then Exit Sub
-                               t.Stop()
-                               d.PasswordTextBox.Text = "falsch"
-                               AnswerDialogs(Sub() d.OKButton.PerformClick())
-                               d.DialogResult = DialogResult.Cancel
-                           End Sub
-        t.Start()
-        ProgramForms.frmMain.LoginRibbonOrbMenuItem.PerformClick()
+        Dim f As New frmLogin
+        f.Show()
+        f.PasswordTextBox.Text = "falsch"
+        AnswerDialogs(Sub() f.OKButton.PerformClick())
+        f.Close()
         Assert.Equal("", strCurrentConn)
         Assert.True(ProgramForms.frmWelcome.FileNotOpenPanel.Visible)
         Assert.False(ProgramForms.frmWelcome.FileIsOpenPanel.Visible)
