@@ -15,10 +15,10 @@ Public Class DogsTests
 
     ''' <summary>Runs action; each modal window it opens goes to answer (message boxes are answered Yes).</summary>
     Private Sub WithDialogs(action As Action, answer As Action(Of Form))
-        Dim done As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim done As New HashSet(Of Form)(OpenFormsNow())
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                               For Each f As Form In OpenFormsNow()
                                    If f.Modal AndAlso done.Add(f) Then
                                        If f.GetType.Assembly Is GetType(frmDogs).Assembly Then answer(f) Else f.DialogResult = DialogResult.Yes
                                    End If

@@ -28,19 +28,28 @@ Public Module TestSupport
                                              Dim seen As New Dictionary(Of Form, Date)
                                              Do
                                                  Threading.Thread.Sleep(1000)
-                                                 ' The list is read off the forms' thread: when it changes meanwhile, the next round reads it again.
-                                                 Try
-                                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                                         If Not f.Modal Then Continue For
-                                                         If Not seen.ContainsKey(f) Then seen(f) = Now
-                                                         If Now - seen(f) > TimeSpan.FromSeconds(10) Then f.BeginInvoke(Sub() f.DialogResult = DialogResult.Cancel)
-                                                     Next
-                                                 Catch ex As InvalidOperationException
-                                                 End Try
+                                                 For Each f As Form In OpenFormsNow()
+                                                     If Not f.Modal Then Continue For
+                                                     If Not seen.ContainsKey(f) Then seen(f) = Now
+                                                     If Now - seen(f) > TimeSpan.FromSeconds(10) Then f.BeginInvoke(Sub() f.DialogResult = DialogResult.Cancel)
+                                                 Next
                                              Loop
                                          End Sub) With {.IsBackground = True}
         oWatchdog.Start()
     End Sub
+
+    ''' <summary>
+    ''' A copy of the open forms. The program's workers and the watchdog run off the forms' thread, so
+    ''' the list can change while it is read: then it is read again.
+    ''' </summary>
+    Friend Function OpenFormsNow() As List(Of Form)
+        Do
+            Try
+                Return Application.OpenForms.Cast(Of Form).ToList
+            Catch ex As InvalidOperationException
+            End Try
+        Loop
+    End Function
 
     ''' <summary>Logs in as the program does from the welcome page.</summary>
     Public Sub Login()
@@ -68,9 +77,9 @@ Public Module TestSupport
     Public Function AnswerDialogs(ByVal action As Action, Optional ByVal result As DialogResult = DialogResult.OK) As List(Of String)
         Dim texts As New List(Of String)
         Dim t As New Timer With {.Interval = 200}
-        Dim before As New List(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim before As List(Of Form) = OpenFormsNow()
         AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                               For Each f As Form In OpenFormsNow()
                                    If Not before.Contains(f) AndAlso f.Modal Then
                                        ' Mono's message box draws its text itself and keeps it in a private field.
                                        Dim sText = f.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) CStr(fi.GetValue(f)))
