@@ -54,6 +54,11 @@ Public Module TestSupport
     ''' <summary>Logs in as the program does from the welcome page.</summary>
     Public Sub Login()
         StartWatchdog()
+        ' As the program's message loop does between two clicks: the worker that the last comment
+        ' started (AddMessage) ends before a test can start it again.
+        Do While frmUpdatesGlobal IsNot Nothing AndAlso frmUpdatesGlobal.BackgroundWorker1.IsBusy
+            Application.DoEvents()
+        Loop
         If strCurrentConn <> "" AndAlso sGlobalCustomerID <> "" Then Exit Sub
         GetDatabasesConnections()
         Assert.True(LoginProcess(SeedLogin, SeedPassword, aGlobalServerData(1, 2)))
