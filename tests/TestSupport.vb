@@ -54,6 +54,10 @@ Public Module TestSupport
     ''' <summary>Logs in as the program does from the welcome page.</summary>
     Public Sub Login()
         StartWatchdog()
+        ' Mono keeps one mouse-hover timer for all threads. The pointer waits in the screen's corner, where
+        ' no window opens, so the windows that the program's workers open (frmWait) don't race the tests'
+        ' thread on that timer.
+        Cursor.Position = New Point(Screen.PrimaryScreen.Bounds.Right - 1, Screen.PrimaryScreen.Bounds.Bottom - 1)
         ' As the program's message loop does between two clicks: the worker that the last comment
         ' started (AddMessage) ends before a test can start it again.
         Do While frmUpdatesGlobal IsNot Nothing AndAlso frmUpdatesGlobal.BackgroundWorker1.IsBusy
