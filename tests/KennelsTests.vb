@@ -27,7 +27,7 @@ Public Class KennelsTests
         Dim bDone As Boolean = False
         Dim tm As New Timer With {.Interval = 200}
         AddHandler tm.Tick, Sub()
-                                Dim d As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Modal)
+                                Dim d As T = OpenFormsNow().OfType(Of T).FirstOrDefault(Function(x) x.Modal)
                                 If d IsNot Nothing And Not bDone Then bDone = True : fill(d)
                             End Sub
         tm.Start()

@@ -80,7 +80,7 @@ Public Class PedigreeTests
         Dim counts As New List(Of Integer)
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.OfType(Of frmPrintSelection).Where(Function(x) x.Modal AndAlso x.DialogResult = DialogResult.None).ToList
+                               For Each f In OpenFormsNow().OfType(Of frmPrintSelection).Where(Function(x) x.Modal AndAlso x.DialogResult = DialogResult.None)
                                    counts.Add(f.DocumentList.Items.Count)
                                    f.DialogResult = DialogResult.Cancel
                                Next

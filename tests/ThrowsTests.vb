@@ -32,7 +32,7 @@ Public Class ThrowsTests
         Dim iSeen As Integer = 0
         Dim tm As New Timer With {.Interval = 200}
         AddHandler tm.Tick, Sub()
-                                Dim d As frmThrowsEdit = Application.OpenForms.OfType(Of frmThrowsEdit).FirstOrDefault(Function(x) x.Modal)
+                                Dim d As frmThrowsEdit = OpenFormsNow().OfType(Of frmThrowsEdit).FirstOrDefault(Function(x) x.Modal)
                                 If d Is Nothing Then Exit Sub
                                 iSeen += 1
                                 If iSeen < 2 Then Exit Sub
