@@ -43,6 +43,7 @@ Public Class frmMain
 
     Private Sub ThrowsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ThrowsToolStripMenuItem.Click
         ShowWorkspace(frmThrows)
+        frmThrows.FillThrows("0")
     End Sub
 
     Private Sub BreedControlsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BreedControlsToolStripMenuItem.Click

@@ -22,13 +22,11 @@ Public Class ThrowsTests
         f.Close()
     End Sub
 
-    <Fact>
-    Public Sub LitterIsEditedFromTheLittersWindow()
-        Dim sID As String = ThrowsAddnewWithDetails(sGlobalCustomerID, sGlobalAccountName, "Wurf T4")
-        Dim f As New frmThrows
-        f.Show()
-        f.FillThrows(sID)
-        ' Acts on the second tick that sees the dialog: its Load pumps messages, and closing it there would break ShowDialog.
+    ''' <summary>
+    ''' Runs action; its modal frmThrowsEdit goes to answer on the second tick that sees it: the dialog's Load
+    ''' pumps messages, and closing it there would break ShowDialog.
+    ''' </summary>
+    Private Sub WithThrowsEdit(action As Action, answer As Action(Of frmThrowsEdit))
         Dim iSeen As Integer = 0
         Dim tm As New Timer With {.Interval = 200}
         AddHandler tm.Tick, Sub()
@@ -37,18 +35,47 @@ Public Class ThrowsTests
                                 iSeen += 1
                                 If iSeen < 2 Then Exit Sub
                                 tm.Stop()
-                                d.ThrowNameTextBox.Text = "Wurf T4 neu"
-                                ' As typed over the box's text: Mono leaves its Value as it was.
-                                d.MaleNumeric.Text = "3"
-                                d.OK_Button.PerformClick()
+                                answer(d)
                             End Sub
         tm.Start()
-        f.EditSelectedToolStripMenuItem.PerformClick()
+        action()
         tm.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub LitterIsEditedFromTheLittersWindow()
+        Dim sID As String = ThrowsAddnewWithDetails(sGlobalCustomerID, sGlobalAccountName, "Wurf T4")
+        Dim f As New frmThrows
+        f.Show()
+        f.FillThrows(sID)
+        WithThrowsEdit(Sub() f.EditSelectedToolStripMenuItem.PerformClick(),
+                       Sub(d)
+                           d.ThrowNameTextBox.Text = "Wurf T4 neu"
+                           ' As typed over the box's text: Mono leaves its Value as it was.
+                           d.MaleNumeric.Text = "3"
+                           d.OK_Button.PerformClick()
+                       End Sub)
         Assert.Equal("Wurf T4 neu", Scalar("SELECT throw_name FROM throws WHERE throw_id = @p0", sID))
         Assert.Equal("Wurf T4 neu", f.ThrowLabel.Text)
         Assert.Equal("Geworfen: 3/0", f.PuppiesCountThrowsLabel.Text)
         f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub LitterAddedInTheDogsWindowIsListedWhenTheMenuShowsTheLittersAgain()
+        Dim sMother As String = DogAddnewWithDetails(sGlobalCustomerID, sGlobalAccountName, "Mutter T5", "", "", 1, 1)
+        Dim m As frmMain = ProgramForms.frmMain
+        m.Show()
+        m.ThrowsToolStripMenuItem.PerformClick()
+        m.DogsToolStripMenuItem.PerformClick()
+        frmDogsGlobal.AllToolStripButton.PerformClick()
+        SelectListItem(frmDogsGlobal.DataGridView1, sMother)
+        ' The new litter's edit dialog is left unchanged.
+        WithThrowsEdit(Sub() frmDogsGlobal.ToolStripMenuItem1.PerformClick(), Sub(d) d.DialogResult = DialogResult.Cancel)
+        Dim sThrow As String = Scalar("SELECT throw_id FROM throws WHERE femaledog_id = @p0", sMother).ToString
+        m.ThrowsToolStripMenuItem.PerformClick()
+        Assert.Equal(sThrow, ProgramForms.frmThrows.DataGridView1.SelectedRows(0).Cells(0).Value)
+        Assert.EndsWith(": Mutter T5", ProgramForms.frmThrows.FemaledogLabel.Text)
     End Sub
 
     <Fact>
