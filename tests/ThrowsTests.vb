@@ -74,7 +74,10 @@ Public Class ThrowsTests
         WithThrowsEdit(Sub() frmDogsGlobal.ToolStripMenuItem1.PerformClick(), Sub(d) d.DialogResult = DialogResult.Cancel)
         Dim sThrow As String = Scalar("SELECT throw_id FROM throws WHERE femaledog_id = @p0", sMother).ToString
         m.ThrowsToolStripMenuItem.PerformClick()
-        Assert.Equal(sThrow, ProgramForms.frmThrows.DataGridView1.SelectedRows(0).Cells(0).Value)
+        ' Listed with the newest first; another test's litter can be changed in the same second.
+        Dim g As DataGridView = ProgramForms.frmThrows.DataGridView1
+        Assert.Contains(sThrow, g.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString))
+        SelectListItem(g, sThrow)
         Assert.EndsWith(": Mutter T5", ProgramForms.frmThrows.FemaledogLabel.Text)
     End Sub
 
