@@ -7,7 +7,9 @@ bash db/start.sh
 bash scripts/mail.sh 2>/dev/null
 if [ -z "${DISPLAY:-}" ] || [ "${DISPLAY}" = ":99" ]; then
   if ! pgrep -f "Xvfb :99" >/dev/null; then
-    (Xvfb :99 -screen 0 1280x1024x24 -nolisten tcp >/dev/null 2>&1 &)
+    # -noreset: by default the X server resets when its last client leaves, and a program that opens
+    # the display just then can't connect ("Could not open display").
+    (Xvfb :99 -screen 0 1280x1024x24 -nolisten tcp -noreset >/dev/null 2>&1 &)
     sleep 1
   fi
 fi
