@@ -7,9 +7,10 @@ Imports Xunit.Sdk
 <Assembly: TestFramework("WinCM.Tests.OneThreadTestFramework", "WinCM.Tests")>
 
 ''' <summary>
-''' Runs every test on one thread for the whole run, with a message loop and the Windows Forms
-''' synchronization context, as the program runs all its windows on one thread: Visual Basic keeps the
-''' program's default forms (My.Forms) per thread, while its globals are shared.
+''' Runs every test on one thread for the whole run, with the Windows Forms synchronization context, as
+''' the program runs all its windows on one thread: Visual Basic keeps the program's default forms
+''' (My.Forms) per thread, while its globals are shared. The thread pumps its messages until the run
+''' has ended, then ends, so that the test host can exit.
 ''' </summary>
 Public Class OneThreadTestFramework
     Inherits XunitTestFramework
@@ -33,8 +34,11 @@ Public Class OneThreadTestFramework
             Dim t As New Thread(Sub()
                                     SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
                                     Using runner As New XunitTestAssemblyRunner(TestAssembly, testCases, DiagnosticMessageSink, sink, options)
-                                        runner.RunAsync().ContinueWith(Sub(x) Application.ExitThread(), TaskScheduler.FromCurrentSynchronizationContext())
-                                        Application.Run()
+                                        Dim run As Task = runner.RunAsync()
+                                        Do Until run.IsCompleted
+                                            Application.DoEvents()
+                                            Thread.Sleep(10)
+                                        Loop
                                     End Using
                                 End Sub)
             t.SetApartmentState(ApartmentState.STA)
