@@ -14,6 +14,9 @@ Public Class frmMain
     ''' <summary>Shows a workspace inside this window; its MdiParent is set before Show.</summary>
     Friend Sub ShowWorkspace(ByVal f As Form)
         f.MdiParent = Me
+        ' A maximized workspace takes the window's size: an AutoSize one (frmDogs, frmWelcome) is resized without end
+        ' by Mono when it is maximized while a workspace shown again stands restored behind it.
+        f.AutoSize = False
         f.WindowState = FormWindowState.Maximized
         f.Show()
         f.BringToFront()

@@ -48,4 +48,30 @@ Public Class StartTests
         Assert.False(ProgramForms.frmWelcome.FileIsOpenPanel.Visible)
     End Sub
 
+    <Fact>
+    Public Sub DogsWindowOpenedOverTheStartShownAgainStopsResizing()
+        Login()
+        Dim m As frmMain = ProgramForms.frmMain
+        m.Show()
+        frmDogsGlobal.Close()
+        frmDogsGlobal = New frmDogs
+        Dim f As frmDogs = frmDogsGlobal
+        Dim iResized As Integer = 0
+        ' A window that goes on resizing keeps the message queue full: after 1000 resizes its AutoSize is
+        ' turned off, so the test fails instead of hanging the run.
+        AddHandler f.Resize, Sub()
+                                 iResized += 1
+                                 If iResized > 1000 Then f.AutoSize = False
+                             End Sub
+        m.KennelsToolStripMenuItem.PerformClick()
+        m.WelcomeToolStripMenuItem.PerformClick()
+        m.DogsToolStripMenuItem.PerformClick()
+        Dim tStart As Date = Now
+        Do While Now - tStart < TimeSpan.FromSeconds(2)
+            Application.DoEvents()
+        Loop
+        Assert.Same(f, m.ActiveMdiChild)
+        Assert.InRange(iResized, 0, 20)
+    End Sub
+
 End Class

@@ -66,9 +66,6 @@ Public Class ThrowsTests
         Dim sMother As String = DogAddnewWithDetails(sGlobalCustomerID, sGlobalAccountName, "Mutter T5", "", "", 1, 1)
         Dim m As frmMain = ProgramForms.frmMain
         m.Show()
-        ' Under Mono a workspace shown again is really maximized, and the dogs window (AutoSize) opened over it
-        ' is then resized without end: a litters window that another test left is closed first.
-        ProgramForms.frmThrows.Close()
         m.ThrowsToolStripMenuItem.PerformClick()
         m.DogsToolStripMenuItem.PerformClick()
         frmDogsGlobal.AllToolStripButton.PerformClick()
