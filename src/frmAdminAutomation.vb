@@ -240,6 +240,8 @@ Public Class frmAdminAutomation
                 j = sqlCmd.ExecuteNonQuery()
             Catch ex As Exception
                 GeneralErrorHandling(ex, "n/a", "n/a", True)
+                MyDB.Close()
+                Return
             End Try
 
             Try
@@ -282,7 +284,7 @@ Public Class frmAdminAutomation
 
     ''' <summary>
     ''' Ticks every 60 s and starts both workers when the current HH:mm equals the armed time.
-    ''' RunWorkerAsync on a worker that is still busy throws InvalidOperationException.
+    ''' A worker that is still busy is not started again.
     ''' </summary>
     Private Sub IndexerTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndexerTimer.Tick
         Dim sSmallTime As String = Now.ToShortTimeString
@@ -306,10 +308,10 @@ Public Class frmAdminAutomation
                 IndexerDogsButton.Enabled = False
                 CancelButton.Enabled = False
                 StatusListBox.Items.Insert(0, New MyListItemStringData(sToday & " " & sSmallTime & " - Indexer Dogs/Stats gestartet", "0"))
-                StatsBackgroundWorker.RunWorkerAsync()
+                If Not StatsBackgroundWorker.IsBusy Then StatsBackgroundWorker.RunWorkerAsync()
                 ' Both workers run at the same time, and each completion handler re-enables only
                 ' its own button.
-                DogsIndexerBackgroundWorker.RunWorkerAsync()
+                If Not DogsIndexerBackgroundWorker.IsBusy Then DogsIndexerBackgroundWorker.RunWorkerAsync()
 
 
             End If
@@ -331,7 +333,7 @@ Public Class frmAdminAutomation
         If MessagingAutostartCheckBox.Checked = True Then
             If MsgTargetTimeMaskedTextBox.Text = sExtendedTime Then
                 StatusListBox.Items.Insert(0, New MyListItemStringData(sToday & " " & sSmallTime & " - Messaging gestartet", "0"))
-                MsgBackgroundWorker.RunWorkerAsync()
+                If Not MsgBackgroundWorker.IsBusy Then MsgBackgroundWorker.RunWorkerAsync()
 
             End If
         End If
@@ -389,8 +391,8 @@ Public Class frmAdminAutomation
 
         Dim j As Integer = 0
 
-        ' Client IDs go into slots 1..100; slot 0 is unused. A 101st client raises an index error,
-        ' which the Catch counts, and only the clients read so far are processed.
+        ' Client IDs go into slots from 1 on; slot 0 is unused. The array grows when more clients
+        ' are read than it holds.
         Dim strClientID(100) As String
 
         Dim iClientCount As Integer
@@ -433,6 +435,7 @@ Public Class frmAdminAutomation
             dr = sqlCmd.ExecuteReader(CommandBehavior.CloseConnection)
             While dr.Read()
                 iClientsCount = iClientsCount + 1
+                If iClientsCount > UBound(strClientID) Then ReDim Preserve strClientID(iClientsCount * 2)
                 strClientID(iClientsCount) = dr("client_id").ToString
                 iClientCount = iClientsCount
             End While
@@ -485,6 +488,7 @@ Public Class frmAdminAutomation
             MyDB.ConnectionString = strCurrentConn
             sqlCmd.Connection = MyDB
             olddbDate = 0
+            dtOldestDate = Now
             Try
                 MyDB.Open()
                 dreader = New SqlClient.SqlCommand
@@ -769,6 +773,7 @@ Public Class frmAdminAutomation
         Dim sToday As String = Date.Now.ToString("ddd dd.MM.yyyy")
 
         CancelButton.Enabled = False
+        IndexerStatsButton.Enabled = False
         StatusListBox.Items.Insert(0, New MyListItemStringData(sToday & " " & sSmallTime & " - Stats Generierung gestartet", "0"))
         Me.Cursor = Cursors.WaitCursor
         StatsBackgroundWorker.RunWorkerAsync()
@@ -869,9 +874,10 @@ Public Class frmAdminAutomation
 
 
         Catch ex As Exception
-
+            GeneralErrorHandling(ex, "n/a", "n/a", True)
+            iMailSendError += 1
         Finally
-            ' An exception during the loop ends it without a log entry; messages not yet reached
+            ' An exception during the loop ends it and is logged; messages not yet reached
             ' stay queued for the next run.
             mrreader = Nothing
             dreader = Nothing
@@ -912,7 +918,7 @@ Public Class frmAdminAutomation
         If TasksAutostartCheckBox.Checked = True Then
             If TaskMaskedTextBox.Text = sExtendedTime Then
                 StatusListBox.Items.Insert(0, New MyListItemStringData(sToday & " " & sSmallTime & " - Tasks gestartet", "0"))
-                TaskBackgroundWorker.RunWorkerAsync()
+                If Not TaskBackgroundWorker.IsBusy Then TaskBackgroundWorker.RunWorkerAsync()
 
             End If
         End If
@@ -937,6 +943,7 @@ Public Class frmAdminAutomation
         ' e.Error, and the remaining tasks are skipped.
         dr = MyCmd.ExecuteReader(CommandBehavior.CloseConnection)
 
+        Try
         Dim iCounter As Integer = 0
         While dr.Read
             Dim bStartJob As Boolean = False
@@ -966,12 +973,16 @@ Public Class frmAdminAutomation
 
         End While
 
-        MyDB.Close()
+        Finally
+            dr.Close()
+            MyDB.Close()
+        End Try
         MyDB = Nothing
 
     End Sub
 
     Private Sub TasksGoNowButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TasksGoNowButton.Click
+        If TaskBackgroundWorker.IsBusy Then Return
         Dim sSmallTime As String = Now.ToShortTimeString
         Dim sToday As String = Date.Now.ToString("ddd dd.MM.yyyy")
         StatusListBox.Items.Insert(0, New MyListItemStringData(sToday & " " & sSmallTime & " - Tasks manuell gestartet", "0"))
@@ -980,6 +991,7 @@ Public Class frmAdminAutomation
     End Sub
 
     Private Sub MSGGoNowButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MSGGoNowButton.Click
+        If MsgBackgroundWorker.IsBusy Then Return
         Dim sSmallTime As String = Now.ToShortTimeString
         Dim sToday As String = Date.Now.ToString("ddd dd.MM.yyyy")
         StatusListBox.Items.Insert(0, New MyListItemStringData(sToday & " " & sSmallTime & " - Messaging manuell gestartet", "0"))
