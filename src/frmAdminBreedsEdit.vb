@@ -137,12 +137,14 @@ Public Class frmAdminBreedsEdit
 
         Catch ex As Exception
             GeneralErrorHandling(ex, "n/a", "n/a", True)
+            Me.Cursor = Cursors.Default
+            Exit Sub
         Finally
             cnNW.Close()
             cnNW = Nothing
         End Try
         Me.Cursor = Cursors.Default
-        ' This is reached after a handled error too, so the caller gets OK either way.
+        ' This is reached only when the update raised no exception.
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
