@@ -38,6 +38,7 @@ Public Class frmAdminTextblocksEdit
         cmd.CommandText = mySql
         cmd.Parameters.Add("@id", SqlDbType.NVarChar).Value = If(ID, "")
 
+        Try
         conn.Open()
 
         Dim oDataReader As SqlDataReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
@@ -67,8 +68,10 @@ Public Class frmAdminTextblocksEdit
 
         End While
 
-        conn.Close()
-        conn = Nothing
+        Finally
+            conn.Close()
+            conn = Nothing
+        End Try
     End Sub
 
     Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
@@ -145,9 +148,12 @@ Public Class frmAdminTextblocksEdit
             Call CreateNewLogEntry("textblocks", ItemIDLabel.Text, "edit", sGlobalAccountID, sGlobalCustomerID, "", "", False)
         Catch ex As Exception
 
-            ' Every exception is caught here, so the cursor reset below is always reached.
+            ' Every exception is caught here; the cursor is reset and the dialog stays open.
             Call CreateNewLogEntry("textblocks", ItemIDLabel.Text, "error by edit", sGlobalAccountID, sGlobalCustomerID, ex.Message, "", False)
             MessageBox.Show(GlobalTextCommonErrorMessage & ex.Message, AppName)
+            Cursor = Cursors.Default
+            Me.DialogResult = DialogResult.None
+            Exit Sub
 
         Finally
             conn.Close()
@@ -156,8 +162,7 @@ Public Class frmAdminTextblocksEdit
 
         Cursor = Cursors.Default
 
-        ' OK is returned after a failed save too, so DialogResult does not tell the caller whether
-        ' the update succeeded.
+        ' OK is returned only after the update ran without an exception.
         Me.DialogResult = DialogResult.OK
         Me.Close()
 
