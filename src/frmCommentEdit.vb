@@ -27,6 +27,7 @@ Public Class frmCommentEdit
 
         mySqlConnection.Open()
 
+        Try
         myReader = mySqlCommand.ExecuteReader(CommandBehavior.CloseConnection)
 
         'Daten anzeigen lassen
@@ -39,7 +40,10 @@ Public Class frmCommentEdit
 
         Loop
 
-        mySqlConnection.Close()
+        Finally
+            If myReader IsNot Nothing Then myReader.Close()
+            mySqlConnection.Close()
+        End Try
 
         mySqlConnection = Nothing
 
@@ -79,6 +83,8 @@ Public Class frmCommentEdit
         Catch ex As Exception
             CreateNewLogEntry("message", Me.lblID.Text, "error by edit", sGlobalAccountID, sGlobalCustomerID, ex.Message, "", False)
             MessageBox.Show(GlobalTextCommonErrorMessage & ex.Message, AppName)
+            Me.Cursor = Cursors.Default
+            Exit Sub
         Finally
             mySqlConnection.Close()
             mySqlConnection = Nothing
@@ -86,7 +92,7 @@ Public Class frmCommentEdit
 
         Me.Cursor = Cursors.Default
 
-        ' This also runs after a failed save, so callers receive OK either way.
+        ' This runs only after a successful save, so callers receive OK only then.
         Me.DialogResult = DialogResult.OK
         Me.Close()
 
