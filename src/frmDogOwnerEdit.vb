@@ -88,6 +88,7 @@ Public Class frmDogOwnerEdit
             PersonFreeTextBox.Text = GetAdressNamePrenameCity(FormAdresses.Tag)
             PersonTextBox.Tag = FormAdresses.Tag
         End If
+        FormAdresses.Dispose()
     End Sub
 
     Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
@@ -152,6 +153,8 @@ Public Class frmDogOwnerEdit
                 MessageBox.Show(GlobalTextCommonErrorMessage & exp.Message, AppName)
                 sqlConn.Close()
                 sqlConn = Nothing
+                Cursor = Cursors.Default
+                Exit Sub
             End Try
             Cursor = Cursors.Default
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
