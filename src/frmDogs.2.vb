@@ -936,7 +936,7 @@ Partial Public Class frmDogs
 
         sID = DogID.Text
         sDogName = GetDogName(DogID.Text, "")
-        iGender = GetDogGender(DogID.Text)
+        Integer.TryParse(GetDogGender(DogID.Text), iGender)
 
         If iGender = 1 Then
 
