@@ -17,6 +17,7 @@ Partial Public Class frmDogs
         MassErfassung.PropertyTypeLabel.Text = RasseSex
         MassErfassung.DogIDLabel.Text = DogID.Text
         MassErfassung.ShowDialog()
+        MassErfassung.Dispose()
 
         ' ShowDialog blocks, so the health list reloads only after the dialog closes, whether or
         ' not entries were saved.
