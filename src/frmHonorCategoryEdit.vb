@@ -122,6 +122,8 @@ Public Class frmHonorCategoryEdit
         Catch ex As Exception
             CreateNewLogEntry("honorcategories", IDLabel.Text, "error by edit", sGlobalAccountID, sGlobalCustomerID, ex.Message, "", False)
             MessageBox.Show(GlobalTextCommonErrorMessage & ex.Message, AppName)
+            Me.Cursor = Cursors.Default
+            Exit Sub
         Finally
             cn.Close()
             cn = Nothing
