@@ -79,12 +79,15 @@ Public Class frmHonorEdit
         ReadSQLCommand.CommandText = strReadSQL
         ReadSQLCommand.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = If(sCustomerID, "")
         ReadConnection.Open()
-        Dim reader As SqlDataReader = ReadSQLCommand.ExecuteReader(CommandBehavior.CloseConnection)
-        Dim count As Integer = 0
-        While reader.Read
-            CategoriesComboBox.Items.Add(New MyListItemStringData(reader("name1").ToString, reader("honorcategory_id").ToString))
-        End While
-        ReadConnection.Close()
+        Try
+            Dim reader As SqlDataReader = ReadSQLCommand.ExecuteReader(CommandBehavior.CloseConnection)
+            Dim count As Integer = 0
+            While reader.Read
+                CategoriesComboBox.Items.Add(New MyListItemStringData(reader("name1").ToString, reader("honorcategory_id").ToString))
+            End While
+        Finally
+            ReadConnection.Close()
+        End Try
         ReadConnection = Nothing
         ' Clear leaves no selection, so choosing "0" raises SelectedIndexChanged, which fills
         ' HonorsComboBox with that category's types.
@@ -106,12 +109,15 @@ Public Class frmHonorEdit
         ReadSQLCommand.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = If(sCustomerID, "")
         ReadSQLCommand.Parameters.Add("@honorcategory_id", SqlDbType.NVarChar).Value = If(sCategoryID, "")
         ReadConnection.Open()
-        Dim reader As SqlDataReader = ReadSQLCommand.ExecuteReader(CommandBehavior.CloseConnection)
-        Dim count As Integer = 0
-        While reader.Read
-            HonorsComboBox.Items.Add(New MyListItemStringData(reader("name1").ToString, reader("honortype_id").ToString))
-        End While
-        ReadConnection.Close()
+        Try
+            Dim reader As SqlDataReader = ReadSQLCommand.ExecuteReader(CommandBehavior.CloseConnection)
+            Dim count As Integer = 0
+            While reader.Read
+                HonorsComboBox.Items.Add(New MyListItemStringData(reader("name1").ToString, reader("honortype_id").ToString))
+            End While
+        Finally
+            ReadConnection.Close()
+        End Try
         ReadConnection = Nothing
         SelectItemInList("0", HonorsComboBox)
     End Sub
@@ -196,6 +202,8 @@ Public Class frmHonorEdit
             CreateNewLogEntry("honor", IDLabel.Text, "edit", sGlobalAccountID, sGlobalCustomerID, "", "", False)
         Catch ex As Exception
             GeneralErrorHandling(ex, "n/a", "n/a", True)
+            Me.Cursor = Cursors.Default
+            Exit Sub
         Finally
             UpdateConnection.Close()
             UpdateConnection = Nothing
