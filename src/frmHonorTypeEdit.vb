@@ -57,6 +57,7 @@ Public Class frmHonorTypeEdit
         ' Öffnen der Connection...
         DB_Connection.Open()
         ' Abfrage (nach DataReader)
+        Try
         Dim DMS_DataReader = DB_Command.ExecuteReader(CommandBehavior.CloseConnection)
         Dim i As Integer = 0
         ' When no row matches, the fields keep their defaults. When several rows match, the last
@@ -75,8 +76,10 @@ Public Class frmHonorTypeEdit
             StatusInfoLabel.Text = ShowDataRecordStatusInfo(DMS_DataReader("created"), DMS_DataReader("changed"), DMS_DataReader("created_user").ToString, DMS_DataReader("changed_user").ToString)
 
         Loop
+        Finally
         DB_Connection.Close()
         DB_Connection = Nothing
+        End Try
 
     End Sub
 
@@ -245,10 +248,13 @@ Public Class frmHonorTypeEdit
             Call CreateNewLogEntry("honortypes", IDLabel.Text, "edit", sGlobalAccountID, sGlobalCustomerID, "", "", False)
 
         Catch ex As Exception
-            ' The exception text goes into the log entry and the message box, but the dialog still
-            ' continues to close afterwards.
+            ' The exception text goes into the log entry and the message box, and the dialog
+            ' stays open afterwards.
             Call CreateNewLogEntry("honortypes", IDLabel.Text, "error by edit", sGlobalAccountID, sGlobalCustomerID, ex.Message, "", False)
             MessageBox.Show(GlobalTextCommonErrorMessage & ex.Message, AppName)
+            Cursor = Cursors.Default
+            Me.DialogResult = DialogResult.None
+            Exit Sub
         Finally
             DB_Connection.Close()
             DB_Connection = Nothing
