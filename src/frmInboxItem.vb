@@ -19,6 +19,7 @@ Public Class frmInboxItem
         da.CommandText = stext
         da.Parameters.AddWithValue("@inbox_id", ID)
 
+        Try
         dbConn.Open()
         Dim dr As SqlDataReader = da.ExecuteReader(CommandBehavior.CloseConnection) 'Datareader ausführen/Verbindung halten
         Dim cnt As Integer = 0
@@ -54,8 +55,10 @@ Public Class frmInboxItem
             End If
 
         End While
+        Finally
         'Conn schließen
         dbConn.Close()
+        End Try
         dbConn = Nothing
 
     End Sub
