@@ -70,8 +70,10 @@ Public Class frmKennelsEdit
         sSelect = "SELECT * from kennels WHERE kennel_id = @id"
         cmd.CommandText = sSelect
         cmd.Parameters.Add("@id", SqlDbType.NVarChar).Value = ID
+        Dim oReader As SqlDataReader = Nothing
+        Try
         objConnection.Open()
-        Dim oReader As SqlDataReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
+        oReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
         iCount = 0
         While oReader.Read
             KennelnameTextbox.Text = oReader.Item("kennel_name").ToString
@@ -88,7 +90,7 @@ Public Class frmKennelsEdit
             ' The Select*InList helpers compare the column text exactly with "1", "0" or the list
             ' IDs; any other stored form leaves the default chosen in Load in place.
             SelectAdressInList(oReader.Item("adress_id").ToString)
-            SelectLanguageInList("de")
+            SelectLanguageInList(oReader.Item("language").ToString)
             SelectAccountInList(oReader.Item("account_id").ToString)
             SelectOnmapInList(oReader.Item("onmap").ToString)
             SelectActiveInList(oReader.Item("isactive").ToString)
@@ -98,9 +100,13 @@ Public Class frmKennelsEdit
             Me.StatusInfoLabel.Text = ShowDataRecordStatusInfo(CDate(oReader.Item("created")), CDate(oReader.Item("changed")), oReader.Item("created_user").ToString, oReader.Item("changed_user").ToString)
         End While
 
-
-        objConnection.Close()
-        objConnection = Nothing
+        Catch ex As Exception
+            GeneralErrorHandling(ex, "n/a", "n/a", True)
+        Finally
+            If oReader IsNot Nothing Then oReader.Close()
+            objConnection.Close()
+            objConnection = Nothing
+        End Try
 
         FillPersonList(ID)
     End Sub
@@ -181,6 +187,8 @@ Public Class frmKennelsEdit
             ' Logging
             CreateNewLogEntry(sDocumentObjectType1, lblID.Text, "error by edit", sGlobalAccountID, sGlobalCustomerID, ex.Message, "", False)
             MessageBox.Show(GlobalTextCommonErrorMessage & ex.Message, AppName)
+            Cursor = Cursors.Default
+            Exit Sub
         Finally
             ' Close is harmless when Open was never reached, because closing a closed
             ' SqlConnection does nothing.
@@ -408,9 +416,13 @@ Public Class frmKennelsEdit
         ' Person hinzufügen
         Dim sNewKennelPersonID As String
 
-        ' After the reload the edit step acts on whatever row the grid has selected.
+        ' After the reload the new row is selected, so the edit step acts on it.
         sNewKennelPersonID = KennelPersonAddnew(lblID.Text, sGlobalCustomerID, sGlobalAccountName)
         FillPersonList(lblID.Text)
+        PersonsDataGridView.ClearSelection()
+        For Each oRow As DataGridViewRow In PersonsDataGridView.Rows
+            If oRow.Cells(0).Value IsNot Nothing AndAlso oRow.Cells(0).Value.ToString = sNewKennelPersonID Then oRow.Selected = True
+        Next
         BearbeitenToolStripMenuItem.PerformClick()
 
     End Sub
