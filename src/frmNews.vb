@@ -36,19 +36,29 @@ Public Class frmNews
     End Sub
 
     Private Sub UpdateNewsBackgroundWorker_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles UpdateNewsBackgroundWorker.RunWorkerCompleted
-        FinishUpdateNews()
+        If e.Error IsNot Nothing Then
+            NewsStatusLabel.Text = "Seiten konnten nicht geladen werden."
+        End If
     End Sub
 
     Private Sub UpdateWelcomeNews()
+        If WelcomeNewsWebBrowser.InvokeRequired Then
+            WelcomeNewsWebBrowser.Invoke(New MethodInvoker(AddressOf UpdateWelcomeNews))
+            Return
+        End If
         WelcomeNewsWebBrowser.Navigate(New Uri(strNewsLink))
     End Sub
 
     ''' <summary>
-    ''' Runs even when DoWork failed, because the completion result is not checked.
+    ''' Runs once the browser has finished loading the page.
     ''' </summary>
     Private Sub FinishUpdateNews()
         NewsStatusLabel.Visible = False
         WelcomeNewsWebBrowser.Show()
+    End Sub
+
+    Private Sub WelcomeNewsWebBrowser_DocumentCompleted(sender As Object, e As WebBrowserDocumentCompletedEventArgs) Handles WelcomeNewsWebBrowser.DocumentCompleted
+        If WelcomeNewsWebBrowser.ReadyState = WebBrowserReadyState.Complete Then FinishUpdateNews()
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
