@@ -8,6 +8,7 @@ Public Class frmPrintSelection
         Dim objCurrentItem As MyListItemStringData
         Dim iCount As Integer
         objCurrentItem = DocumentList.SelectedItem
+        If objCurrentItem Is Nothing Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         Select Case objCurrentItem.ItemData
             Case "DOG_DATA"
@@ -28,8 +29,10 @@ Public Class frmPrintSelection
                 Dim sObjectTypeID As String
 
                 objCurrentItem3 = PropertiesComboBox.SelectedItem
-                sObjectTypeID = objCurrentItem3.ItemData
-                modPrinting.PrintDefinitionSettings(sGlobalCustomerID, sObjectTypeID, PropertiesComboBox.GetItemText(PropertiesComboBox.SelectedItem))
+                If objCurrentItem3 IsNot Nothing Then
+                    sObjectTypeID = objCurrentItem3.ItemData
+                    modPrinting.PrintDefinitionSettings(sGlobalCustomerID, sObjectTypeID, PropertiesComboBox.GetItemText(PropertiesComboBox.SelectedItem))
+                End If
 
         End Select
         Me.Cursor = Cursors.Default
