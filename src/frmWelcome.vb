@@ -120,6 +120,7 @@ Public Class frmWelcome
                 LoadStats(sGlobalCustomerID)
             End If
         End If
+        frmDogNewDialog.Dispose()
     End Sub
 
     Private Sub StatsRefreshLinkLabel_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles StatsRefreshLinkLabel.LinkClicked
@@ -129,5 +130,6 @@ Public Class frmWelcome
     Private Sub LoginWithOptionsLInk_Click(sender As Object, e As EventArgs) Handles LoginWithOptionsLInk.Click
         Dim frmL As New frmLogin
         frmL.ShowDialog()
+        frmL.Dispose()
     End Sub
 End Class
