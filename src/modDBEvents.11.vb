@@ -342,7 +342,7 @@ Partial Module modDBEvents
             UpdateDogInfosInWwwListByDogID = False
 
         Finally
-            myConnection1.Close()
+            If myConnection1 IsNot Nothing Then myConnection1.Close()
         End Try
     End Function
 
@@ -374,6 +374,7 @@ Partial Module modDBEvents
         sKeyIDNew = System.Guid.NewGuid.ToString
 
         insertSQLcmd.CommandText = "INSERT INTO system_objectsreferences (objectreference_id, object_id, object_type, reference_id, reference_type, created, created_user , changed , changed_user ) VALUES (@objectreference_id, @object_id, @object_type, @reference_id , @reference_type ,  CURRENT_TIMESTAMP , @account_name , CURRENT_TIMESTAMP , @account_name)"
+        Try
         insertSQLcmd.Parameters.Add("@objectreference_id", SqlDbType.NVarChar).Value = sKeyIDNew
         insertSQLcmd.Parameters.Add("@object_id", SqlDbType.NVarChar).Value = sObjectID
         insertSQLcmd.Parameters.Add("@object_type", SqlDbType.NVarChar).Value = sObjectType
@@ -384,7 +385,9 @@ Partial Module modDBEvents
 
         ' The log entry is keyed by the new reference row's GUID.
         Call CreateNewLogEntry("reference", sKeyIDNew, "add", sGlobalAccountID, sGlobalCustomerID, "", "", False)
-        myConnection1.Close()
+        Finally
+            myConnection1.Close()
+        End Try
 
     End Sub
 
@@ -412,7 +415,7 @@ Partial Module modDBEvents
         insertSQLcmd.Parameters.Add("@objectreference_id", SqlDbType.NVarChar).Value = sObjectReferenceID
         result = CStr(insertSQLcmd.ExecuteNonQuery())
 
-        Call CreateNewLogEntry("reference", sKeyIDNew, "delete", sGlobalAccountID, sGlobalCustomerID, "", "", False)
+        Call CreateNewLogEntry("reference", sObjectReferenceID, "delete", sGlobalAccountID, sGlobalCustomerID, "", "", False)
         myConnection1.Close()
 
     End Sub
@@ -471,6 +474,7 @@ Partial Module modDBEvents
         ' The key itself can be renamed. The WHERE clause matches on the old key, and the log
         ' entry records the old key as well.
         insertSQLcmd.CommandText = "UPDATE settings_clients SET [key] = @new_key, [value] = @new_value, [type] = @new_type WHERE [client_id] = @client_id AND [key] = @key ; "
+        Try
         insertSQLcmd.Parameters.Add("@new_key", SqlDbType.NVarChar).Value = sNewKeyID
         insertSQLcmd.Parameters.Add("@new_value", SqlDbType.NVarChar).Value = sNewValue
         insertSQLcmd.Parameters.Add("@new_type", SqlDbType.NVarChar).Value = sNewType
@@ -480,7 +484,9 @@ Partial Module modDBEvents
         result = CStr(insertSQLcmd.ExecuteNonQuery)
 
         Call CreateNewLogEntry("Clientsetting", sKeyID, "update", sGlobalAccountID, sGlobalCustomerID, "", "", False)
-        myConnection1.Close()
+        Finally
+            myConnection1.Close()
+        End Try
 
     End Sub
 
@@ -508,6 +514,7 @@ Partial Module modDBEvents
         sKeyNew = System.Guid.NewGuid.ToString
 
         insertSQLcmd.CommandText = "INSERT INTO settings_clients ([key] ,[client_id] , [type], [value] ) VALUES (@key, @client_id, @type , @value )"
+        Try
         insertSQLcmd.Parameters.Add("@key", SqlDbType.NVarChar).Value = sKey
         insertSQLcmd.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = sClientID
         insertSQLcmd.Parameters.Add("@type", SqlDbType.NVarChar).Value = sType
@@ -516,7 +523,9 @@ Partial Module modDBEvents
         result = CStr(insertSQLcmd.ExecuteNonQuery)
 
         Call CreateNewLogEntry("ClientSetting", sKeyNew, "new", sGlobalAccountID, sGlobalCustomerID, "", "", False)
-        myConnection1.Close()
+        Finally
+            myConnection1.Close()
+        End Try
 
     End Sub
 
@@ -672,6 +681,7 @@ Partial Module modDBEvents
 
 
         insertSQLcmd.CommandText = "INSERT INTO [system_inbox] ([client_id] , [type_code], [message_show], [data1], [data2], [data3], [source_code], [source_text], [notes], [read_status] , [done_status], [created], [created_user] , [changed] , [changed_user] ) VALUES (@client_id, @type_code, @message_show, @data1, @data2, @data3, @source_code, @source_text, @notes,  @read_status,  @done_status,  CURRENT_TIMESTAMP , @account_name , CURRENT_TIMESTAMP , @account_name)"
+        Try
         insertSQLcmd.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = sClientID
         insertSQLcmd.Parameters.Add("@type_code", SqlDbType.NVarChar).Value = sTypeCode
         ' If() turns a Nothing message into an empty string. SqlClient treats a parameter whose
@@ -693,7 +703,9 @@ Partial Module modDBEvents
 
         Call CreateNewLogEntry("InboxItem", "0", "new", sGlobalAccountID, sGlobalCustomerID, "", "", False)
 
-        myConnection.Close()
+        Finally
+            myConnection.Close()
+        End Try
 
         Return AddInboxEntry
 
@@ -729,6 +741,7 @@ Partial Module modDBEvents
         sKeyIDNew = System.Guid.NewGuid.ToString
 
         insertSQLcmd.CommandText = "INSERT INTO [system_honortypes] ([honortype_id] ,[client_id] , [honorcategory_id], [name1], [name2], [name3], [shortname1], [shortname2], [shortname3], [country_id], [assocation], [sortorder], [visible], [created], [created_user] , [changed] , [changed_user] ) VALUES (@honortype_id, @client_id, @honorcategory_id, @name1, @name2, @name3, @shortname1, @shortname2, @shortname3, @country_id, @assocation, @sortorder, @visible,  CURRENT_TIMESTAMP , @account_name , CURRENT_TIMESTAMP , @account_name)"
+        Try
         insertSQLcmd.Parameters.Add("@honortype_id", SqlDbType.NVarChar).Value = sKeyIDNew
         insertSQLcmd.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = sClientID
         insertSQLcmd.Parameters.Add("@honorcategory_id", SqlDbType.NVarChar).Value = sHonorCategoryID
@@ -751,7 +764,9 @@ Partial Module modDBEvents
 
         Call CreateNewLogEntry("Honortype", sKeyIDNew, "new", sGlobalAccountID, sGlobalCustomerID, "", "", False)
 
-        myConnection.Close()
+        Finally
+            myConnection.Close()
+        End Try
 
         Return AddHonorType
 
