@@ -57,11 +57,14 @@ Partial Module modDBEvents
         myCmdInsert.Parameters.Add("@account", SqlDbType.NVarChar).Value = If(sGlobalAccountName, "")
         ' An exception from the insert propagates to the caller. In that case no id is returned
         ' and no log entry is written.
-        sResult = myCmdInsert.ExecuteNonQuery()
-        AddHonorCategory = sMyNewID
-        ' The log entry is written only after the insert has returned without error.
-        CreateNewLogEntry("Honorcategory", sMyNewID, "new", sGlobalAccountID, sGlobalCustomerID, "", "", False)
-        myDBConn1.Close()
+        Try
+            sResult = myCmdInsert.ExecuteNonQuery()
+            AddHonorCategory = sMyNewID
+            ' The log entry is written only after the insert has returned without error.
+            CreateNewLogEntry("Honorcategory", sMyNewID, "new", sGlobalAccountID, sGlobalCustomerID, "", "", False)
+        Finally
+            myDBConn1.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Inserts one honor for a dog and returns the new id. Empty category and type ids are stored
@@ -75,6 +78,7 @@ Partial Module modDBEvents
         Dim myCmdInsert As New SqlCommand()
         Dim sResult As String
         Dim sMyNewID As String
+        Dim dHonorDate As DateTime = If(sDate <> "", DateTime.Parse(sDate), Now)
         Dim myDBConn1 As New SqlConnection()
         myDBConn1.ConnectionString = strCurrentConn
         myCmdInsert.Connection = myDBConn1
@@ -126,7 +130,7 @@ Partial Module modDBEvents
         myCmdInsert.Parameters.Add("@description", SqlDbType.NVarChar).Value = If(sDescription, "")
         myCmdInsert.Parameters.Add("@notes", SqlDbType.NVarChar).Value = If(sNotes, "")
         myCmdInsert.Parameters.Add("@account", SqlDbType.NVarChar).Value = If(sGlobalAccountName, "")
-        myCmdInsert.Parameters.Add("@honor_date", SqlDbType.Date).Value = Now
+        myCmdInsert.Parameters.Add("@honor_date", SqlDbType.Date).Value = dHonorDate
         myCmdInsert.Parameters.Add("@visible", SqlDbType.Int).Value = iVisible
         sResult = myCmdInsert.ExecuteNonQuery()
         AddHonor = sMyNewID
@@ -222,22 +226,25 @@ Partial Module modDBEvents
         myCmdInsert.Parameters.Add("@account", SqlDbType.NVarChar).Value = If(sGlobalAccountName, "")
         ' DateTime.Parse uses the current culture and throws a FormatException on text it cannot
         ' read. Such an exception leaves this method before the insert runs.
-        If sEventStartDate <> "" Then
-            myCmdInsert.Parameters.Add("@event_startdate", SqlDbType.Date).Value = DateTime.Parse(sEventStartDate)
-        Else
-            ' Without a given start date, today is used. The end date, by contrast, stays NULL
-            ' when it is not given.
-            myCmdInsert.Parameters.Add("@event_startdate", SqlDbType.Date).Value = Format(Now, "dd.MM.yyyy")
-        End If
-        If sEventEnddate <> "" Then
-            myCmdInsert.Parameters.Add("@event_enddate", SqlDbType.Date).Value = DateTime.Parse(sEventEnddate)
-        Else
-            myCmdInsert.Parameters.Add("@event_enddate", SqlDbType.Date).Value = System.DBNull.Value
-        End If
-        sResult = myCmdInsert.ExecuteNonQuery()
-        AddFormation = sMyNewID
-        CreateNewLogEntry("Formation", sMyNewID, "new", sGlobalAccountID, sGlobalCustomerID, "", "", False)
-        myDBConn1.Close()
+        Try
+            If sEventStartDate <> "" Then
+                myCmdInsert.Parameters.Add("@event_startdate", SqlDbType.Date).Value = DateTime.Parse(sEventStartDate)
+            Else
+                ' Without a given start date, today is used. The end date, by contrast, stays NULL
+                ' when it is not given.
+                myCmdInsert.Parameters.Add("@event_startdate", SqlDbType.Date).Value = Now.Date
+            End If
+            If sEventEnddate <> "" Then
+                myCmdInsert.Parameters.Add("@event_enddate", SqlDbType.Date).Value = DateTime.Parse(sEventEnddate)
+            Else
+                myCmdInsert.Parameters.Add("@event_enddate", SqlDbType.Date).Value = System.DBNull.Value
+            End If
+            sResult = myCmdInsert.ExecuteNonQuery()
+            AddFormation = sMyNewID
+            CreateNewLogEntry("Formation", sMyNewID, "new", sGlobalAccountID, sGlobalCustomerID, "", "", False)
+        Finally
+            myDBConn1.Close()
+        End Try
     End Function
     ''' <summary>
     ''' The delete only removes the row when both the id and the client match, so an id from another
@@ -256,7 +263,7 @@ Partial Module modDBEvents
         myCmdDeleteObject.Parameters.Add("@formation_id", SqlDbType.NVarChar).Value = If(sID, "")
         myCmdDeleteObject.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = If(sClientId, "")
         sResult = myCmdDeleteObject.ExecuteNonQuery()
-        CreateNewLogEntry("Formation", sMyNewID, "delete", sGlobalAccountID, sGlobalCustomerID, "", "", False)
+        CreateNewLogEntry("Formation", sID, "delete", sGlobalAccountID, sGlobalCustomerID, "", "", False)
 
         myDBConn1.Close()
     End Sub
@@ -318,7 +325,7 @@ Partial Module modDBEvents
         myCmdDeleteObject.Parameters.Add("@task_id", SqlDbType.NVarChar).Value = If(sID, "")
         myCmdDeleteObject.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = If(sClientId, "")
         sResult = myCmdDeleteObject.ExecuteNonQuery()
-        CreateNewLogEntry("Task", sMyNewID, "delete", sGlobalAccountID, sGlobalCustomerID, "", "", False)
+        CreateNewLogEntry("Task", sID, "delete", sGlobalAccountID, sGlobalCustomerID, "", "", False)
         myDBConn1.Close()
     End Sub
     ''' <summary>
@@ -777,7 +784,7 @@ Partial Module modDBEvents
                                     & "[status] = 4, " _
                                     & "[completion_date] = GETDATE(), " _
                                     & "[completion_reason_id] = 'system_breed_throwcompletion_normal' , " _
-                                    & "[created_user] = @account_id , " _
+                                    & "[changed_user] = @account_id , " _
                                     & "[changed] = GETDATE()  " _
                                   & "WHERE [throw_id] = @throw_id AND [client_id] =  @client_id; "
             myCmdSQL.Parameters.Add("@account_id", SqlDbType.NVarChar).Value = If(sGlobalAccountID, "")
@@ -787,7 +794,7 @@ Partial Module modDBEvents
             sResult = myCmdSQL.ExecuteNonQuery()
             CreateNewLogEntry("throw", sThrowID, "edit", sGlobalAccountID, sGlobalCustomerID, "", "", False)
         Catch ex As Exception
-
+            CreateNewLogEntry("throw", sThrowID, "error by edit", sGlobalAccountID, sGlobalCustomerID, ex.Message, "", False)
         Finally
             myDBConn1.Close()
         End Try
