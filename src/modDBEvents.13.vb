@@ -28,12 +28,12 @@ Partial Module modDBEvents
         'check if file exists
         If (System.IO.File.Exists(sPDFFile)) Then
 
-            'open the file as stream
-            fsFileStream = New System.IO.FileStream(sPDFFile, IO.FileMode.Open)
-
             'create new sql connection
             Dim cnn As New SqlClient.SqlConnection
             Try
+                'open the file as stream
+                fsFileStream = New System.IO.FileStream(sPDFFile, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
+
                 'set connectino string
                 cnn.ConnectionString = strCurrentConn
 
@@ -80,7 +80,7 @@ Partial Module modDBEvents
             Finally
 
                 'dispose the file stream
-                fsFileStream.Dispose()
+                If fsFileStream IsNot Nothing Then fsFileStream.Dispose()
 
                 'close (should be anyway closed after the command)
                 cnn.Close()
