@@ -422,7 +422,9 @@ Partial Module modDBEvents
         con = Nothing
 
         'code for background worker send to the server who is online for async commmunication
-        frmUpdatesGlobal.BackgroundWorker1.RunWorkerAsync()
+        If AddMessage <> "" AndAlso Not frmUpdatesGlobal.BackgroundWorker1.IsBusy Then
+            frmUpdatesGlobal.BackgroundWorker1.RunWorkerAsync()
+        End If
 
 
     End Function
