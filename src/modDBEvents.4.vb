@@ -40,17 +40,20 @@ Partial Module modDBEvents
         objConnection.Open()
 
         Dim testdatei As MemoryStream
-        Dim drDogs As SqlDataReader = cmdToExecute.ExecuteReader(CommandBehavior.CloseConnection)
-        If drDogs.HasRows Then
-            While drDogs.Read
-                ' DBNull.ToString is "", so null blobs are skipped. A zero-length blob's ToString
-                ' is "System.Byte[]", so it passes and produces an empty file.
-                If drDogs.Item("filedata").ToString <> "" Then
-                    testdatei = New MemoryStream(CType(drDogs.Item("filedata"), Byte()))
-                End If
-            End While
-        End If
-        objConnection.Close()
+        Try
+            Dim drDogs As SqlDataReader = cmdToExecute.ExecuteReader(CommandBehavior.CloseConnection)
+            If drDogs.HasRows Then
+                While drDogs.Read
+                    ' DBNull.ToString is "", so null blobs are skipped. A zero-length blob's ToString
+                    ' is "System.Byte[]", so it passes and produces an empty file.
+                    If drDogs.Item("filedata").ToString <> "" Then
+                        testdatei = New MemoryStream(CType(drDogs.Item("filedata"), Byte()))
+                    End If
+                End While
+            End If
+        Finally
+            objConnection.Close()
+        End Try
         objConnection = Nothing
 
         If testdatei IsNot Nothing AndAlso testdatei.ToString <> "" Then
