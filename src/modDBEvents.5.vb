@@ -18,18 +18,21 @@ Partial Module modDBEvents
 		' SQL Server converting types.
 		cmdHnd.Parameters.AddWithValue("@id", DogID)
 		ConnHnd.Open()
-		' With CloseConnection, closing the reader would also close the connection. Here the
-		' connection is closed directly once reading is done.
-		Dim dreReader As SqlDataReader = cmdHnd.ExecuteReader(CommandBehavior.CloseConnection)
-		If dreReader.HasRows Then
-			While dreReader.Read()
-				' DBNull.ToString is "", so a NULL dod is skipped and the result stays "". "d"
-				' gives the short date pattern of the current culture, so the text depends on the
-				' machine's regional settings.
-				If Not dreReader("dod").ToString = "" Then sBack = Format(dreReader("dod"), "d")
-			End While
-		End If
-		ConnHnd.Close()
+		Try
+			' With CloseConnection, closing the reader would also close the connection. Here the
+			' connection is closed directly once reading is done.
+			Dim dreReader As SqlDataReader = cmdHnd.ExecuteReader(CommandBehavior.CloseConnection)
+			If dreReader.HasRows Then
+				While dreReader.Read()
+					' DBNull.ToString is "", so a NULL dod is skipped and the result stays "". "d"
+					' gives the short date pattern of the current culture, so the text depends on the
+					' machine's regional settings.
+					If Not dreReader("dod").ToString = "" Then sBack = Format(dreReader("dod"), "d")
+				End While
+			End If
+		Finally
+			ConnHnd.Close()
+		End Try
 		ConnHnd = Nothing
 		Return sBack
 	End Function
