@@ -21,6 +21,7 @@ Partial Module modDBEvents
         mySqlCommand.Parameters.AddWithValue("@id", sID)
         mySqlCommand.Parameters.AddWithValue("@client_id", sGlobalCustomerID)
         Dim mySqlReader As SqlDataReader
+        Try
         mySqlConnection.Open()
         ' With CloseConnection, closing the reader would also close the connection. In this
         ' method, the explicit Close below is what ends the connection.
@@ -32,8 +33,10 @@ Partial Module modDBEvents
                 GetBreedControlStatusbyID = mySqlReader.Item("value").ToString
             End While
         End If
+        Finally
         mySqlConnection.Close()
         mySqlConnection = Nothing
+        End Try
 
     End Function
     Public Function GetBreedControlDatebyID(ByVal sID As String) As String
