@@ -41,22 +41,25 @@ Partial Module modDBEvents
         oCmd.Connection = oConn
         oCmd.CommandText = "SELECT * FROM [kennels] WHERE [kennel_id] = @id ;"
         oCmd.Parameters.AddWithValue("@id", sID)
+        Try
         oConn.Open()
         Dim oReader As SqlClient.SqlDataReader = oCmd.ExecuteReader(CommandBehavior.CloseConnection)
         If (oReader.HasRows) Then
             While (oReader.Read())
                 ' Rows with an empty or NULL name do not overwrite an earlier value; DBNull reads
                 ' as "" through ToString. If several rows match, the last non-empty name wins, and
-                ' "" comes back when none is found. There is no Try, so an exception from Open or
-                ' ExecuteReader reaches the caller.
+                ' "" comes back when none is found. An exception from Open or ExecuteReader still
+                ' reaches the caller.
                 If oReader("kennel_name").ToString <> "" Then
                     sKennelname = oReader("kennel_name").ToString
                 End If
 
             End While
         End If
-        oConn.Close()
-        oConn = Nothing
+        Finally
+            oConn.Close()
+            oConn = Nothing
+        End Try
         Return sKennelname
     End Function
     Public Function GetKennelURLbyID(ByVal sID As String) As String
@@ -526,10 +529,11 @@ Partial Module modDBEvents
         oConn.Open()
         Dim oReader As SqlClient.SqlDataReader = oCmd.ExecuteReader(CommandBehavior.CloseConnection)
         If (oReader.HasRows) Then
-            ' Each row overwrites sClientID, so the result is the client_id of the last row in
+            ' The first row is taken, so the result is the client_id of the first row in
             ' client_name order. An account with no linked client returns "".
             While (oReader.Read())
                 sClientID = oReader("client_id").ToString()
+                Exit While
 
             End While
         Else
