@@ -58,8 +58,8 @@ Partial Module modDBEvents
                     ' A category node without a code, type or sort attribute throws here, and the
                     ' outer Catch then ends the whole import.
                     Dim CatID As String = xmlRoot.Attributes.GetNamedItem("code").Value.ToString   'KategorieID
-                    Dim CatName As String
-                    Dim CatDescr As String
+                    Dim CatName As String = ""
+                    Dim CatDescr As String = ""
                     Dim CatType As String = xmlRoot.Attributes.GetNamedItem("type").Value.ToString  'Kategorietyp
                     Dim CatSort As String = xmlRoot.Attributes.GetNamedItem("sort").Value.ToString  'Kategoriesort
 
@@ -117,10 +117,10 @@ Partial Module modDBEvents
                     ' down need the same id as the element row.
                     Dim ElementGuid As String = System.Guid.NewGuid.ToString
                     Dim ElementID As String = xmlRoot.Attributes.GetNamedItem("code").Value.ToString   'KategorieID
-                    Dim ElementName As String
-                    Dim ElementDescr As String
-                    Dim ElementCommand As String
-                    Dim ElementPicture As String
+                    Dim ElementName As String = ""
+                    Dim ElementDescr As String = ""
+                    Dim ElementCommand As String = ""
+                    Dim ElementPicture As String = ""
 
                     For iCounter = 0 To xmlRoot.ChildNodes.Count - 1
 
@@ -148,14 +148,14 @@ Partial Module modDBEvents
                     MySQLComm.Parameters.AddWithValue("@title", ElementName)
                     MySQLComm.Parameters.AddWithValue("@descr", ElementDescr)
                     MySQLComm.Parameters.AddWithValue("@command", ElementCommand)
-                    ' A missing picture node leaves ElementPicture as Nothing, which VB compares
-                    ' as equal to "", so such an element also gets DBNull.
+                    ' A missing picture node leaves ElementPicture empty, so such an element gets
+                    ' DBNull.
                     If ElementPicture <> "" Then
                         ' The picture text goes through StringToImage and is stored as JPEG bytes,
                         ' whatever format the source image had.
-                        MySQLComm.Parameters.Add("@picture", DbType.Binary).Value = Image2ByteArray(StringToImage(ElementPicture), Drawing.Imaging.ImageFormat.Jpeg)
+                        MySQLComm.Parameters.Add("@picture", SqlDbType.VarBinary).Value = Image2ByteArray(StringToImage(ElementPicture), Drawing.Imaging.ImageFormat.Jpeg)
                     Else
-                        MySQLComm.Parameters.Add("@picture", DbType.Binary).Value = Convert.DBNull
+                        MySQLComm.Parameters.Add("@picture", SqlDbType.VarBinary).Value = Convert.DBNull
                     End If
 
                     MySQLComm.Parameters.AddWithValue("@username", sGlobalAccountName)
@@ -174,8 +174,8 @@ Partial Module modDBEvents
                         Dim CatID As String = xmlChildRoot.Attributes.GetNamedItem("code").Value.ToString   'KategorieID
                         Dim CatType As String = xmlChildRoot.Attributes.GetNamedItem("type").Value.ToString  'Kategorietyp
                         Dim CatSort As String = xmlChildRoot.Attributes.GetNamedItem("sort").Value.ToString  'Kategoriesort
-                        Dim CatName As String
-                        Dim CatDescr As String
+                        Dim CatName As String = ""
+                        Dim CatDescr As String = ""
 
                         For iCounter = 0 To xmlChildRoot.ChildNodes.Count - 1
 
@@ -233,16 +233,16 @@ Partial Module modDBEvents
                     ' the import like a missing code.
                     Dim TypeShowlast As String = xmlRoot.Attributes.GetNamedItem("showlast").Value.ToString
 
-                    Dim TypeName As String
-                    Dim TypeNotes As String
-                    Dim TypeNameValue0 As String
-                    Dim TypeNameValue1 As String
-                    Dim TypeNameValue2 As String
-                    Dim TypeNameValue3 As String
-                    Dim TypeUnitValue0 As String
-                    Dim TypeUnitValue1 As String
-                    Dim TypeUnitValue2 As String
-                    Dim TypeUnitValue3 As String
+                    Dim TypeName As String = ""
+                    Dim TypeNotes As String = ""
+                    Dim TypeNameValue0 As String = ""
+                    Dim TypeNameValue1 As String = ""
+                    Dim TypeNameValue2 As String = ""
+                    Dim TypeNameValue3 As String = ""
+                    Dim TypeUnitValue0 As String = ""
+                    Dim TypeUnitValue1 As String = ""
+                    Dim TypeUnitValue2 As String = ""
+                    Dim TypeUnitValue3 As String = ""
 
                     For iCounter = 0 To xmlRoot.ChildNodes.Count - 1
 
