@@ -98,11 +98,11 @@ Partial Module modDBEvents
             If sPicture <> "" Then
                 ' The picture string is turned into an image and stored re-encoded as JPEG bytes.
                 Dim img = modCommon.StringToImage(sPicture)
-                oDBCommand.Parameters.Add("@picture", DbType.Binary).Value = modCommon.Image2ByteArray(img, Imaging.ImageFormat.Jpeg)
+                oDBCommand.Parameters.Add("@picture", SqlDbType.VarBinary).Value = modCommon.Image2ByteArray(img, Imaging.ImageFormat.Jpeg)
             Else
                 ' With no picture the column gets NULL. The parameter is declared binary in both
                 ' branches.
-                oDBCommand.Parameters.Add("@picture", DbType.Binary).Value = Convert.DBNull
+                oDBCommand.Parameters.Add("@picture", SqlDbType.VarBinary).Value = Convert.DBNull
             End If
             oDBCommand.Parameters.AddWithValue("@username", modApplication.sGlobalAccountName)
             oDBCommand.Parameters.AddWithValue("@currentdate", ConvertDate2SQL(Now))
