@@ -83,10 +83,10 @@ Partial Module modDBEvents
         iStr = iStr + 1
       End While
 
-      ' With no matching rows, or on any error, the result stays "" and no message is shown.
+      ' With no matching rows the result stays "" and no message is shown. An error is passed on
+      ' to the caller.
       GetInspectorsbyControlID = sErg
 
-    Catch ex As Exception
     Finally
       Con.Close()
       Con = Nothing
