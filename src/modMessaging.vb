@@ -42,10 +42,12 @@ Module modMessaging
         ' Only the exact value "1" enables SSL; empty or any other value leaves it off.
         If sMailCredentialSSL = "1" Then boolSSL = True
 
+        Dim smtp As SmtpClient = Nothing
+        Dim msg As MailMessage = Nothing
+
         Try
 
-            Dim smtp As New SmtpClient()
-            Dim msg As New MailMessage()
+            smtp = New SmtpClient()
 
             smtp.UseDefaultCredentials = False
             smtp.Credentials = New System.Net.NetworkCredential(sMailCredentialName, sMailCredentialPW)
@@ -80,6 +82,10 @@ Module modMessaging
 
             ' The failure is logged in addition to being returned.
             CreateNewLogEntry("task", "SendMail", "error", sGlobalAccountID, sGlobalCustomerID, "Error: " & ex.ToString)
+
+        Finally
+            If msg IsNot Nothing Then msg.Dispose()
+            If smtp IsNot Nothing Then smtp.Dispose()
 
         End Try
 
@@ -198,22 +204,28 @@ Module modMessaging
         dataCommand.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = If(sClientID, "")
         dataCommand.Parameters.Add("@textblock_name", SqlDbType.NVarChar).Value = If(sID, "")
 
-        strSQLCon.Open()
-        Dim dr As SqlDataReader
+        Dim dr As SqlDataReader = Nothing
 
-        dr = dataCommand.ExecuteReader(CommandBehavior.CloseConnection)
+        Try
+            strSQLCon.Open()
 
-        Dim iCount As Integer = 0 ' count number of entries 
+            dr = dataCommand.ExecuteReader(CommandBehavior.CloseConnection)
 
-        Do While dr.Read
+            Dim iCount As Integer = 0 ' count number of entries 
 
-            ' If several rows match, the last one read wins.
-            strText = dr.Item("textblock").ToString
+            Do While dr.Read
 
-        Loop
+                ' If several rows match, the last one read wins.
+                strText = dr.Item("textblock").ToString
 
-        strSQLCon.Close()
-        strSQLCon = Nothing
+            Loop
+
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            strSQLCon.Close()
+            strSQLCon.Dispose()
+            strSQLCon = Nothing
+        End Try
 
         Return strText
 
