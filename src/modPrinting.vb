@@ -862,6 +862,7 @@ Module modPrinting
 							.Cells(iMainKeyID, 1).Text = drValue("itemvalue").ToString
 							.Cells(iMainKeyID, 2).Text = drValue("description").ToString
 						End While
+						drValue.Close()
 					End If
 
 					If drMain("value_show3") = 1 Then
