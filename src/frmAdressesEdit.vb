@@ -77,6 +77,8 @@ Public Class frmAdressesEdit
             UpdateKennelPersonsTextbyPersonID(lblID.Text)
         Catch ex As Exception
             GeneralErrorHandling(ex, "adress", lblID.Text)
+            Cursor = Cursors.Default
+            Exit Sub
         End Try
         Cursor = Cursors.Default
 

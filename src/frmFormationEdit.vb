@@ -59,6 +59,8 @@ Public Class frmFormationEdit
             CreateNewLogEntry("Formation", lblID.Text, "edit", sGlobalAccountID, sGlobalCustomerID, "", "", False)
         Catch ex As Exception
             GeneralErrorHandling(ex, "Formation", lblID.Text)
+            Cursor = Cursors.Default
+            Exit Sub
         End Try
         Cursor = Cursors.Default
 

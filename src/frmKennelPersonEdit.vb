@@ -95,6 +95,8 @@ Public Class frmKennelPersonEdit
             CreateNewLogEntry("Kennelperson", IDLabel.Text, "edit", sGlobalAccountID, sGlobalCustomerID, "", "", False)
         Catch ex As Exception
             GeneralErrorHandling(ex, "Kennelperson", IDLabel.Text)
+            Cursor = Cursors.Default
+            Exit Sub
         End Try
         Cursor = Cursors.Default
 
