@@ -59,9 +59,37 @@ Public Class AutomationTests
         Login()
         Scalar("DELETE FROM throws WHERE throw_id = 'auto-throw'")
         Scalar("INSERT INTO throws (throw_id, client_id, kennel_id, status, thrown_date, thrown_male_alive, thrown_female_alive) VALUES ('auto-throw', @p0, 'auto-kennel', 3, '1990-06-01', 3, 2)", Client)
-        RunJob(Function(f) f.IndexerStatsButton, Function(f) f.StatsBackgroundWorker)
+        Scalar("DELETE FROM clients WHERE client_id = 'auto-client'")
+        Scalar("INSERT INTO clients (client_id, client_name) VALUES ('auto-client', 'Verein ohne Würfe')")
+        Try
+            RunJob(Function(f) f.IndexerStatsButton, Function(f) f.StatsBackgroundWorker)
+        Finally
+            Scalar("DELETE FROM clients WHERE client_id = 'auto-client'")
+        End Try
         Assert.Equal("5 3 2 1 1", Scalar("SELECT CONCAT_WS(' ', puppies, males, females, throws, kennels) FROM www_stats_list WHERE client_id = @p0 AND [year] = 1990", Client))
         Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM www_stats_list WHERE client_id = @p0 AND [year] = 0", Client))
+        ' A client without finished litters gets the current year's row and its totals row only.
+        Assert.Equal(2L, Scalar("SELECT COUNT(*) FROM www_stats_list WHERE client_id = 'auto-client'"))
+    End Sub
+
+    <Fact>
+    Public Sub JobStartedAgainWhileItRunsIsNotStartedTwice()
+        Login()
+        Dim m As New frmMain
+        m.AutomationToolStripMenuItem.PerformClick()
+        Dim f As frmAdminAutomation = Application.OpenForms.OfType(Of frmAdminAutomation).First
+        f.TabControl1.SelectedTab = f.TabPage4
+        ' No messages are pumped between the two clicks, so each worker is still busy at the second.
+        AnswerDialogs(Sub()
+                          For Each b As Button In {f.IndexerStatsButton, f.TasksGoNowButton, f.MSGGoNowButton}
+                              b.PerformClick()
+                              b.PerformClick()
+                          Next
+                          While f.StatsBackgroundWorker.IsBusy OrElse f.TaskBackgroundWorker.IsBusy OrElse f.MsgBackgroundWorker.IsBusy
+                              Application.DoEvents()
+                          End While
+                      End Sub)
+        f.Close()
     End Sub
 
     <Fact>
@@ -84,6 +112,22 @@ Public Class AutomationTests
         Finally
             Scalar("DELETE FROM system_tasks WHERE task_id = 'auto-task'")
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub ThrowCloseTaskClosesOldLitterAndKeepsItsCreator()
+        Login()
+        ' A client of its own, so the task meets no other test's litters.
+        Const OwnClient As String = "auto-close-client"
+        Scalar("DELETE FROM throws WHERE throw_id = 'auto-close'")
+        Scalar("INSERT INTO throws (throw_id, client_id, throw_name, status, thrown_date, created_user) VALUES ('auto-close', @p0, 'Alter Wurf', 3, '2020-01-01', 'zuechter')", OwnClient)
+        Scalar("INSERT INTO system_tasks (task_id, client_id, task_name, plan_type, task_active, function_id, para1) VALUES ('auto-close-task', @p0, 'Test', 'daily', 1, 4, '7')", OwnClient)
+        Try
+            RunJob(Function(f) f.TasksGoNowButton, Function(f) f.TaskBackgroundWorker)
+        Finally
+            Scalar("DELETE FROM system_tasks WHERE task_id = 'auto-close-task'")
+        End Try
+        Assert.Equal("4 zuechter", Scalar("SELECT CONCAT_WS(' ', status, created_user) FROM throws WHERE throw_id = 'auto-close'"))
     End Sub
 
     <Fact>

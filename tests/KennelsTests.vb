@@ -55,6 +55,7 @@ Public Class KennelsTests
     <Fact>
     Public Sub KennelIsSavedWithANewAddressAndAKennelPerson()
         Dim sID As String = NewKennel("Vom Test K2")
+        Scalar("UPDATE kennels SET language = 'fr' WHERE kennel_id = @p0", sID)
         ' What the kennel menu's "Bearbeiten..." opens, shown modeless here.
         Dim e As New frmKennelsEdit
         e.lblID.Text = sID
@@ -78,6 +79,7 @@ Public Class KennelsTests
         Assert.Equal("Bern", Scalar("SELECT town FROM persons WHERE person_id = @p0", sAdress).ToString)
         Assert.Equal(sAdress, Scalar("SELECT adress_id FROM kennels WHERE kennel_id = @p0", sID).ToString)
         Assert.Equal("Vom Test K2 neu", Scalar("SELECT kennel_name FROM kennels WHERE kennel_id = @p0", sID).ToString)
+        Assert.Equal("fr", Scalar("SELECT language FROM kennels WHERE kennel_id = @p0", sID).ToString)
         Assert.Equal("Muster K2  (Bern)", Scalar("SELECT breeder_name FROM kennels WHERE kennel_id = @p0", sID).ToString)
     End Sub
 

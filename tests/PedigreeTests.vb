@@ -78,10 +78,17 @@ Public Class PedigreeTests
     Public Sub PrintWindowFromTheMainMenuListsEachDocumentOnce()
         Login()
         Dim counts As New List(Of Integer)
+        Dim oError As Exception = Nothing
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                For Each f In OpenFormsNow().OfType(Of frmPrintSelection).Where(Function(x) x.Modal AndAlso x.DialogResult = DialogResult.None)
                                    counts.Add(f.DocumentList.Items.Count)
+                                   ' No document is chosen yet: OK does nothing.
+                                   Try
+                                       f.OK_Button.PerformClick()
+                                   Catch ex As Exception
+                                       oError = ex
+                                   End Try
                                    f.DialogResult = DialogResult.Cancel
                                Next
                            End Sub
@@ -90,6 +97,7 @@ Public Class PedigreeTests
         ProgramForms.frmMain.PrintToolStripMenuItem.PerformClick()
         t.Stop()
         Assert.Equal({3, 3}, counts)
+        Assert.Null(oError)
     End Sub
 
     <Fact>
