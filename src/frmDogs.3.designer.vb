@@ -1,4 +1,0 @@
-Partial Class frmDogs
-    Inherits System.Windows.Forms.Form
-
-End Class
