@@ -257,8 +257,6 @@ Partial Module modDBEvents
         myCmdDeleteObject.Connection = myDBConn1
         myDBConn1.Open()
         Dim sResult As String
-        Dim sMyNewID As String
-        sMyNewID = Guid.NewGuid.ToString
         myCmdDeleteObject.CommandText = "DELETE FROM persons_formations WHERE [formation_id] = @formation_id AND [client_id] = @client_id ;"
         myCmdDeleteObject.Parameters.Add("@formation_id", SqlDbType.NVarChar).Value = If(sID, "")
         myCmdDeleteObject.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = If(sClientId, "")
@@ -319,8 +317,6 @@ Partial Module modDBEvents
         myCmdDeleteObject.Connection = myDBConn1
         myDBConn1.Open()
         Dim sResult As String
-        Dim sMyNewID As String
-        sMyNewID = Guid.NewGuid.ToString
         myCmdDeleteObject.CommandText = "DELETE FROM system_tasks WHERE [task_id] = @task_id AND [client_id] = @client_id ;"
         myCmdDeleteObject.Parameters.Add("@task_id", SqlDbType.NVarChar).Value = If(sID, "")
         myCmdDeleteObject.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = If(sClientId, "")

@@ -405,9 +405,6 @@ Partial Module modDBEvents
         myConnection1.Open()
 
         Dim result As String
-        Dim sKeyIDNew As String
-
-        sKeyIDNew = System.Guid.NewGuid.ToString
 
         ' Removes exactly one link by its own id. An unknown id affects no rows and raises no
         ' error.
