@@ -944,34 +944,34 @@ Public Class frmAdminAutomation
         dr = MyCmd.ExecuteReader(CommandBehavior.CloseConnection)
 
         Try
-        Dim iCounter As Integer = 0
-        While dr.Read
-            Dim bStartJob As Boolean = False
+            Dim iCounter As Integer = 0
+            While dr.Read
+                Dim bStartJob As Boolean = False
 
-            ' Same schedule rules as the mail queue; plan_type values other than these four never
-            ' start a task.
-            If dr("plan_type").ToString = "daily" Then
-                bStartJob = True
-            End If
+                ' Same schedule rules as the mail queue; plan_type values other than these four never
+                ' start a task.
+                If dr("plan_type").ToString = "daily" Then
+                    bStartJob = True
+                End If
 
-            If dr("plan_type").ToString = "weekly" And Now.DayOfWeek = DayOfWeek.Monday Then
-                bStartJob = True
-            End If
+                If dr("plan_type").ToString = "weekly" And Now.DayOfWeek = DayOfWeek.Monday Then
+                    bStartJob = True
+                End If
 
-            If dr("plan_type").ToString = "monthly" And Now.Day = 1 Then
-                bStartJob = True
-            End If
+                If dr("plan_type").ToString = "monthly" And Now.Day = 1 Then
+                    bStartJob = True
+                End If
 
-            If dr("plan_type").ToString = "yearly" And Now.Day = 1 And Now.Month = 1 Then
-                bStartJob = True
-            End If
+                If dr("plan_type").ToString = "yearly" And Now.Day = 1 And Now.Month = 1 Then
+                    bStartJob = True
+                End If
 
-            If bStartJob Then
-                ' Tasks run one after another on this worker thread while the reader stays open.
-                RunTaskNow(dr("task_id").ToString)
-            End If
+                If bStartJob Then
+                    ' Tasks run one after another on this worker thread while the reader stays open.
+                    RunTaskNow(dr("task_id").ToString)
+                End If
 
-        End While
+            End While
 
         Finally
             dr.Close()

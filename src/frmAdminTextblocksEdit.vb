@@ -39,34 +39,34 @@ Public Class frmAdminTextblocksEdit
         cmd.Parameters.Add("@id", SqlDbType.NVarChar).Value = If(ID, "")
 
         Try
-        conn.Open()
+            conn.Open()
 
-        Dim oDataReader As SqlDataReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
+            Dim oDataReader As SqlDataReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
 
-        ' With no matching row the boxes stay empty; if several rows match, the last one read
-        ' fills the boxes.
-        While oDataReader.Read
+            ' With no matching row the boxes stay empty; if several rows match, the last one read
+            ' fills the boxes.
+            While oDataReader.Read
 
-            ' CDate raises an exception on a NULL created or changed value, while the text columns
-            ' below turn NULL into an empty string.
-            Me.StatusInfoLabel.Text = ShowDataRecordStatusInfo(CDate(oDataReader("created")), CDate(oDataReader("changed")), oDataReader("created_user").ToString, oDataReader("changed_user").ToString)
+                ' CDate raises an exception on a NULL created or changed value, while the text columns
+                ' below turn NULL into an empty string.
+                Me.StatusInfoLabel.Text = ShowDataRecordStatusInfo(CDate(oDataReader("created")), CDate(oDataReader("changed")), oDataReader("created_user").ToString, oDataReader("changed_user").ToString)
 
-            Me.NameTextBox.Text = oDataReader("textblock_name").ToString
+                Me.NameTextBox.Text = oDataReader("textblock_name").ToString
 
-            Me.Title1TextBox.Text = oDataReader("title1").ToString
-            Me.Title2TextBox.Text = oDataReader("title2").ToString
-            Me.Title3TextBox.Text = oDataReader("title3").ToString
-            Me.Title4TextBox.Text = oDataReader("title4").ToString
-            Me.Title5TextBox.Text = oDataReader("title5").ToString
+                Me.Title1TextBox.Text = oDataReader("title1").ToString
+                Me.Title2TextBox.Text = oDataReader("title2").ToString
+                Me.Title3TextBox.Text = oDataReader("title3").ToString
+                Me.Title4TextBox.Text = oDataReader("title4").ToString
+                Me.Title5TextBox.Text = oDataReader("title5").ToString
 
-            Me.Content1TextBox.Text = oDataReader("content1").ToString
-            Me.Content2TextBox.Text = oDataReader("content2").ToString
-            Me.Content3TextBox.Text = oDataReader("content3").ToString
-            Me.Content4TextBox.Text = oDataReader("content4").ToString
-            Me.Content5TextBox.Text = oDataReader("content5").ToString
-            Me.NotesTextbox.Text = oDataReader("notes").ToString
+                Me.Content1TextBox.Text = oDataReader("content1").ToString
+                Me.Content2TextBox.Text = oDataReader("content2").ToString
+                Me.Content3TextBox.Text = oDataReader("content3").ToString
+                Me.Content4TextBox.Text = oDataReader("content4").ToString
+                Me.Content5TextBox.Text = oDataReader("content5").ToString
+                Me.NotesTextbox.Text = oDataReader("notes").ToString
 
-        End While
+            End While
 
         Finally
             conn.Close()

@@ -28,17 +28,17 @@ Public Class frmCommentEdit
         mySqlConnection.Open()
 
         Try
-        myReader = mySqlCommand.ExecuteReader(CommandBehavior.CloseConnection)
+            myReader = mySqlCommand.ExecuteReader(CommandBehavior.CloseConnection)
 
-        'Daten anzeigen lassen
-        i = 0
-        ' Each matching row overwrites the box, so the last row read wins. With no match the box
-        ' keeps its previous text.
-        Do While myReader.Read
+            'Daten anzeigen lassen
+            i = 0
+            ' Each matching row overwrites the box, so the last row read wins. With no match the box
+            ' keeps its previous text.
+            Do While myReader.Read
 
-            Me.MessageTextBox.Text = myReader.Item("message_text").ToString
+                Me.MessageTextBox.Text = myReader.Item("message_text").ToString
 
-        Loop
+            Loop
 
         Finally
             If myReader IsNot Nothing Then myReader.Close()

@@ -58,27 +58,27 @@ Public Class frmHonorTypeEdit
         DB_Connection.Open()
         ' Abfrage (nach DataReader)
         Try
-        Dim DMS_DataReader = DB_Command.ExecuteReader(CommandBehavior.CloseConnection)
-        Dim i As Integer = 0
-        ' When no row matches, the fields keep their defaults. When several rows match, the last
-        ' one wins.
-        Do While DMS_DataReader.Read()
+            Dim DMS_DataReader = DB_Command.ExecuteReader(CommandBehavior.CloseConnection)
+            Dim i As Integer = 0
+            ' When no row matches, the fields keep their defaults. When several rows match, the last
+            ' one wins.
+            Do While DMS_DataReader.Read()
 
-            Name1TextBox.Text = DMS_DataReader("name1").ToString
-            ShortName1TextBox.Text = DMS_DataReader("shortname1").ToString
-            AssocationTextBox.Text = DMS_DataReader("assocation").ToString
-            ' The value must lie within the control's range of 0 to 300, or the assignment throws.
-            OrderNumericUpDown.Value = DMS_DataReader("sortorder")
+                Name1TextBox.Text = DMS_DataReader("name1").ToString
+                ShortName1TextBox.Text = DMS_DataReader("shortname1").ToString
+                AssocationTextBox.Text = DMS_DataReader("assocation").ToString
+                ' The value must lie within the control's range of 0 to 300, or the assignment throws.
+                OrderNumericUpDown.Value = DMS_DataReader("sortorder")
 
-            SelectVisibleInList(DMS_DataReader("visible").ToString)
-            SelectCountryInList(DMS_DataReader("country_id").ToString)
+                SelectVisibleInList(DMS_DataReader("visible").ToString)
+                SelectCountryInList(DMS_DataReader("country_id").ToString)
 
-            StatusInfoLabel.Text = ShowDataRecordStatusInfo(DMS_DataReader("created"), DMS_DataReader("changed"), DMS_DataReader("created_user").ToString, DMS_DataReader("changed_user").ToString)
+                StatusInfoLabel.Text = ShowDataRecordStatusInfo(DMS_DataReader("created"), DMS_DataReader("changed"), DMS_DataReader("created_user").ToString, DMS_DataReader("changed_user").ToString)
 
-        Loop
+            Loop
         Finally
-        DB_Connection.Close()
-        DB_Connection = Nothing
+            DB_Connection.Close()
+            DB_Connection = Nothing
         End Try
 
     End Sub

@@ -72,33 +72,33 @@ Public Class frmKennelsEdit
         cmd.Parameters.Add("@id", SqlDbType.NVarChar).Value = ID
         Dim oReader As SqlDataReader = Nothing
         Try
-        objConnection.Open()
-        oReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
-        iCount = 0
-        While oReader.Read
-            KennelnameTextbox.Text = oReader.Item("kennel_name").ToString
-            Award1Textbox.Text = oReader.Item("award1").ToString
-            AdressTextTextBox.Text = oReader.Item("adress_text").ToString
-            Phone1Textbox.Text = oReader.Item("phone1").ToString
-            Phone2Textbox.Text = oReader.Item("phone2").ToString
-            Email1Textbox.Text = oReader.Item("email1").ToString
-            Email2Textbox.Text = oReader.Item("email2").ToString
-            WebTextbox.Text = oReader.Item("web").ToString
-            ID2TextBox.Text = oReader.Item("id2").ToString
-            NotesTextbox.Text = oReader.Item("notes").ToString
-            DescriptionTextbox.Text = oReader.Item("description").ToString
-            ' The Select*InList helpers compare the column text exactly with "1", "0" or the list
-            ' IDs; any other stored form leaves the default chosen in Load in place.
-            SelectAdressInList(oReader.Item("adress_id").ToString)
-            SelectLanguageInList(oReader.Item("language").ToString)
-            SelectAccountInList(oReader.Item("account_id").ToString)
-            SelectOnmapInList(oReader.Item("onmap").ToString)
-            SelectActiveInList(oReader.Item("isactive").ToString)
-            SelectExternalInList(oReader.Item("external").ToString)
-            SelectVisibleInList(oReader.Item("visible").ToString)
-            ' CDate needs created and changed to hold dates; a DBNull there makes CDate throw.
-            Me.StatusInfoLabel.Text = ShowDataRecordStatusInfo(CDate(oReader.Item("created")), CDate(oReader.Item("changed")), oReader.Item("created_user").ToString, oReader.Item("changed_user").ToString)
-        End While
+            objConnection.Open()
+            oReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
+            iCount = 0
+            While oReader.Read
+                KennelnameTextbox.Text = oReader.Item("kennel_name").ToString
+                Award1Textbox.Text = oReader.Item("award1").ToString
+                AdressTextTextBox.Text = oReader.Item("adress_text").ToString
+                Phone1Textbox.Text = oReader.Item("phone1").ToString
+                Phone2Textbox.Text = oReader.Item("phone2").ToString
+                Email1Textbox.Text = oReader.Item("email1").ToString
+                Email2Textbox.Text = oReader.Item("email2").ToString
+                WebTextbox.Text = oReader.Item("web").ToString
+                ID2TextBox.Text = oReader.Item("id2").ToString
+                NotesTextbox.Text = oReader.Item("notes").ToString
+                DescriptionTextbox.Text = oReader.Item("description").ToString
+                ' The Select*InList helpers compare the column text exactly with "1", "0" or the list
+                ' IDs; any other stored form leaves the default chosen in Load in place.
+                SelectAdressInList(oReader.Item("adress_id").ToString)
+                SelectLanguageInList(oReader.Item("language").ToString)
+                SelectAccountInList(oReader.Item("account_id").ToString)
+                SelectOnmapInList(oReader.Item("onmap").ToString)
+                SelectActiveInList(oReader.Item("isactive").ToString)
+                SelectExternalInList(oReader.Item("external").ToString)
+                SelectVisibleInList(oReader.Item("visible").ToString)
+                ' CDate needs created and changed to hold dates; a DBNull there makes CDate throw.
+                Me.StatusInfoLabel.Text = ShowDataRecordStatusInfo(CDate(oReader.Item("created")), CDate(oReader.Item("changed")), oReader.Item("created_user").ToString, oReader.Item("changed_user").ToString)
+            End While
 
         Catch ex As Exception
             GeneralErrorHandling(ex, "n/a", "n/a", True)

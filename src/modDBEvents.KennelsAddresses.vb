@@ -42,20 +42,20 @@ Partial Module modDBEvents
         oCmd.CommandText = "SELECT * FROM [kennels] WHERE [kennel_id] = @id ;"
         oCmd.Parameters.AddWithValue("@id", sID)
         Try
-        oConn.Open()
-        Dim oReader As SqlClient.SqlDataReader = oCmd.ExecuteReader(CommandBehavior.CloseConnection)
-        If (oReader.HasRows) Then
-            While (oReader.Read())
-                ' Rows with an empty or NULL name do not overwrite an earlier value; DBNull reads
-                ' as "" through ToString. If several rows match, the last non-empty name wins, and
-                ' "" comes back when none is found. An exception from Open or ExecuteReader still
-                ' reaches the caller.
-                If oReader("kennel_name").ToString <> "" Then
-                    sKennelname = oReader("kennel_name").ToString
-                End If
+            oConn.Open()
+            Dim oReader As SqlClient.SqlDataReader = oCmd.ExecuteReader(CommandBehavior.CloseConnection)
+            If (oReader.HasRows) Then
+                While (oReader.Read())
+                    ' Rows with an empty or NULL name do not overwrite an earlier value; DBNull reads
+                    ' as "" through ToString. If several rows match, the last non-empty name wins, and
+                    ' "" comes back when none is found. An exception from Open or ExecuteReader still
+                    ' reaches the caller.
+                    If oReader("kennel_name").ToString <> "" Then
+                        sKennelname = oReader("kennel_name").ToString
+                    End If
 
-            End While
-        End If
+                End While
+            End If
         Finally
             oConn.Close()
             oConn = Nothing

@@ -22,20 +22,20 @@ Partial Module modDBEvents
         mySqlCommand.Parameters.AddWithValue("@client_id", sGlobalCustomerID)
         Dim mySqlReader As SqlDataReader
         Try
-        mySqlConnection.Open()
-        ' With CloseConnection, closing the reader would also close the connection. In this
-        ' method, the explicit Close below is what ends the connection.
-        mySqlReader = mySqlCommand.ExecuteReader(CommandBehavior.CloseConnection)
-        If mySqlReader.HasRows Then
-            While mySqlReader.Read
-                ' With more than one matching row, the last row read wins. With none, the initial
-                ' "" stays.
-                GetBreedControlStatusbyID = mySqlReader.Item("value").ToString
-            End While
-        End If
+            mySqlConnection.Open()
+            ' With CloseConnection, closing the reader would also close the connection. In this
+            ' method, the explicit Close below is what ends the connection.
+            mySqlReader = mySqlCommand.ExecuteReader(CommandBehavior.CloseConnection)
+            If mySqlReader.HasRows Then
+                While mySqlReader.Read
+                    ' With more than one matching row, the last row read wins. With none, the initial
+                    ' "" stays.
+                    GetBreedControlStatusbyID = mySqlReader.Item("value").ToString
+                End While
+            End If
         Finally
-        mySqlConnection.Close()
-        mySqlConnection = Nothing
+            mySqlConnection.Close()
+            mySqlConnection = Nothing
         End Try
 
     End Function

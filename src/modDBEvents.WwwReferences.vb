@@ -375,16 +375,16 @@ Partial Module modDBEvents
 
         insertSQLcmd.CommandText = "INSERT INTO system_objectsreferences (objectreference_id, object_id, object_type, reference_id, reference_type, created, created_user , changed , changed_user ) VALUES (@objectreference_id, @object_id, @object_type, @reference_id , @reference_type ,  CURRENT_TIMESTAMP , @account_name , CURRENT_TIMESTAMP , @account_name)"
         Try
-        insertSQLcmd.Parameters.Add("@objectreference_id", SqlDbType.NVarChar).Value = sKeyIDNew
-        insertSQLcmd.Parameters.Add("@object_id", SqlDbType.NVarChar).Value = sObjectID
-        insertSQLcmd.Parameters.Add("@object_type", SqlDbType.NVarChar).Value = sObjectType
-        insertSQLcmd.Parameters.Add("@reference_id", SqlDbType.NVarChar).Value = sReferenceId
-        insertSQLcmd.Parameters.Add("@reference_type", SqlDbType.NVarChar).Value = sReferenceType
-        insertSQLcmd.Parameters.Add("@account_name", SqlDbType.NVarChar).Value = sGlobalAccountName
-        result = CStr(insertSQLcmd.ExecuteNonQuery())
+            insertSQLcmd.Parameters.Add("@objectreference_id", SqlDbType.NVarChar).Value = sKeyIDNew
+            insertSQLcmd.Parameters.Add("@object_id", SqlDbType.NVarChar).Value = sObjectID
+            insertSQLcmd.Parameters.Add("@object_type", SqlDbType.NVarChar).Value = sObjectType
+            insertSQLcmd.Parameters.Add("@reference_id", SqlDbType.NVarChar).Value = sReferenceId
+            insertSQLcmd.Parameters.Add("@reference_type", SqlDbType.NVarChar).Value = sReferenceType
+            insertSQLcmd.Parameters.Add("@account_name", SqlDbType.NVarChar).Value = sGlobalAccountName
+            result = CStr(insertSQLcmd.ExecuteNonQuery())
 
-        ' The log entry is keyed by the new reference row's GUID.
-        Call CreateNewLogEntry("reference", sKeyIDNew, "add", sGlobalAccountID, sGlobalCustomerID, "", "", False)
+            ' The log entry is keyed by the new reference row's GUID.
+            Call CreateNewLogEntry("reference", sKeyIDNew, "add", sGlobalAccountID, sGlobalCustomerID, "", "", False)
         Finally
             myConnection1.Close()
         End Try
@@ -472,15 +472,15 @@ Partial Module modDBEvents
         ' entry records the old key as well.
         insertSQLcmd.CommandText = "UPDATE settings_clients SET [key] = @new_key, [value] = @new_value, [type] = @new_type WHERE [client_id] = @client_id AND [key] = @key ; "
         Try
-        insertSQLcmd.Parameters.Add("@new_key", SqlDbType.NVarChar).Value = sNewKeyID
-        insertSQLcmd.Parameters.Add("@new_value", SqlDbType.NVarChar).Value = sNewValue
-        insertSQLcmd.Parameters.Add("@new_type", SqlDbType.NVarChar).Value = sNewType
-        insertSQLcmd.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = sClientID
-        insertSQLcmd.Parameters.Add("@key", SqlDbType.NVarChar).Value = sKeyID
+            insertSQLcmd.Parameters.Add("@new_key", SqlDbType.NVarChar).Value = sNewKeyID
+            insertSQLcmd.Parameters.Add("@new_value", SqlDbType.NVarChar).Value = sNewValue
+            insertSQLcmd.Parameters.Add("@new_type", SqlDbType.NVarChar).Value = sNewType
+            insertSQLcmd.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = sClientID
+            insertSQLcmd.Parameters.Add("@key", SqlDbType.NVarChar).Value = sKeyID
 
-        result = CStr(insertSQLcmd.ExecuteNonQuery)
+            result = CStr(insertSQLcmd.ExecuteNonQuery)
 
-        Call CreateNewLogEntry("Clientsetting", sKeyID, "update", sGlobalAccountID, sGlobalCustomerID, "", "", False)
+            Call CreateNewLogEntry("Clientsetting", sKeyID, "update", sGlobalAccountID, sGlobalCustomerID, "", "", False)
         Finally
             myConnection1.Close()
         End Try
@@ -512,14 +512,14 @@ Partial Module modDBEvents
 
         insertSQLcmd.CommandText = "INSERT INTO settings_clients ([key] ,[client_id] , [type], [value] ) VALUES (@key, @client_id, @type , @value )"
         Try
-        insertSQLcmd.Parameters.Add("@key", SqlDbType.NVarChar).Value = sKey
-        insertSQLcmd.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = sClientID
-        insertSQLcmd.Parameters.Add("@type", SqlDbType.NVarChar).Value = sType
-        insertSQLcmd.Parameters.Add("@value", SqlDbType.NVarChar).Value = sValue
+            insertSQLcmd.Parameters.Add("@key", SqlDbType.NVarChar).Value = sKey
+            insertSQLcmd.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = sClientID
+            insertSQLcmd.Parameters.Add("@type", SqlDbType.NVarChar).Value = sType
+            insertSQLcmd.Parameters.Add("@value", SqlDbType.NVarChar).Value = sValue
 
-        result = CStr(insertSQLcmd.ExecuteNonQuery)
+            result = CStr(insertSQLcmd.ExecuteNonQuery)
 
-        Call CreateNewLogEntry("ClientSetting", sKeyNew, "new", sGlobalAccountID, sGlobalCustomerID, "", "", False)
+            Call CreateNewLogEntry("ClientSetting", sKeyNew, "new", sGlobalAccountID, sGlobalCustomerID, "", "", False)
         Finally
             myConnection1.Close()
         End Try
@@ -679,26 +679,26 @@ Partial Module modDBEvents
 
         insertSQLcmd.CommandText = "INSERT INTO [system_inbox] ([client_id] , [type_code], [message_show], [data1], [data2], [data3], [source_code], [source_text], [notes], [read_status] , [done_status], [created], [created_user] , [changed] , [changed_user] ) VALUES (@client_id, @type_code, @message_show, @data1, @data2, @data3, @source_code, @source_text, @notes,  @read_status,  @done_status,  CURRENT_TIMESTAMP , @account_name , CURRENT_TIMESTAMP , @account_name)"
         Try
-        insertSQLcmd.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = sClientID
-        insertSQLcmd.Parameters.Add("@type_code", SqlDbType.NVarChar).Value = sTypeCode
-        ' If() turns a Nothing message into an empty string. SqlClient treats a parameter whose
-        ' Value is Nothing as not supplied, and the INSERT would fail.
-        insertSQLcmd.Parameters.Add("@message_show", SqlDbType.NVarChar).Value = If(sMessage, "")
-        insertSQLcmd.Parameters.Add("@data1", SqlDbType.NVarChar).Value = sData1
-        insertSQLcmd.Parameters.Add("@data2", SqlDbType.NVarChar).Value = sData2
-        insertSQLcmd.Parameters.Add("@data3", SqlDbType.NVarChar).Value = sData3
-        insertSQLcmd.Parameters.Add("@source_code", SqlDbType.NVarChar).Value = sSourceCode
-        insertSQLcmd.Parameters.Add("@source_text", SqlDbType.NVarChar).Value = sSourceText
-        insertSQLcmd.Parameters.Add("@notes", SqlDbType.NVarChar).Value = sNotes
-        insertSQLcmd.Parameters.Add("@account_name", SqlDbType.NVarChar).Value = sGlobalAccountName
-        ' New inbox entries always start unread and not done.
-        insertSQLcmd.Parameters.Add("@read_status", SqlDbType.Int).Value = 0
-        insertSQLcmd.Parameters.Add("@done_status", SqlDbType.Int).Value = 0
-        Dim result As String = CStr(insertSQLcmd.ExecuteNonQuery())
+            insertSQLcmd.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = sClientID
+            insertSQLcmd.Parameters.Add("@type_code", SqlDbType.NVarChar).Value = sTypeCode
+            ' If() turns a Nothing message into an empty string. SqlClient treats a parameter whose
+            ' Value is Nothing as not supplied, and the INSERT would fail.
+            insertSQLcmd.Parameters.Add("@message_show", SqlDbType.NVarChar).Value = If(sMessage, "")
+            insertSQLcmd.Parameters.Add("@data1", SqlDbType.NVarChar).Value = sData1
+            insertSQLcmd.Parameters.Add("@data2", SqlDbType.NVarChar).Value = sData2
+            insertSQLcmd.Parameters.Add("@data3", SqlDbType.NVarChar).Value = sData3
+            insertSQLcmd.Parameters.Add("@source_code", SqlDbType.NVarChar).Value = sSourceCode
+            insertSQLcmd.Parameters.Add("@source_text", SqlDbType.NVarChar).Value = sSourceText
+            insertSQLcmd.Parameters.Add("@notes", SqlDbType.NVarChar).Value = sNotes
+            insertSQLcmd.Parameters.Add("@account_name", SqlDbType.NVarChar).Value = sGlobalAccountName
+            ' New inbox entries always start unread and not done.
+            insertSQLcmd.Parameters.Add("@read_status", SqlDbType.Int).Value = 0
+            insertSQLcmd.Parameters.Add("@done_status", SqlDbType.Int).Value = 0
+            Dim result As String = CStr(insertSQLcmd.ExecuteNonQuery())
 
-        AddInboxEntry = ""
+            AddInboxEntry = ""
 
-        Call CreateNewLogEntry("InboxItem", "0", "new", sGlobalAccountID, sGlobalCustomerID, "", "", False)
+            Call CreateNewLogEntry("InboxItem", "0", "new", sGlobalAccountID, sGlobalCustomerID, "", "", False)
 
         Finally
             myConnection.Close()
@@ -739,27 +739,27 @@ Partial Module modDBEvents
 
         insertSQLcmd.CommandText = "INSERT INTO [system_honortypes] ([honortype_id] ,[client_id] , [honorcategory_id], [name1], [name2], [name3], [shortname1], [shortname2], [shortname3], [country_id], [assocation], [sortorder], [visible], [created], [created_user] , [changed] , [changed_user] ) VALUES (@honortype_id, @client_id, @honorcategory_id, @name1, @name2, @name3, @shortname1, @shortname2, @shortname3, @country_id, @assocation, @sortorder, @visible,  CURRENT_TIMESTAMP , @account_name , CURRENT_TIMESTAMP , @account_name)"
         Try
-        insertSQLcmd.Parameters.Add("@honortype_id", SqlDbType.NVarChar).Value = sKeyIDNew
-        insertSQLcmd.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = sClientID
-        insertSQLcmd.Parameters.Add("@honorcategory_id", SqlDbType.NVarChar).Value = sHonorCategoryID
-        ' If() guards against a Nothing name. SqlClient treats a parameter whose Value is Nothing
-        ' as not supplied.
-        insertSQLcmd.Parameters.Add("@name1", SqlDbType.NVarChar).Value = If(sName1, "")
-        insertSQLcmd.Parameters.Add("@name2", SqlDbType.NVarChar).Value = sName2
-        insertSQLcmd.Parameters.Add("@name3", SqlDbType.NVarChar).Value = sName3
-        insertSQLcmd.Parameters.Add("@shortname1", SqlDbType.NVarChar).Value = sShortname1
-        insertSQLcmd.Parameters.Add("@shortname2", SqlDbType.NVarChar).Value = sShortname2
-        insertSQLcmd.Parameters.Add("@shortname3", SqlDbType.NVarChar).Value = sShortname3
-        insertSQLcmd.Parameters.Add("@country_id", SqlDbType.NVarChar).Value = sCountryID
-        insertSQLcmd.Parameters.Add("@assocation", SqlDbType.NVarChar).Value = sAssocation
-        insertSQLcmd.Parameters.Add("@account_name", SqlDbType.NVarChar).Value = sGlobalAccountName
-        insertSQLcmd.Parameters.Add("@sortorder", SqlDbType.Int).Value = iSortOrder
-        insertSQLcmd.Parameters.Add("@visible", SqlDbType.Int).Value = iVisible
-        result = CStr(insertSQLcmd.ExecuteNonQuery())
+            insertSQLcmd.Parameters.Add("@honortype_id", SqlDbType.NVarChar).Value = sKeyIDNew
+            insertSQLcmd.Parameters.Add("@client_id", SqlDbType.NVarChar).Value = sClientID
+            insertSQLcmd.Parameters.Add("@honorcategory_id", SqlDbType.NVarChar).Value = sHonorCategoryID
+            ' If() guards against a Nothing name. SqlClient treats a parameter whose Value is Nothing
+            ' as not supplied.
+            insertSQLcmd.Parameters.Add("@name1", SqlDbType.NVarChar).Value = If(sName1, "")
+            insertSQLcmd.Parameters.Add("@name2", SqlDbType.NVarChar).Value = sName2
+            insertSQLcmd.Parameters.Add("@name3", SqlDbType.NVarChar).Value = sName3
+            insertSQLcmd.Parameters.Add("@shortname1", SqlDbType.NVarChar).Value = sShortname1
+            insertSQLcmd.Parameters.Add("@shortname2", SqlDbType.NVarChar).Value = sShortname2
+            insertSQLcmd.Parameters.Add("@shortname3", SqlDbType.NVarChar).Value = sShortname3
+            insertSQLcmd.Parameters.Add("@country_id", SqlDbType.NVarChar).Value = sCountryID
+            insertSQLcmd.Parameters.Add("@assocation", SqlDbType.NVarChar).Value = sAssocation
+            insertSQLcmd.Parameters.Add("@account_name", SqlDbType.NVarChar).Value = sGlobalAccountName
+            insertSQLcmd.Parameters.Add("@sortorder", SqlDbType.Int).Value = iSortOrder
+            insertSQLcmd.Parameters.Add("@visible", SqlDbType.Int).Value = iVisible
+            result = CStr(insertSQLcmd.ExecuteNonQuery())
 
-        AddHonorType = sKeyIDNew
+            AddHonorType = sKeyIDNew
 
-        Call CreateNewLogEntry("Honortype", sKeyIDNew, "new", sGlobalAccountID, sGlobalCustomerID, "", "", False)
+            Call CreateNewLogEntry("Honortype", sKeyIDNew, "new", sGlobalAccountID, sGlobalCustomerID, "", "", False)
 
         Finally
             myConnection.Close()
