@@ -253,7 +253,6 @@ Public Class frmHonorTypeEdit
             Call CreateNewLogEntry("honortypes", IDLabel.Text, "error by edit", sGlobalAccountID, sGlobalCustomerID, ex.Message, "", False)
             MessageBox.Show(GlobalTextCommonErrorMessage & ex.Message, AppName)
             Cursor = Cursors.Default
-            Me.DialogResult = DialogResult.None
             Exit Sub
         Finally
             DB_Connection.Close()

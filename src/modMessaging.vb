@@ -223,7 +223,6 @@ Module modMessaging
         Finally
             If dr IsNot Nothing Then dr.Close()
             strSQLCon.Close()
-            strSQLCon.Dispose()
             strSQLCon = Nothing
         End Try
 
