@@ -264,7 +264,7 @@ Module modWorkflows
 
         Dim sReturn As String = ""
 
-        If sCommand <> "" And sCommand.IndexOf("drop") = -1 And sCommand.IndexOf("delete") = -1 And sCommand.IndexOf("grant") = -1 Then
+        If sCommand <> "" And sCommand.ToLower.IndexOf("drop") = -1 And sCommand.ToLower.IndexOf("delete") = -1 And sCommand.ToLower.IndexOf("grant") = -1 Then
             Try
                 sCommand = sCommand.Replace("''", "'")
                 dbConnect.ConnectionString = strCurrentConn
@@ -287,7 +287,6 @@ Module modWorkflows
     End Function
 
     Sub ImportFastFieldForms(sClientID As String, sTaskID As String, sPlanType As String, Optional Para1 As String = "", Optional Para2 As String = "", Optional Para3 As String = "", Optional Para4 As String = "", Optional Para5 As String = "", Optional Para6 As String = "", Optional Para7 As String = "", Optional Para8 As String = "", Optional Para9 As String = "", Optional Para10 As String = "")
-        Dim sHTML As String = ""
 
 
         Dim sInboxFolder As String = Para1
@@ -319,6 +318,7 @@ Module modWorkflows
                     Dim SignaturePicture As String = ""
                     Dim Puppyname As String = ""
                     Dim KennelID As String = ""
+                    Dim sHTML As String = ""
 
                     Dim DynObj As Newtonsoft.Json.Linq.JObject = Newtonsoft.Json.Linq.JObject.Parse(WholeJSON)
                     Try
@@ -358,7 +358,7 @@ Module modWorkflows
                     Catch ex As Exception
                     End Try
 
-                    If Not IsSingleFileName(ServerFileName) OrElse Not IsSingleFileName(SubmissionId) OrElse (FormCode = "puppycontrol" AndAlso Not IsSingleFileName(Puppyname)) Then
+                    If sHTML <> "" OrElse Not IsSingleFileName(ServerFileName) OrElse Not IsSingleFileName(SubmissionId) OrElse (FormCode = "puppycontrol" AndAlso Not IsSingleFileName(Puppyname)) Then
                         Continue For
                     End If
 
@@ -383,13 +383,13 @@ Module modWorkflows
                         strNewArchivName = WholeJSON
                         strNewArchivPath = strNewPath & "\"
 
-                        SignaturePicture = SignaturePicture.Substring(0, SignaturePicture.Length - 4)
+                        If SignaturePicture <> "" Then SignaturePicture = SignaturePicture.Substring(0, SignaturePicture.Length - 4)
 
                         If FormCode = "littercontrol" Then
 
                             Dim iPictureCounter As Integer = 0
                             For Each strElementEntry In My.Computer.FileSystem.GetFiles(sInboxFolder & SubmissionId)
-                                If Path.GetFileName(strElementEntry).StartsWith(SignaturePicture) Then
+                                If SignaturePicture <> "" AndAlso Path.GetFileName(strElementEntry).StartsWith(SignaturePicture) Then
                                     My.Computer.FileSystem.MoveFile(strElementEntry, strNewPath & "\signature_" & FormCode & ".jpg", True)
                                 Else
                                     iPictureCounter = iPictureCounter + 1
@@ -401,7 +401,7 @@ Module modWorkflows
 
                             Dim iPictureCounter As Integer = 0
                             For Each strElementEntry In My.Computer.FileSystem.GetFiles(sInboxFolder & SubmissionId)
-                                If Path.GetFileName(strElementEntry).StartsWith(SignaturePicture) Then
+                                If SignaturePicture <> "" AndAlso Path.GetFileName(strElementEntry).StartsWith(SignaturePicture) Then
                                     My.Computer.FileSystem.MoveFile(strElementEntry, strNewPath & "\signature_" & FormCode & ".jpg", True)
                                 Else
                                     iPictureCounter = iPictureCounter + 1
@@ -436,11 +436,11 @@ Module modWorkflows
                         strNewArchivName = WholeJSON
                         strNewArchivPath = strNewPath & "\"
 
-                        SignaturePicture = SignaturePicture.Substring(0, SignaturePicture.Length - 4)
+                        If SignaturePicture <> "" Then SignaturePicture = SignaturePicture.Substring(0, SignaturePicture.Length - 4)
 
                         Dim iPictureCounter As Integer = 0
                         For Each strElementEntry In My.Computer.FileSystem.GetFiles(sInboxFolder & SubmissionId)
-                            If Path.GetFileName(strElementEntry).StartsWith(SignaturePicture) Then
+                            If SignaturePicture <> "" AndAlso Path.GetFileName(strElementEntry).StartsWith(SignaturePicture) Then
                                 My.Computer.FileSystem.MoveFile(strElementEntry, strNewPath & "\signature_" & FormCode & ".jpg", True)
                             Else
                                 iPictureCounter = iPictureCounter + 1
@@ -512,21 +512,22 @@ Module modWorkflows
 
 
             If Para3 = "1" Then
-                strWhere = "status = 1 AND "
+                strWhere = strWhere & ", 1"
                 strOrder = "ORDER BY [external] ASC, covered_Date1 DESC, thrown_date DESC"
             End If
             If Para4 = "1" Then
-                strWhere = "status = 2 AND "
+                strWhere = strWhere & ", 2"
                 strOrder = "ORDER BY [external] ASC, covered_Date1 DESC, thrown_date DESC"
             End If
             If Para5 = "1" Then
-                strWhere = "status = 3 AND "
+                strWhere = strWhere & ", 3"
                 strOrder = "ORDER BY [external] ASC, covered_Date1 DESC, thrown_date DESC"
             End If
             If Para6 = "1" Then
-                strWhere = "status = 4 AND "
+                strWhere = strWhere & ", 4"
                 strOrder = "ORDER BY [external] ASC, thrown_date DESC, completion_date DESC"
             End If
+            If strWhere <> "" Then strWhere = "status IN (" & strWhere.Substring(2) & ") AND "
             strWhere = strWhere & "client_id = @client_id "
 
             dbConnect = New System.Data.SqlClient.SqlConnection
@@ -647,16 +648,16 @@ Module modWorkflows
             End If
 
             strOrder = "  ORDER BY [external] ASC, isactive DESC, kennel_name, breeder_name"
-            If Para3 = "1" Then
+            If Para3 = "1" And Para4 <> "1" Then
                 strWhere = strWhere & "[external] = 0 AND "
             End If
-            If Para4 = "1" Then
+            If Para4 = "1" And Para3 <> "1" Then
                 strWhere = strWhere & "[external] = 1 AND "
             End If
-            If Para5 = "1" Then
+            If Para5 = "1" And Para6 <> "1" Then
                 strWhere = strWhere & "[isactive] = 1 AND "
             End If
-            If Para6 = "1" Then
+            If Para6 = "1" And Para5 <> "1" Then
                 strWhere = strWhere & "[isactive] = 0 AND "
             End If
 

@@ -141,6 +141,56 @@ Public Class AutomationTests
         Dim sCsv As String = File.ReadAllText(Path.Combine(sDir, "zuechter.csv"))
         Assert.StartsWith("""id"",""Zuchtstätte"",""Züchter""", sCsv)
         Assert.Contains("""auto-kennel"",""vom Testhof"",""Muster- Hans""", sCsv)
+        ' Internal and external both ticked, and active and inactive: no kennel is left out.
+        RunTask(6, "zuechter.csv", sDir, "1", "1", "1", "1")
+        Assert.Contains("""auto-kennel""", File.ReadAllText(Path.Combine(sDir, "zuechter.csv")))
+    End Sub
+
+    <Fact>
+    Public Sub CsvExportTaskWritesLittersOfEachTickedStatus()
+        Login()
+        For Each iStatus As Integer In {1, 2, 3}
+            Scalar("DELETE FROM throws WHERE throw_id = @p0", "auto-export-" & iStatus)
+            Scalar("INSERT INTO throws (throw_id, client_id, throw_name, status) VALUES (@p0, @p1, 'Exportwurf', @p2)", "auto-export-" & iStatus, Client, iStatus)
+        Next
+        Dim sDir As String = Path.Combine(Path.GetTempPath(), "auto-csv-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(sDir)
+        RunTask(7, "wuerfe.csv", sDir, "1", "", "1")
+        Dim sCsv As String = File.ReadAllText(Path.Combine(sDir, "wuerfe.csv"))
+        Assert.Contains("""auto-export-1""", sCsv)
+        Assert.Contains("""auto-export-3""", sCsv)
+        Assert.DoesNotContain("""auto-export-2""", sCsv)
+    End Sub
+
+    <Fact>
+    Public Sub SqlTaskRunsAStatementButNoDestructiveOne()
+        Login()
+        Scalar("DELETE FROM kennels WHERE kennel_id = 'auto-sql'")
+        Scalar("INSERT INTO kennels (kennel_id, client_id, kennel_name) VALUES ('auto-sql', @p0, 'vor SQL')", Client)
+        RunTask(9, "", "", "", "", "", "", "", "", "", "UPDATE kennels SET kennel_name = 'nach SQL' WHERE kennel_id = 'auto-sql'")
+        Assert.Equal("nach SQL", Scalar("SELECT kennel_name FROM kennels WHERE kennel_id = 'auto-sql'"))
+        ' The forbidden words are refused in any case.
+        RunTask(9, "", "", "", "", "", "", "", "", "", "DELETE FROM kennels WHERE kennel_id = 'auto-sql'")
+        Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM kennels WHERE kennel_id = 'auto-sql'"))
+    End Sub
+
+    <Fact>
+    Public Sub FormImportArchivesAControlAndLeavesAnIncompleteOne()
+        Login()
+        Scalar("DELETE FROM kennels WHERE kennel_id = 'auto-form-kennel'")
+        Scalar("INSERT INTO kennels (kennel_id, client_id, kennel_name) VALUES ('auto-form-kennel', @p0, 'vom Formhof')", Client)
+        Dim sDir As String = Path.Combine(Path.GetTempPath(), "auto-forms-" & Guid.NewGuid.ToString("N"))
+        Dim sInbox As String = Path.Combine(sDir, "inbox")
+        Directory.CreateDirectory(Path.Combine(sInbox, "sub-1"))
+        ' The first form has no signature picture, the second no submission id.
+        File.WriteAllText(Path.Combine(sInbox, "form-1.json"), "{""submissionId"":""sub-1"",""displayReferenceValue"":""form-1"",""DateOfControl"":""05.04.2024 10:00"",""FormCode"":""kennelcontrol"",""KennelID"":""auto-form-kennel""}")
+        File.WriteAllText(Path.Combine(sInbox, "form-1.pdf"), "pdf")
+        File.WriteAllText(Path.Combine(sInbox, "sub-1", "foto.jpg"), "jpg")
+        File.WriteAllText(Path.Combine(sInbox, "form-2.json"), "{""displayReferenceValue"":""form-2"",""DateOfControl"":""05.04.2024 11:00"",""FormCode"":""kennelcontrol"",""KennelID"":""auto-form-kennel""}")
+        File.WriteAllText(Path.Combine(sInbox, "form-2.pdf"), "pdf")
+        RunTask(8, sInbox, Path.Combine(sDir, "archiv"))
+        Assert.Single(Directory.GetFiles(Path.Combine(sDir, "archiv"), "vom Formhof-1.jpg", SearchOption.AllDirectories))
+        Assert.True(File.Exists(Path.Combine(sInbox, "form-2.json")))
     End Sub
 
     <Fact>
