@@ -56,12 +56,8 @@ Public Class frmMessageShow
 
                 ContentTextBox.Text = RS("content").ToString
 
-                ' The control has no Document until a page loads, so a blank page is loaded and
-                ' pumped before InnerHtml is set.
-                WebBrowser.Navigate("about:blank")
-                System.Windows.Forms.Application.DoEvents()
                 ' Überträgt den Inhalt in den Browser.
-                WebBrowser.Document.Body.InnerHtml = RS("content").ToString
+                WebBrowser.DocumentText = RS("content").ToString
 
             End While
 

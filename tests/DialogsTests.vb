@@ -114,8 +114,7 @@ Public Class DialogsTests
         Dim f As New frmMessageShow
         f.IDLabel.Text = sID
         f.TypeLabel.Text = "1"
-        ' The browser control has no page under Mono: the form reports that as it reports errors.
-        AnswerDialogs(Sub() f.Show())
+        Assert.Empty(AnswerDialogs(Sub() f.Show()))
         Assert.Equal("Wurfmeldung", f.SubjectTextBox.Text)
         Assert.Equal("zuchtwart@localhost", f.ReceiverTextBox.Text)
         Assert.Equal("<p>Neuer Wurf</p>", f.ContentTextBox.Text)
