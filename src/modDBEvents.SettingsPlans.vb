@@ -354,9 +354,7 @@ Partial Module modDBEvents
                 ' must be the plain name of an existing table.
                 sSQL = "SELECT * FROM [" & sTable & "] WHERE [key] = @key " & sWhere & ";"
             Else
-                ' The account filter uses the customer_id column, while SaveDBSetting writes its
-                ' account id to user_id.
-                sSQL = "SELECT * FROM [" & sTable & "] WHERE [key] = @key AND customer_id = @accountid " & sWhere & " ;"
+                sSQL = "SELECT * FROM [" & sTable & "] WHERE [key] = @key AND user_id = @accountid " & sWhere & " ;"
                 MySQLComm.Parameters.AddWithValue("@accountid", sGlobalAccountID)
             End If
 

@@ -8,6 +8,9 @@ Public Class StartTests
         Assert.Equal("00000000-0000-0000-0000-00000000c001", sGlobalCustomerID)
         Assert.Equal("Zuchtverein Muster", sGlobalCustomerName)
         Assert.Equal(SeedLogin, Global.WinCM.My.MySettingsProperty.Settings.LastLoginName)
+        ' A setting saved for the account is read back for it.
+        SaveDBSetting("test_account_setting", "ja", "settings", "", sGlobalAccountID)
+        Assert.Equal("ja", GetDBSetting("test_account_setting", "0", "settings", sGlobalAccountID))
     End Sub
 
     <Fact>
