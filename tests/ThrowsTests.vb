@@ -107,6 +107,12 @@ Public Class ThrowsTests
         Next
         p.DogGender2ComboBox.SelectedIndex = 1
         p.DogChip4.Text = "ohne Namen"
+        ' A named row without a gender fails before anything is stored, and the form is usable again.
+        Dim iGender As Integer = p.DogGender1ComboBox.SelectedIndex
+        p.DogGender1ComboBox.SelectedIndex = -1
+        Assert.Single(AnswerDialogs(Sub() p.SaveButton.PerformClick()))
+        Assert.True(p.Enabled)
+        p.DogGender1ComboBox.SelectedIndex = iGender
         Dim texts As List(Of String) = AnswerDialogs(Sub() p.SaveButton.PerformClick())
         p.CloseButton.PerformClick()
 
