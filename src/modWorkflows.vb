@@ -1225,6 +1225,7 @@ Module modWorkflows
             While objReader.Read()
                 iElementCounter = iElementCounter + 1
                 Dim sThrowID As String = objReader.Item("throw_id")
+                If IsDBNull(objReader.Item("thrown_date")) Then Continue While
                 Dim dThrownDate As Date = objReader.Item("thrown_date")
                 Dim sThrowName As String = objReader.Item("throw_name")
                 Dim dReminderDate As Date

@@ -119,8 +119,10 @@ Public Class AutomationTests
         Login()
         ' A client of its own, so the task meets no other test's litters.
         Const OwnClient As String = "auto-close-client"
-        Scalar("DELETE FROM throws WHERE throw_id = 'auto-close'")
+        Scalar("DELETE FROM throws WHERE throw_id IN ('auto-close', 'auto-a-nodate')")
         Scalar("INSERT INTO throws (throw_id, client_id, throw_name, status, thrown_date, created_user) VALUES ('auto-close', @p0, 'Alter Wurf', 3, '2020-01-01', 'zuechter')", OwnClient)
+        ' A litter read before it, still without a thrown date, stays open and no longer stops the task.
+        Scalar("INSERT INTO throws (throw_id, client_id, throw_name, status) VALUES ('auto-a-nodate', @p0, 'Wurf ohne Datum', 3)", OwnClient)
         Scalar("INSERT INTO system_tasks (task_id, client_id, task_name, plan_type, task_active, function_id, para1) VALUES ('auto-close-task', @p0, 'Test', 'daily', 1, 4, '7')", OwnClient)
         Try
             RunJob(Function(f) f.TasksGoNowButton, Function(f) f.TaskBackgroundWorker)
@@ -128,6 +130,7 @@ Public Class AutomationTests
             Scalar("DELETE FROM system_tasks WHERE task_id = 'auto-close-task'")
         End Try
         Assert.Equal("4 zuechter", Scalar("SELECT CONCAT_WS(' ', status, created_user) FROM throws WHERE throw_id = 'auto-close'"))
+        Assert.Equal("3", Scalar("SELECT status FROM throws WHERE throw_id = 'auto-a-nodate'").ToString)
     End Sub
 
     <Fact>
